@@ -1,0 +1,383 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Check
+    Inherits System.Windows.Forms.Form
+
+    'Form 重写 Dispose，以清理组件列表。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+    '注意: 以下过程是 Windows 窗体设计器所必需的
+    '可以使用 Windows 窗体设计器修改它。    
+    '不要使用代码编辑器修改它。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Check))
+        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
+        Me.ListView1 = New System.Windows.Forms.ListView()
+        Me.ColumnHeader10 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader11 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader13 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader14 = New System.Windows.Forms.ColumnHeader()
+        Me.ColumnHeader3 = New System.Windows.Forms.ColumnHeader()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.添加AToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.修改EToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.删除DToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.查找FToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.详细XToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.刷新RToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.打印PToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
+        Me.Explain = New System.Windows.Forms.TextBox()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.Money = New System.Windows.Forms.TextBox()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.CheckID = New System.Windows.Forms.TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.CmbUseFor = New System.Windows.Forms.TextBox()
+        Me.CmbPayOrGet = New System.Windows.Forms.TextBox()
+        Me.CmbDoMan = New System.Windows.Forms.TextBox()
+        Me.DTHappen = New System.Windows.Forms.TextBox()
+        Me.ContextMenuStrip1.SuspendLayout()
+        Me.SplitContainer1.Panel1.SuspendLayout()
+        Me.SplitContainer1.Panel2.SuspendLayout()
+        Me.SplitContainer1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = "类型"
+        Me.ColumnHeader1.Width = 120
+        '
+        'ListView1
+        '
+        Me.ListView1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ListView1.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader10, Me.ColumnHeader11, Me.ColumnHeader1, Me.ColumnHeader13, Me.ColumnHeader2, Me.ColumnHeader14, Me.ColumnHeader3})
+        Me.ListView1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ListView1.Font = New System.Drawing.Font("宋体", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.ListView1.FullRowSelect = True
+        Me.ListView1.GridLines = True
+        Me.ListView1.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
+        Me.ListView1.Location = New System.Drawing.Point(0, 0)
+        Me.ListView1.MultiSelect = False
+        Me.ListView1.Name = "ListView1"
+        Me.ListView1.Size = New System.Drawing.Size(794, 495)
+        Me.ListView1.TabIndex = 4
+        Me.ListView1.UseCompatibleStateImageBehavior = False
+        Me.ListView1.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader10
+        '
+        Me.ColumnHeader10.Text = "收支编号"
+        Me.ColumnHeader10.Width = 100
+        '
+        'ColumnHeader11
+        '
+        Me.ColumnHeader11.Text = "用途"
+        Me.ColumnHeader11.Width = 80
+        '
+        'ColumnHeader13
+        '
+        Me.ColumnHeader13.Text = "金额"
+        Me.ColumnHeader13.Width = 120
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "经手人"
+        Me.ColumnHeader2.Width = 120
+        '
+        'ColumnHeader14
+        '
+        Me.ColumnHeader14.Text = "日期"
+        Me.ColumnHeader14.Width = 120
+        '
+        'ColumnHeader3
+        '
+        Me.ColumnHeader3.Text = "说明"
+        Me.ColumnHeader3.Width = 100
+        '
+        'Timer1
+        '
+        Me.Timer1.Enabled = True
+        '
+        'ContextMenuStrip1
+        '
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.添加AToolStripMenuItem, Me.修改EToolStripMenuItem, Me.删除DToolStripMenuItem, Me.查找FToolStripMenuItem, Me.详细XToolStripMenuItem, Me.刷新RToolStripMenuItem, Me.打印PToolStripMenuItem})
+        Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
+        Me.ContextMenuStrip1.Size = New System.Drawing.Size(113, 158)
+        '
+        '添加AToolStripMenuItem
+        '
+        Me.添加AToolStripMenuItem.Image = CType(resources.GetObject("添加AToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.添加AToolStripMenuItem.Name = "添加AToolStripMenuItem"
+        Me.添加AToolStripMenuItem.Size = New System.Drawing.Size(112, 22)
+        Me.添加AToolStripMenuItem.Text = "添加(&A)"
+        '
+        '修改EToolStripMenuItem
+        '
+        Me.修改EToolStripMenuItem.Image = CType(resources.GetObject("修改EToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.修改EToolStripMenuItem.Name = "修改EToolStripMenuItem"
+        Me.修改EToolStripMenuItem.Size = New System.Drawing.Size(112, 22)
+        Me.修改EToolStripMenuItem.Text = "修改(&E)"
+        '
+        '删除DToolStripMenuItem
+        '
+        Me.删除DToolStripMenuItem.Image = CType(resources.GetObject("删除DToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.删除DToolStripMenuItem.Name = "删除DToolStripMenuItem"
+        Me.删除DToolStripMenuItem.Size = New System.Drawing.Size(112, 22)
+        Me.删除DToolStripMenuItem.Text = "删除(&D)"
+        '
+        '查找FToolStripMenuItem
+        '
+        Me.查找FToolStripMenuItem.Image = CType(resources.GetObject("查找FToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.查找FToolStripMenuItem.Name = "查找FToolStripMenuItem"
+        Me.查找FToolStripMenuItem.Size = New System.Drawing.Size(112, 22)
+        Me.查找FToolStripMenuItem.Text = "查找(&F)"
+        Me.查找FToolStripMenuItem.Visible = False
+        '
+        '详细XToolStripMenuItem
+        '
+        Me.详细XToolStripMenuItem.Name = "详细XToolStripMenuItem"
+        Me.详细XToolStripMenuItem.Size = New System.Drawing.Size(112, 22)
+        Me.详细XToolStripMenuItem.Text = "详细(&X)"
+        Me.详细XToolStripMenuItem.Visible = False
+        '
+        '刷新RToolStripMenuItem
+        '
+        Me.刷新RToolStripMenuItem.Name = "刷新RToolStripMenuItem"
+        Me.刷新RToolStripMenuItem.Size = New System.Drawing.Size(112, 22)
+        Me.刷新RToolStripMenuItem.Text = "刷新(&R)"
+        '
+        '打印PToolStripMenuItem
+        '
+        Me.打印PToolStripMenuItem.Image = CType(resources.GetObject("打印PToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.打印PToolStripMenuItem.Name = "打印PToolStripMenuItem"
+        Me.打印PToolStripMenuItem.Size = New System.Drawing.Size(112, 22)
+        Me.打印PToolStripMenuItem.Text = "打印(&P)"
+        '
+        'SplitContainer1
+        '
+        Me.SplitContainer1.BackColor = System.Drawing.Color.White
+        Me.SplitContainer1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.SplitContainer1.Location = New System.Drawing.Point(0, 0)
+        Me.SplitContainer1.Name = "SplitContainer1"
+        Me.SplitContainer1.Orientation = System.Windows.Forms.Orientation.Horizontal
+        '
+        'SplitContainer1.Panel1
+        '
+        Me.SplitContainer1.Panel1.Controls.Add(Me.ListView1)
+        '
+        'SplitContainer1.Panel2
+        '
+        Me.SplitContainer1.Panel2.Controls.Add(Me.DTHappen)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.CmbDoMan)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.CmbPayOrGet)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.CmbUseFor)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.Explain)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.Label7)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.Label6)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.Label5)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.Money)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.Label4)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.Label3)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.Label2)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.CheckID)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.Label1)
+        Me.SplitContainer1.Size = New System.Drawing.Size(794, 575)
+        Me.SplitContainer1.SplitterDistance = 495
+        Me.SplitContainer1.TabIndex = 5
+        '
+        'Explain
+        '
+        Me.Explain.BackColor = System.Drawing.Color.White
+        Me.Explain.Location = New System.Drawing.Point(371, 44)
+        Me.Explain.Name = "Explain"
+        Me.Explain.ReadOnly = True
+        Me.Explain.Size = New System.Drawing.Size(250, 21)
+        Me.Explain.TabIndex = 24
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Location = New System.Drawing.Point(324, 49)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(41, 12)
+        Me.Label7.TabIndex = 28
+        Me.Label7.Text = "说明："
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(490, 21)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(41, 12)
+        Me.Label6.TabIndex = 27
+        Me.Label6.Text = "日期："
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(324, 21)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(53, 12)
+        Me.Label5.TabIndex = 26
+        Me.Label5.Text = "经手人："
+        '
+        'Money
+        '
+        Me.Money.BackColor = System.Drawing.Color.White
+        Me.Money.Location = New System.Drawing.Point(216, 41)
+        Me.Money.Name = "Money"
+        Me.Money.ReadOnly = True
+        Me.Money.Size = New System.Drawing.Size(93, 21)
+        Me.Money.TabIndex = 22
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(178, 45)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(41, 12)
+        Me.Label4.TabIndex = 25
+        Me.Label4.Text = "金额："
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(178, 18)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(41, 12)
+        Me.Label3.TabIndex = 21
+        Me.Label3.Text = "类型："
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(12, 45)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(41, 12)
+        Me.Label2.TabIndex = 19
+        Me.Label2.Text = "用途："
+        '
+        'CheckID
+        '
+        Me.CheckID.BackColor = System.Drawing.Color.White
+        Me.CheckID.Location = New System.Drawing.Point(59, 14)
+        Me.CheckID.Name = "CheckID"
+        Me.CheckID.ReadOnly = True
+        Me.CheckID.Size = New System.Drawing.Size(93, 21)
+        Me.CheckID.TabIndex = 15
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(12, 19)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(41, 12)
+        Me.Label1.TabIndex = 16
+        Me.Label1.Text = "序号："
+        '
+        'CmbUseFor
+        '
+        Me.CmbUseFor.BackColor = System.Drawing.Color.White
+        Me.CmbUseFor.Location = New System.Drawing.Point(59, 43)
+        Me.CmbUseFor.Name = "CmbUseFor"
+        Me.CmbUseFor.ReadOnly = True
+        Me.CmbUseFor.Size = New System.Drawing.Size(93, 21)
+        Me.CmbUseFor.TabIndex = 29
+        '
+        'CmbPayOrGet
+        '
+        Me.CmbPayOrGet.BackColor = System.Drawing.Color.White
+        Me.CmbPayOrGet.Location = New System.Drawing.Point(216, 12)
+        Me.CmbPayOrGet.Name = "CmbPayOrGet"
+        Me.CmbPayOrGet.ReadOnly = True
+        Me.CmbPayOrGet.Size = New System.Drawing.Size(93, 21)
+        Me.CmbPayOrGet.TabIndex = 30
+        '
+        'CmbDoMan
+        '
+        Me.CmbDoMan.BackColor = System.Drawing.Color.White
+        Me.CmbDoMan.Location = New System.Drawing.Point(371, 12)
+        Me.CmbDoMan.Name = "CmbDoMan"
+        Me.CmbDoMan.ReadOnly = True
+        Me.CmbDoMan.Size = New System.Drawing.Size(87, 21)
+        Me.CmbDoMan.TabIndex = 31
+        '
+        'DTHappen
+        '
+        Me.DTHappen.BackColor = System.Drawing.Color.White
+        Me.DTHappen.Location = New System.Drawing.Point(530, 12)
+        Me.DTHappen.Name = "DTHappen"
+        Me.DTHappen.ReadOnly = True
+        Me.DTHappen.Size = New System.Drawing.Size(91, 21)
+        Me.DTHappen.TabIndex = 32
+        '
+        'Check
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(794, 575)
+        Me.ContextMenuStrip = Me.ContextMenuStrip1
+        Me.Controls.Add(Me.SplitContainer1)
+        Me.DoubleBuffered = True
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.Name = "Check"
+        Me.Text = "其它收支"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        Me.ContextMenuStrip1.ResumeLayout(False)
+        Me.SplitContainer1.Panel1.ResumeLayout(False)
+        Me.SplitContainer1.Panel2.ResumeLayout(False)
+        Me.SplitContainer1.Panel2.PerformLayout()
+        Me.SplitContainer1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListView1 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader14 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 添加AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 修改EToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 删除DToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 查找FToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 详细XToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 刷新RToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 打印PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Public WithEvents Explain As System.Windows.Forms.TextBox
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents Label5 As System.Windows.Forms.Label
+    Public WithEvents Money As System.Windows.Forms.TextBox
+    Public WithEvents Label4 As System.Windows.Forms.Label
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents CheckID As System.Windows.Forms.TextBox
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents CmbDoMan As System.Windows.Forms.TextBox
+    Friend WithEvents CmbPayOrGet As System.Windows.Forms.TextBox
+    Friend WithEvents CmbUseFor As System.Windows.Forms.TextBox
+    Friend WithEvents DTHappen As System.Windows.Forms.TextBox
+End Class
