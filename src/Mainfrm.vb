@@ -1,6 +1,6 @@
 Public Class Mainfrm
     Inherits System.Windows.Forms.Form
-    Dim OperatData As New Wuming.Operation(AddressOf Access.Connection.Connect)
+    Dim OperatData As New Wuming.Operation(Access.Connection.Connect)
     '窗口排列 
     Public Function IsFormLoaded(ByVal chiFormName As String) As Boolean
         ' Closes every MDI child except the one named chiFormName and the background windows named

@@ -40,6 +40,18 @@ Friend NotInheritable Class Settings
             Return defaultInstance
         End Get
     End Property
+
+    ''' <summary>The data file; a relative path is taken from the program's folder.</summary>
+    <Global.System.Configuration.UserScopedSettingAttribute(), _
+     Global.System.Configuration.DefaultSettingValueAttribute("Data.db")> _
+    Public Property DataFile() As String
+        Get
+            Return CType(Me("DataFile"), String)
+        End Get
+        Set(ByVal value As String)
+            Me("DataFile") = value
+        End Set
+    End Property
 End Class
 
 Namespace My
