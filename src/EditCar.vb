@@ -14,13 +14,13 @@ Public Class EditCar
         Dim TmpRow As OleDbDataReader
 
         CmbYear.Items.Clear()           '   获取年份
-        ' Str puts a space before positive numbers, so the items read " 1990年" through " 2020年".
+        ' Str puts a space before positive numbers; it is trimmed, so the items read "1990年"
+        ' through "2020年", as the saved value (trimmed) is set back by Car.
         For sTime = 1990 To 2020
-            CmbYear.Items.Add(Str(sTime) + "年")
+            CmbYear.Items.Add(Trim(Str(sTime)) + "年")
         Next
-        ' Text has to match an item string exactly, including the leading space from Str, so it is
-        ' built the same way as the items.
-        CmbYear.Text = Str(Year(Now)) + "年"          '   默认为当前年
+        ' Text has to match an item string exactly, so it is built the same way as the items.
+        CmbYear.Text = Trim(Str(Year(Now))) + "年"          '   默认为当前年
 
         TmpRow = OperatData.GetRecords("select 名称 from 车型 ")                     '   获取车型信息   
         CmbCarType.Items.Clear()
@@ -34,7 +34,7 @@ Public Class EditCar
             GuestType.Items.Add(TmpRow.Item("名称"))
         Loop
         ' 1900-01-01 is the MinDate given to this picker in the designer.
-        DTDriverBrith.Text = "1900-01-01"                           '   复位时间为1900年
+        DTDriverBrith.Value = New Date(1900, 1, 1)                         '   复位时间为1900年
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

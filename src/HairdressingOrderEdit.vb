@@ -242,7 +242,7 @@ Public Class HairdressingOrderEdit
     End Sub
 
     Private Sub HairdressingOrderEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.DTOutFactory.Text = "1900-01-01"
+        Me.DTOutFactory.Value = New Date(1900, 1, 1)
     End Sub
     ''' <summary>
     ''' Replaces all material rows. It deletes the rows stored under KeyString and inserts every

@@ -69,6 +69,30 @@ Public Class Robot
         list.FocusedItem = item
     End Sub
 
+    ''' <summary>Selects the row whose first cell is key and clicks it with the left button, raising
+    ''' the list's Click and MouseUp as a user's click does.</summary>
+    Public Sub ClickRow(ByVal list As ListView, ByVal key As String)
+        SelectRow(list, key)
+        Raise(list, "OnClick", EventArgs.Empty)
+        Raise(list, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Pump(100)
+    End Sub
+
+    ''' <summary>Clicks a menu item or button and lets the program run.</summary>
+    Public Sub Click(ByVal item As Object)
+        item.PerformClick()
+        Pump(400)
+    End Sub
+
+    ''' <summary>The table a report window's viewer shows.</summary>
+    Public Shared Function Report(ByVal viewer As CrystalDecisions.Windows.Forms.CrystalReportViewer) As DataTable
+        Return DirectCast(viewer.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).DataSource
+    End Function
+
+    Private Shared Sub Raise(ByVal control As Control, ByVal method As String, ByVal e As EventArgs)
+        control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
+    End Sub
+
     ''' <summary>A fresh timer each time, since a step may block in a modal loop of its own.</summary>
     Private Sub Arm()
         Watcher = New Timer With {.Interval = 50}
