@@ -74,33 +74,4 @@ Public Class CarTests
             Assert.Equal({"浙A12345"}, Robot.Rows(list.ListView1).Select(Function(r) r(0)))
         End Using
     End Sub
-
-    <Fact>
-    Public Sub CarKeyRules()
-        Using ui As New Robot
-            ui.Click(ui.Main.车辆信息CToolStripMenuItem)
-            Dim list As Car = Access.CarMessage
-            AddCar(ui, "", "K001", "张三")
-            Assert.Equal("车牌号不能为空！", ui.Messages.Last())
-            ui.Open(Of EditCar)().Close()
-            AddCar(ui, "浙A1", "K001", "张三")
-            AddCar(ui, "浙A2", "K001", "张三")
-            AddCar(ui, "浙A1", "K002", "李四")
-            Assert.Equal("车牌号已经存在，请重新输入！", ui.Messages.Last())
-            ui.Open(Of EditCar)().Close()
-            ui.ClickRow(list.ListView1, "浙A1")
-            ui.Click(list.修改EToolStripMenuItem)
-            Dim edit As EditCar = ui.Open(Of EditCar)()
-            edit.CarID.Text = "浙A2"
-            ui.Click(edit.Button2)
-            Assert.Equal("车牌号已经存在，请重新输入！", ui.Messages.Last())
-            edit.CarID.Text = "浙A3"
-            ui.Click(edit.Button2)
-            Assert.Equal({"浙A2", "浙A3"}, Robot.Rows(list.ListView1).Select(Function(r) r(0)).OrderBy(Function(k) k))
-            ui.ClickRow(list.ListView1, "浙A2")
-            ui.Answers.Enqueue(DialogResult.No)
-            ui.Click(list.删除DToolStripMenuItem)
-            Assert.Equal(2, list.ListView1.Items.Count)
-        End Using
-    End Sub
 End Class

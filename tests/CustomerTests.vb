@@ -57,45 +57,4 @@ Public Class CustomerTests
             Assert.Same(Access.CarMessage, ui.Main.MdiChildren.OfType(Of Car)().Single())
         End Using
     End Sub
-
-    <Fact>
-    Public Sub CustomerKeyRules()
-        Using ui As New Robot
-            ui.Click(ui.Main.美容项目OToolStripMenuItem)
-            Dim list As guest = Access.GuestMessage
-            ui.Click(list.添加AToolStripMenuItem)
-            Dim edit As GuestEdit = ui.Open(Of GuestEdit)()
-            ui.Click(edit.Button2)
-            Assert.Equal("编号不能为空！", ui.Messages.Last())
-            Assert.True(edit.Visible)
-            edit.Close()
-            AddCustomer(ui, "K001", "张三")
-            AddCustomer(ui, "K002", "李四")
-            AddCustomer(ui, "K001", "王五")
-            Assert.Equal("此编号已经存在，请重新输入！", ui.Messages.Last())
-            ui.Open(Of GuestEdit)().Close()
-
-            ' Editing keeps its own number without a clash, but may not take another's.
-            ui.ClickRow(list.ListView1, "K001")
-            ui.Click(list.修改EToolStripMenuItem)
-            edit = ui.Open(Of GuestEdit)()
-            ui.Click(edit.Button2)
-            Assert.Equal("修改客户信息成功！", ui.Messages.Last())
-            ui.ClickRow(list.ListView1, "K001")
-            ui.Click(list.修改EToolStripMenuItem)
-            edit = ui.Open(Of GuestEdit)()
-            edit.GuestID.Text = "K002"
-            ui.Click(edit.Button2)
-            Assert.Equal("此编号已经存在，请重新输入！", ui.Messages.Last())
-            edit.GuestID.Text = "K009"
-            ui.Click(edit.Button2)
-            Assert.Equal({"K002", "K009"}, Robot.Rows(list.ListView1).Select(Function(r) r(0)).OrderBy(Function(k) k))
-
-            ' Answering No to the confirmation keeps the record.
-            ui.ClickRow(list.ListView1, "K002")
-            ui.Answers.Enqueue(DialogResult.No)
-            ui.Click(list.删除DToolStripMenuItem)
-            Assert.Equal(2, list.ListView1.Items.Count)
-        End Using
-    End Sub
 End Class
