@@ -24,7 +24,6 @@ Public Class BuyEdit
             OrderID.Focus()
             Exit Sub
         End If
-        Call SaveMaterial()
         If IsAddRecord = True Then
             ' The lookup result is joined with "" so it compares as a string even when no row
             ' matches.
@@ -33,6 +32,7 @@ Public Class BuyEdit
                 OrderID.Focus()
                 Exit Sub
             End If
+            Call SaveMaterial()
             If OperatData.InsertRecords("insert into 采购记录 (单号,供应商编号,供应商名称,导购员,总额,已付,日期,说明 ) " & _
                     " values ( '" & SqlText(Trim(OrderID.Text)) & "','" & SqlText(Trim(CmbProviderID.Text)) & "','" & SqlText(Trim(ProviderName.Text)) & "','" & _
                     SqlText(Trim(CmbDutyMan.Text)) & "'," & Val(AllCount.Text) & "," & Val(AlreadyGet.Text) & _
@@ -54,6 +54,7 @@ Public Class BuyEdit
             End If
             ' Success means at least one row changed; a KeyString matching no row shows nothing
             ' and leaves the dialog open.
+            Call SaveMaterial()
             If OperatData.UpdateRecords("Update  采购记录 Set 单号='" & SqlText(Trim(OrderID.Text)) & "',供应商编号='" & SqlText(Trim(CmbProviderID.Text)) & _
             "',供应商名称='" & SqlText(Trim(ProviderName.Text)) & "',导购员='" & SqlText(Trim(CmbDutyMan.Text)) & "',总额=" & Val(AllCount.Text) & _
             ",已付=" & Val(AlreadyGet.Text) & _

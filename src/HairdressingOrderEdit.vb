@@ -169,8 +169,9 @@ Public Class HairdressingOrderEdit
 
     Private Sub ButSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSave.Click
         Try
-            ' Any exception in this date comparison is swallowed and the save continues.
-            If OperatData.GetUniqueValue("Select 出厂时间 from 美容记录 Where 单号='" & EscapeSql(KeyString) & "'") >= OperatData.GetUniqueValue("Select 进厂时间 from 美容记录 Where 单号='" & EscapeSql(Trim(ListView1.FocusedItem.Text)) & "'") Then
+            ' Any exception in this date comparison is swallowed and the save continues. A new
+            ' order has no row yet, so only a stored order can be out.
+            If Not IsAddRecord AndAlso OperatData.GetUniqueValue("Select 出厂时间 from 美容记录 Where 单号='" & EscapeSql(KeyString) & "'") >= OperatData.GetUniqueValue("Select 进厂时间 from 美容记录 Where 单号='" & EscapeSql(KeyString) & "'") Then
                 MsgBox("车辆已经出厂 ,不能再修改信息 ！", MsgBoxStyle.Information, "提示")
                 Exit Sub
             End If
@@ -184,9 +185,6 @@ Public Class HairdressingOrderEdit
             Me.OrderID.Focus()
             Exit Sub
         End If
-        ' Material and service rows are written here, before the order-number checks below.
-        SaveMaterial()
-        SaveObj()
         If IsAddRecord Then
 
 
@@ -197,6 +195,9 @@ Public Class HairdressingOrderEdit
                 OrderID.Focus()
                 Exit Sub
             Else
+                ' Material and service rows are written only once the order-number checks passed.
+                SaveMaterial()
+                SaveObj()
                 If OperatData.InsertRecords("insert into 美容记录 (单号,会员卡号,卡余额,卡类型,车牌号,车型,客户编号,客户名称,电话,车架,引擎,接单员,进厂时间,出厂时间,主修,其它费用,结算员,总计,已收,说明)  values ( '" & EscapeSql(Trim(OrderID.Text)) & "','" & EscapeSql(Trim(Me.MemberCard.Text)) & "'," & Val(SurplusValue.Text) & ",'" & EscapeSql(Trim(CardType.Text)) & "','" & EscapeSql(Trim(CarID.Text)) & "','" & EscapeSql(Trim(CarType.Text)) & "','" & EscapeSql(Trim(CmbGuestID.Text)) & "','" & EscapeSql(Trim(GuestName.Text)) & "','" & EscapeSql(Trim(Phone.Text)) & "','" & EscapeSql(Trim(CarPosition.Text)) & "','" & EscapeSql(Trim(CarEngine.Text)) & "','" & EscapeSql(Trim(AcceptOrderMan.Text)) & "','" & EscapeSql(Trim(DTInFactory.Text)) & "','" & EscapeSql(Trim(DTOutFactory.Text)) & "','" & EscapeSql(Trim(MainFix.Text)) & "'," & Val(OtherExpenses.Text) & ",'" & EscapeSql(Trim(CmbComputMan.Text)) & "'," & Val(AllCount.Text) & "," & Val(AlreadyGetMoney.Text) & ",'" & EscapeSql(Trim(Explain.Text)) & "')") Then
                     Mainfrm.ToolMenuReFresh.PerformClick()
                     MsgBox("添加美容记录成功！", MsgBoxStyle.Information, "提示")
@@ -217,6 +218,8 @@ Public Class HairdressingOrderEdit
             Else
                 ' A result of 0 means no row had KeyString as its key, and the form then stays
                 ' open without a message.
+                SaveMaterial()
+                SaveObj()
                 If OperatData.UpdateRecords("Update 美容记录 Set 单号='" & EscapeSql(Trim(Me.OrderID.Text)) & "',会员卡号='" & EscapeSql(Trim(Me.MemberCard.Text)) & "',卡余额=" & Val(SurplusValue.Text) & ",卡类型='" & EscapeSql(Trim(CardType.Text)) & "',车牌号='" & EscapeSql(Trim(Me.CarID.Text)) & "',车型='" & EscapeSql(Trim(Me.CarType.Text)) & "',客户编号='" & EscapeSql(Trim(CmbGuestID.Text)) & "',客户名称='" & EscapeSql(Trim(GuestName.Text)) & "',电话='" & EscapeSql(Trim(Phone.Text)) & "',车架='" & EscapeSql(Trim(CarPosition.Text)) & "',引擎='" & EscapeSql(Trim(Me.CarEngine.Text)) & "',接单员='" & EscapeSql(Trim(AcceptOrderMan.Text)) & "',进厂时间='" & EscapeSql(Trim(DTInFactory.Text)) & "',出厂时间='" & EscapeSql(Trim(DTOutFactory.Text)) & "',主修='" & EscapeSql(Trim(MainFix.Text)) & "',其它费用=" & Val(OtherExpenses.Text) & ",结算员='" & EscapeSql(Trim(CmbComputMan.Text)) & "',总计=" & Val(AllCount.Text) & ",已收=" & Val(AlreadyGetMoney.Text) & ",说明='" & EscapeSql(Trim(Explain.Text)) & "' Where 单号='" & EscapeSql(KeyString) & "'") > 0 Then
                     Mainfrm.ToolMenuReFresh.PerformClick()
                     MsgBox("修改美容记录成功！", MsgBoxStyle.Information, "提示")

@@ -44,12 +44,12 @@ Public Class HairdressingOrderFind
             SQLParams.Add("%" & Trim(CarID.Text) & "%")
         End If
         If Trim(MemberCard.Text) <> "" Then
-            SQLStr = SQLStr & "And 会员卡 like ?"
+            SQLStr = SQLStr & "And 会员卡号 like ?"
             SQLParams.Add("%" & Trim(MemberCard.Text) & "%")
         End If
 
         If Trim(CmbGuestID.Text) <> "" Then
-            SQLStr = SQLStr & "And 会员编号 like ?"
+            SQLStr = SQLStr & "And 客户编号 like ?"
             SQLParams.Add("%" & Trim(CmbGuestID.Text) & "%")
         End If
         If Trim(GuestName.Text) <> "" Then

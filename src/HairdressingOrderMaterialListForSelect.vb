@@ -78,7 +78,7 @@ Public Class HairdressingOrderMaterialListForSelect
 
 
         Dim mCount As Long = Val(OperatData.GetUniqueValue("select sum(数量) ,材料编号 from 采购配件材料 where 材料编号='" & Replace(ListView1.FocusedItem.Text, "'", "''") & "' group by 材料编号"))
-        Dim mUnitCount As Long = Val(OperatData.GetUniqueValue("select sum(数量) ,材料编号 from 销售记录材料 where 材料编号='" & Replace(ListView1.FocusedItem.Text, "'", "''") & "' group by 材料编号")) - Val(OperatData.GetUniqueValue("select sum(数量) ,材料编号 from 美容记录材料 where 材料编号='" & Replace(ListView1.FocusedItem.Text, "'", "''") & "' group by 材料编号"))
+        Dim mUnitCount As Long = Val(OperatData.GetUniqueValue("select sum(数量) ,材料编号 from 销售记录材料 where 材料编号='" & Replace(ListView1.FocusedItem.Text, "'", "''") & "' group by 材料编号")) + Val(OperatData.GetUniqueValue("select sum(数量) ,材料编号 from 美容记录材料 where 材料编号='" & Replace(ListView1.FocusedItem.Text, "'", "''") & "' group by 材料编号"))
         Dim mLeftCount As Long = mCount - mUnitCount
 
         ' When no stock is left, nothing is added and the dialog stays open.

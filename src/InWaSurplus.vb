@@ -50,7 +50,7 @@ Public Class InWaSurplus
             ' shows 0. Quotes in the code are doubled for the SQL literal.
             Me.ListView1.Items.Item(i).SubItems(3).Text = Val(OperatData.GetUniqueValue("select sum(数量) ,材料编号 from 采购配件材料 where 材料编号='" & Replace(Me.ListView1.Items.Item(i).SubItems(0).Text, "'", "''") & "' group by 材料编号"))
             Me.ListView1.Items.Item(i).SubItems(4).Text = Val(OperatData.GetUniqueValue("select sum(数量) ,材料编号 from 销售记录材料 where 材料编号='" & Replace(Me.ListView1.Items.Item(i).SubItems(0).Text, "'", "''") & "' group by 材料编号")) _
-                    - Val(OperatData.GetUniqueValue("select sum(数量) ,材料编号 from 美容记录材料 where 材料编号='" & Replace(Me.ListView1.Items.Item(i).SubItems(0).Text, "'", "''") & "' group by 材料编号"))
+                    + Val(OperatData.GetUniqueValue("select sum(数量) ,材料编号 from 美容记录材料 where 材料编号='" & Replace(Me.ListView1.Items.Item(i).SubItems(0).Text, "'", "''") & "' group by 材料编号"))
 
             ' Remaining is purchased minus column 4, read back from the text: 10 bought and 4 out
             ' gives 6.

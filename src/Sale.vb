@@ -121,8 +121,8 @@ Public Class Sale
         Mainfrm.ToolPrint.Enabled = True
     End Sub
     ''' <summary>
-    ''' This fills the existing SaleTargetForm in place and does not create a new one. If no row
-    ''' matches, the form is left as it was.
+    ''' This fills the detail panel below the list with the clicked sale. If no row matches, the
+    ''' panel is left as it was.
     ''' </summary>
     Private Sub ListView1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.Click
         If ListView1.SelectedItems.Count < 1 Then
@@ -135,18 +135,18 @@ Public Class Sale
         Sqlstr = "select 单号,客户编号,客户名称,业务员 ,总额,已收,日期,说明 from 销售记录 Where 单号='" & Replace(Trim((ListView1.FocusedItem.Text & "")), "'", "''") & "'"
         dtrs = OperatData.GetRecords(Sqlstr)
         If dtrs.Read Then
-            Access.SaleTargetForm.OrderID.Text = dtrs("单号") & ""
+            OrderID.Text = dtrs("单号") & ""
             ' CmbGuestID is a DropDownList, so setting its Text only takes effect when a matching
             ' item exists. The ID is added first for that reason. Each click adds it again, even
             ' if it is already listed.
-            Access.SaleTargetForm.CmbGuestID.Items.Add(dtrs("客户编号") & "")
-            Access.SaleTargetForm.CmbGuestID.Text = dtrs("客户编号") & ""
-            Access.SaleTargetForm.GuestName.Text = dtrs("客户名称") & ""
-            Access.SaleTargetForm.CmbDutyMan.Text = dtrs("业务员") & ""
-            Access.SaleTargetForm.AllCount.Text = dtrs("总额") & ""
-            Access.SaleTargetForm.AlreadyGet.Text = dtrs("已收") & ""
-            Access.SaleTargetForm.DTHappen.Text = dtrs("日期") & ""
-            Access.SaleTargetForm.Explain.Text = dtrs("说明") & ""
+            CmbGuestID.Items.Add(dtrs("客户编号") & "")
+            CmbGuestID.Text = dtrs("客户编号") & ""
+            GuestName.Text = dtrs("客户名称") & ""
+            CmbDutyMan.Text = dtrs("业务员") & ""
+            AllCount.Text = dtrs("总额") & ""
+            AlreadyGet.Text = dtrs("已收") & ""
+            DTHappen.Text = dtrs("日期") & ""
+            Explain.Text = dtrs("说明") & ""
         End If
     End Sub
 
@@ -286,7 +286,7 @@ Public Class Sale
     End Sub
 
     ''' <summary>
-    ''' Keyboard moves of the selection refill the edit form the same way a click does.
+    ''' Keyboard moves of the selection refill the detail panel the same way a click does.
     ''' </summary>
     Private Sub ListView1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListView1.KeyUp
         '按键操作

@@ -14,7 +14,6 @@ Public Class SaleEdit
             OrderID.Focus()
             Exit Sub
         End If
-        Call SaveMaterial()
         If IsAddRecord = True Then
             ' Appending "" turns a missing row into an empty string, so only an existing order
             ' number equal to the entered one counts as a duplicate.
@@ -23,6 +22,7 @@ Public Class SaleEdit
                 OrderID.Focus()
                 Exit Sub
             End If
+            Call SaveMaterial()
             If OperatData.InsertRecords("insert into 销售记录 (单号,客户编号,客户名称,业务员,总额,已收,日期,说明) " _
                                         & " values ( '" & Replace(Trim(OrderID.Text), "'", "''") & "','" & Replace(Trim(CmbGuestID.Text), "'", "''") & "'" _
                                           & ",'" & Replace(Trim(GuestName.Text), "'", "''") & "','" & Replace(Trim(CmbDutyMan.Text), "'", "''") & "'" _
@@ -47,6 +47,7 @@ Public Class SaleEdit
 
             ' The Where clause uses KeyString, the number the record was loaded with, so the order
             ' number itself can be changed. Success needs at least one updated row.
+            Call SaveMaterial()
             If OperatData.UpdateRecords("Update  销售记录 Set 单号='" & Replace(Trim(OrderID.Text), "'", "''") _
                                     & "',客户编号='" & Replace(Trim(CmbGuestID.Text), "'", "''") & "'" _
                                     & ",客户名称='" & Replace(Trim(GuestName.Text), "'", "''") & "'" _
