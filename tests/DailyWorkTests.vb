@@ -1,0 +1,104 @@
+''' <summary>
+''' 每日工作: purchases and stock, sales, beauty orders and other income and spending, each from
+''' Mainfrm through the program's own windows and pickers.
+''' </summary>
+Public Class DailyWorkTests
+    ''' <summary>Base records the daily jobs pick from, written as the program writes them.</summary>
+    Private Shared Sub Given(ByVal sql As String, ByVal ParamArray values() As Object)
+        Assert.True(New Wuming.Operation(Access.Connection.Connect).InsertRecords(sql, values))
+    End Sub
+
+    Private Shared Sub GivenMaterials()
+        Given("insert into 美容材料 (材料编号,材料名称,车型,单位,进货价,销售价,仓位,备注) values ('M1','车蜡','','瓶',10,20,'','')")
+        Given("insert into 美容材料 (材料编号,材料名称,车型,单位,进货价,销售价,仓位,备注) values ('M2','玻璃水','','瓶',4,8,'','')")
+    End Sub
+
+    ''' <summary>Picks the row key in the picker that opens next, with quantity in its 数量 box when given.</summary>
+    Private Shared Sub Pick(ByVal ui As Robot, ByVal key As String, Optional ByVal quantity As String = Nothing)
+        ui.WhenOpen(Of Form)(Sub(picker)
+                                 If quantity IsNot Nothing Then Member(picker, "MaterialNum").Text = quantity
+                                 ui.ClickRow(Member(picker, "ListView1"), key)
+                                 Member(picker, "ButSelect").PerformClick()
+                                 If picker.Visible Then picker.Close()
+                             End Sub)
+    End Sub
+
+    Private Shared Function Stock(ByVal ui As Robot) As List(Of String())
+        ui.Click(ui.Main.库存WToolStripMenuItem)
+        ui.Pump(300)
+        Return Robot.Rows(Access.InWaValue.ListView1).Select(Function(r) New String() {r(0), r(3), r(4), r(5)}).ToList()
+    End Function
+
+    Private Shared Sub Buy(ByVal ui As Robot, ByVal order As String, ByVal ParamArray lines() As String)
+        ui.Click(Access.BuyMessage.添加AToolStripMenuItem)
+        Dim edit As BuyEdit = Access.BuyTargetForm
+        edit.OrderID.Text = order
+        For i As Integer = 0 To lines.Length - 1 Step 2
+            Pick(ui, lines(i), lines(i + 1))
+            ui.Click(edit.Browse)
+            ui.Finish()
+        Next
+        ui.Click(edit.Button2)
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseAndStockJob()
+        Using ui As New Robot
+            GivenMaterials()
+            Given("insert into 供应商信息 (供应商编号,供应商名称) values ('P1','蜡厂')")
+            ui.Click(ui.Main.采购BToolStripMenuItem)
+            ui.Click(Access.BuyMessage.添加AToolStripMenuItem)
+            Dim edit As BuyEdit = Access.BuyTargetForm
+            edit.OrderID.Text = "C001"
+            Pick(ui, "P1")
+            edit.CmbProviderID.Text = "[浏览....]"
+            ui.Finish()
+            Assert.Equal("P1", edit.CmbProviderID.Text)
+            Assert.Equal("蜡厂", edit.ProviderName.Text)
+            Pick(ui, "M1", "10")
+            ui.Click(edit.Browse)
+            Pick(ui, "M2", "5")
+            ui.Click(edit.Browse)
+            ui.Finish()
+            Assert.Equal({"M1", "车蜡", "10", "10", "100"}, Robot.Rows(edit.ListView1)(0))
+            Assert.Equal("120", edit.AllCount.Text)
+            ui.Click(edit.Button2)
+            Assert.Equal({"添加采购记录成功！", "M1", "M2"}, ui.Messages)
+            Assert.Equal({"C001", "P1", "蜡厂", "", "120", "0"}, Robot.Rows(Access.BuyMessage.ListView1).Single().Take(6))
+
+            ' A second purchase, an empty 单号 and a 单号 that exists (whose lines must not be kept).
+            Buy(ui, "C002", "M1", "3")
+            Buy(ui, "", "M2", "1")
+            Assert.Equal("单号不能为空！", ui.Messages.Last())
+            Access.BuyTargetForm.Close()
+            Buy(ui, "C001", "M2", "7")
+            Assert.Equal("此单号已经存在，请重新输入！", ui.Messages.Last())
+            Access.BuyTargetForm.Close()
+            Assert.Equal({New String() {"M1", "13", "0", "13"}, New String() {"M2", "5", "0", "5"}}, Stock(ui))
+
+            ' Edit reloads the lines; delete removes the order and its lines.
+            ui.Click(ui.Main.采购BToolStripMenuItem)
+            ui.ClickRow(Access.BuyMessage.ListView1, "C001")
+            ui.Click(Access.BuyMessage.修改EToolStripMenuItem)
+            Assert.False(Access.BuyTargetForm.IsAddRecord)
+            Assert.Equal(2, Access.BuyTargetForm.ListView1.Items.Count)
+            Access.BuyTargetForm.Explain.Text = "月初进货"
+            ui.Click(Access.BuyTargetForm.Button2)
+            Assert.Equal("修改采购信息成功！", ui.Messages(ui.Messages.Count - 3))
+            Assert.Equal("月初进货", Robot.Rows(Access.BuyMessage.ListView1).Single(Function(r) r(0) = "C001")(7))
+
+            ui.WhenOpen(Of BuyFind)(Sub(find)
+                                        find.OrderID.Text = "002"
+                                        find.Button2.PerformClick()
+                                        find.Close()
+                                    End Sub)
+            ui.Click(Access.BuyMessage.查找FToolStripMenuItem)
+            ui.Finish()
+            Assert.Equal({"C002"}, Robot.Rows(Access.BuyMessage.ListView1).Select(Function(r) r(0)))
+            ui.ClickRow(Access.BuyMessage.ListView1, "C002")
+            ui.Click(Access.BuyMessage.删除DToolStripMenuItem)
+            Assert.Equal({"C001"}, Robot.Rows(Access.BuyMessage.ListView1).Select(Function(r) r(0)))
+            Assert.Equal({New String() {"M1", "10", "0", "10"}, New String() {"M2", "5", "0", "5"}}, Stock(ui))
+        End Using
+    End Sub
+End Class
