@@ -101,4 +101,84 @@ Public Class DailyWorkTests
             Assert.Equal({New String() {"M1", "10", "0", "10"}, New String() {"M2", "5", "0", "5"}}, Stock(ui))
         End Using
     End Sub
+    Private Shared Sub Sell(ByVal ui As Robot, ByVal order As String, ByVal material As String, ByVal quantity As String)
+        ui.Click(Access.SaleMessage.添加AToolStripMenuItem)
+        Access.SaleTargetForm.OrderID.Text = order
+        Pick(ui, material, quantity)
+        ui.Click(Access.SaleTargetForm.Browse)
+        ui.Finish()
+        ui.Click(Access.SaleTargetForm.Button2)
+    End Sub
+
+    <Fact>
+    Public Sub SaleJob()
+        Using ui As New Robot
+            GivenMaterials()
+            Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C1','M1','车蜡',10,10,100)")
+            Given("insert into 客户信息 (客户编号,客户名称) values ('K1','张三')")
+            Given("insert into 会员信息 (卡号,客户编号,客户名称,折扣,卡余额) values ('V1','K1','张三',8,0)")
+            ui.Click(ui.Main.销售新单SToolStripMenuItem)
+            ui.Click(Access.SaleMessage.添加AToolStripMenuItem)
+            Dim edit As SaleEdit = Access.SaleTargetForm
+            edit.OrderID.Text = "S001"
+            Pick(ui, "K1")
+            edit.CmbGuestID.Text = "[浏览....]"
+            ui.Finish()
+            Assert.Equal("K1", edit.CmbGuestID.Text)
+            Assert.Equal("张三", edit.GuestName.Text)
+            Assert.Equal("8折", edit.LabDiscount.Text)
+            Pick(ui, "M1", "3")
+            ui.Click(edit.Browse)
+            ui.Finish()
+            Assert.Equal({"M1", "车蜡", "3", "20", "60"}, Robot.Rows(edit.ListView1).Single())
+            Assert.Equal("48", edit.AllCount.Text)
+            ui.Click(edit.Button2)
+            Assert.Equal({"添加销售记录成功！", "M1"}, ui.Messages)
+            Assert.Equal({"S001", "K1", "张三", "", "48", "0"}, Robot.Rows(Access.SaleMessage.ListView1).Single().Take(6))
+
+            ' Clicking a sale fills Sale's own detail panel.
+            ui.ClickRow(Access.SaleMessage.ListView1, "S001")
+            Assert.Equal("S001", Access.SaleMessage.OrderID.Text)
+            Assert.Equal("张三", Access.SaleMessage.GuestName.Text)
+            Assert.Equal("48", Access.SaleMessage.AllCount.Text)
+
+            ' M2 was never bought: the picker refuses it. A 单号 that exists keeps its own lines.
+            ui.Click(Access.SaleMessage.添加AToolStripMenuItem)
+            Pick(ui, "M2", "1")
+            ui.Click(Access.SaleTargetForm.Browse)
+            ui.Finish()
+            Assert.Equal("此材料库存中已经没有，请及时采购！", ui.Messages.Last())
+            Assert.Empty(Access.SaleTargetForm.ListView1.Items)
+            Sell(ui, "S001", "M1", "5")
+            Assert.Equal("此单号已经存在，请重新输入！", ui.Messages.Last())
+            Sell(ui, "", "M1", "5")
+            Assert.Equal("单号不能为空！", ui.Messages.Last())
+            Sell(ui, "S002", "M1", "2")
+            Assert.Equal({New String() {"M1", "10", "5", "5"}, New String() {"M2", "0", "0", "0"}}, Stock(ui))
+
+            ui.Click(ui.Main.销售新单SToolStripMenuItem)
+            ui.ClickRow(Access.SaleMessage.ListView1, "S001")
+            ui.Click(Access.SaleMessage.修改EToolStripMenuItem)
+            Assert.Equal({"M1", "车蜡", "3", "20", "60"}, Robot.Rows(Access.SaleTargetForm.ListView1).Single())
+            Access.SaleTargetForm.AlreadyGet.Text = "48"
+            ui.Click(Access.SaleTargetForm.Button2)
+            Assert.Equal("修改销售信息成功！", ui.Messages(ui.Messages.Count - 2))
+            Assert.Equal("48", Robot.Rows(Access.SaleMessage.ListView1).Single(Function(r) r(0) = "S001")(5))
+
+            ui.WhenOpen(Of SaleFind)(Sub(find)
+                                         find.OrderID.Text = "002"
+                                         find.Button2.PerformClick()
+                                         find.Close()
+                                     End Sub)
+            ui.Click(Access.SaleMessage.查找FToolStripMenuItem)
+            ui.Finish()
+            Assert.Equal({"S002"}, Robot.Rows(Access.SaleMessage.ListView1).Select(Function(r) r(0)))
+            ui.ClickRow(Access.SaleMessage.ListView1, "S002")
+            ui.Click(Access.SaleMessage.删除DToolStripMenuItem)
+            Assert.Equal({"S001"}, Robot.Rows(Access.SaleMessage.ListView1).Select(Function(r) r(0)))
+            ui.Click(Access.SaleMessage.打印PToolStripMenuItem)
+            Assert.Equal("S001", Robot.Report(ui.Open(Of rptPrintSale)().CrystalReportViewer1).Rows.Cast(Of DataRow)().Single()(0))
+            Assert.Equal({New String() {"M1", "10", "3", "7"}, New String() {"M2", "0", "0", "0"}}, Stock(ui))
+        End Using
+    End Sub
 End Class
