@@ -181,4 +181,139 @@ Public Class DailyWorkTests
             Assert.Equal({New String() {"M1", "10", "3", "7"}, New String() {"M2", "0", "0", "0"}}, Stock(ui))
         End Using
     End Sub
+    Private Shared Sub PickService(ByVal ui As Robot, ByVal edit As HairdressingOrderEdit, ByVal key As String, ByVal style As String)
+        ui.WhenOpen(Of HairdressingOrdersObjForSelect)(Sub(picker)
+                                                           picker.CmbComputStyle.Text = style
+                                                           ui.ClickRow(picker.ListView1, key)
+                                                           picker.ButSelect.PerformClick()
+                                                       End Sub)
+        edit.TabControl1.SelectedTab = edit.TabPage2
+        ui.Click(edit.BrowseObj)
+        ui.Finish()
+    End Sub
+
+    Private Shared Sub GivenStock()
+        GivenMaterials()
+        Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C1','M1','车蜡',10,10,100)")
+    End Sub
+
+    <Fact>
+    Public Sub BeautyOrderJob()
+        Using ui As New Robot
+            GivenStock()
+            Given("insert into 美容项目 (项目编号,项目名称,工时,标准价,最低价,计费方式,保养周期,备注) values ('X1','洗车','半小时',100,80,'','','')")
+            Given("insert into 美容项目 (项目编号,项目名称,工时,标准价,最低价,计费方式,保养周期,备注) values ('X2','打蜡','一小时',50,40,'','','')")
+            Given("insert into 会员信息 (卡号,卡类型,客户编号,客户名称,折扣,卡余额) values ('V1','金卡','K1','张三',9,500)")
+            ui.Click(ui.Main.美容新单NToolStripMenuItem)
+            Dim list As HairdressingOrders = Access.OrderMessage
+            ui.Click(list.添加AToolStripMenuItem)
+            Dim edit As HairdressingOrderEdit = Access.EditHairdressingOrderMessage
+            edit.OrderID.Text = "M001"
+            edit.CarID.Text = "浙A1"
+            edit.CmbGuestID.Text = "K1"
+            edit.GuestName.Text = "张三"
+            PickService(ui, edit, "X1", "客付")
+            PickService(ui, edit, "X2", "赠送")
+            Assert.Equal("100", edit.ObjMoneyCount.Text)
+            Pick(ui, "M1", "2")
+            edit.TabControl1.SelectedTab = edit.TabPage3
+            ui.Click(edit.BrowseMaterial)
+            ui.Finish()
+            Assert.Equal("40", edit.MaterialMoneyCount.Text)
+            Pick(ui, "V1")
+            edit.MemberCard.Text = "[浏览...]"
+            ui.Finish()
+            Assert.Equal("V1", edit.MemberCard.Text)
+            Assert.Equal("9折", edit.LabDiscount.Text)
+            Assert.Equal({"90", "36"}, {edit.ObjMoneyCount.Text, edit.MaterialMoneyCount.Text})
+            edit.OtherExpenses.Text = "10"
+            Assert.Equal("136", edit.AllCount.Text)
+            ui.Click(edit.ButSave)
+            Assert.Equal("添加美容记录成功！", ui.Messages.Single())
+            Assert.Equal("M001", Robot.Rows(list.ListView1).Single()(0))
+            ui.ClickRow(list.ListView1, "M001")
+            Assert.Equal("浙A1", list.CarID.Text)
+            Assert.Equal("136", list.AllCount.Text)
+
+            ' Edit reloads lines and totals, and may save while the car is still in.
+            ui.Click(list.修改EToolStripMenuItem)
+            edit = Access.EditHairdressingOrderMessage
+            Assert.Equal(2, edit.ListView1.Items.Count)
+            Assert.Equal(1, edit.ListView2.Items.Count)
+            Assert.Equal("136", edit.AllCount.Text)
+            ui.Click(edit.ButSave)
+            Assert.Equal("修改美容记录成功！", ui.Messages.Last())
+
+            ' A second order under an existing 单号 leaves M001's lines alone; stock counts usage.
+            ui.Click(list.添加AToolStripMenuItem)
+            Access.EditHairdressingOrderMessage.OrderID.Text = "M001"
+            Pick(ui, "M1", "5")
+            Access.EditHairdressingOrderMessage.TabControl1.SelectedTab = Access.EditHairdressingOrderMessage.TabPage3
+            ui.Click(Access.EditHairdressingOrderMessage.BrowseMaterial)
+            ui.Finish()
+            ui.Click(Access.EditHairdressingOrderMessage.ButSave)
+            Assert.Equal("此编号已经存在，请重新输入！", ui.Messages.Last())
+            Access.EditHairdressingOrderMessage.Close()
+            Assert.Equal({New String() {"M1", "10", "2", "8"}, New String() {"M2", "0", "0", "0"}}, Stock(ui))
+
+            ui.Click(ui.Main.美容新单NToolStripMenuItem)
+            list = Access.OrderMessage
+            ui.ClickRow(list.ListView1, "M001")
+            ui.Click(list.付款FToolStripMenuItem)
+            Dim pay As PayMoney = ui.Open(Of PayMoney)()
+            Assert.Equal({"136", "0"}, {pay.Label4.Text, pay.Label5.Text})
+            pay.TextBox1.Text = "100"
+            ui.Click(pay.Button2)
+            Assert.Equal("付款成功！", ui.Messages.Last())
+
+            ' 出车 warns about the 36 still owed; after it the order is locked.
+            ui.ClickRow(list.ListView1, "M001")
+            ui.Click(list.出车OToolStripMenuItem)
+            Assert.StartsWith("就前车辆还有：36", ui.Messages.Last())
+            ui.Click(ui.Open(Of OutCar)().Button2)
+            Assert.Equal("车辆出厂信息保存成功！", ui.Messages.Last())
+            ui.ClickRow(list.ListView1, "M001")
+            ui.Click(list.删除DToolStripMenuItem)
+            Assert.Equal("车辆已经出厂 ,不能再删除信息 ！", ui.Messages.Last())
+            ui.Click(list.付款FToolStripMenuItem)
+            Assert.Equal("车辆已经出厂 ,不能再修改信息 ！", ui.Messages.Last())
+            ui.Click(list.修改EToolStripMenuItem)
+            ui.Click(Access.EditHairdressingOrderMessage.ButSave)
+            Assert.Equal("车辆已经出厂 ,不能再修改信息 ！", ui.Messages.Last())
+            Access.EditHairdressingOrderMessage.Close()
+
+            ui.WhenOpen(Of HairdressingOrderFind)(Sub(find)
+                                                      find.MemberCard.Text = "V1"
+                                                      find.Button2.PerformClick()
+                                                      find.Close()
+                                                  End Sub)
+            ui.Click(list.查找FToolStripMenuItem)
+            ui.Finish()
+            Assert.Equal({"M001"}, Robot.Rows(list.ListView1).Select(Function(r) r(0)))
+            ui.Click(list.打印PToolStripMenuItem)
+            Assert.Equal({"浙A1", "", "K1", "张三"}, Robot.Report(ui.Open(Of PrintMeiRong)().CrystalReportViewer1).Rows(0).ItemArray.Take(4).Select(Function(v) v & ""))
+        End Using
+    End Sub
+
+    ''' <summary>Deleting an order whose car is still in removes it with its lines.</summary>
+    <Fact>
+    Public Sub BeautyOrderDeleteBeforeOut()
+        Using ui As New Robot
+            GivenStock()
+            ui.Click(ui.Main.美容新单NToolStripMenuItem)
+            ui.Click(Access.OrderMessage.添加AToolStripMenuItem)
+            Access.EditHairdressingOrderMessage.OrderID.Text = "M9"
+            Pick(ui, "M1", "4")
+            Access.EditHairdressingOrderMessage.TabControl1.SelectedTab = Access.EditHairdressingOrderMessage.TabPage3
+            ui.Click(Access.EditHairdressingOrderMessage.BrowseMaterial)
+            ui.Finish()
+            ui.Click(Access.EditHairdressingOrderMessage.ButSave)
+            Assert.Equal({New String() {"M1", "10", "4", "6"}, New String() {"M2", "0", "0", "0"}}, Stock(ui))
+            ui.Click(ui.Main.美容新单NToolStripMenuItem)
+            ui.ClickRow(Access.OrderMessage.ListView1, "M9")
+            ui.Click(Access.OrderMessage.删除DToolStripMenuItem)
+            Assert.Empty(Access.OrderMessage.ListView1.Items)
+            Assert.Equal({New String() {"M1", "10", "0", "10"}, New String() {"M2", "0", "0", "0"}}, Stock(ui))
+        End Using
+    End Sub
 End Class

@@ -14,7 +14,7 @@ Public Class Robot
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>How the next Yes/No message boxes are answered; Yes when empty.</summary>
     Public ReadOnly Answers As New Queue(Of DialogResult)
-    Private ReadOnly Steps As New List(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly Steps As New List(Of Tuple(Of Type, Form(), Action(Of Form)))
     Private Watcher As Timer
 
     Public Sub New()
@@ -30,9 +30,9 @@ Public Class Robot
         End Get
     End Property
 
-    ''' <summary>Once a form of type T is the newest window open (and the steps before have run), run the action on it.</summary>
+    ''' <summary>Once a form of type T, opened after this call, is the newest window (and the steps before have run), run the action on it.</summary>
     Public Sub WhenOpen(Of T As Form)(ByVal action As Action(Of T))
-        Steps.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) action(DirectCast(f, T))))
+        Steps.Add(Tuple.Create(GetType(T), Application.OpenForms.Cast(Of Form)().ToArray(), New Action(Of Form)(Sub(f) action(DirectCast(f, T)))))
     End Sub
 
     ''' <summary>Lets the program's timers and messages run for a while.</summary>
@@ -50,7 +50,7 @@ Public Class Robot
         While Steps.Count > 0 AndAlso Date.Now < stopAt
             Pump(50)
         End While
-        Assert.True(Steps.Count = 0, "a step's window never opened: " & String.Join(", ", Steps.Select(Function(s) s.Key.Name)))
+        Assert.True(Steps.Count = 0, "a step's window never opened: " & String.Join(", ", Steps.Select(Function(s) s.Item1.Name)))
     End Sub
 
     Public Function Open(Of T As Form)() As T
@@ -111,8 +111,8 @@ Public Class Robot
         Next
         If Steps.Count = 0 Then Return
         Dim target As Form = forms.LastOrDefault(Function(f) f.Visible)
-        If Not Steps(0).Key.IsInstanceOfType(target) Then Return
-        Dim action As Action(Of Form) = Steps(0).Value
+        If Not Steps(0).Item1.IsInstanceOfType(target) OrElse Steps(0).Item2.Contains(target) Then Return
+        Dim action As Action(Of Form) = Steps(0).Item3
         Steps.RemoveAt(0)
         DirectCast(sender, Timer).Stop()
         Arm()
