@@ -284,12 +284,14 @@ Public Class DailyWorkTests
 
             ui.WhenOpen(Of HairdressingOrderFind)(Sub(find)
                                                       find.MemberCard.Text = "V1"
+                                                      find.CmbGuestID.Text = "K1"
                                                       find.Button2.PerformClick()
                                                       find.Close()
                                                   End Sub)
             ui.Click(list.查找FToolStripMenuItem)
             ui.Finish()
             Assert.Equal({"M001"}, Robot.Rows(list.ListView1).Select(Function(r) r(0)))
+            Assert.DoesNotContain("无法打开数据库！", ui.Messages)
             ui.Click(list.打印PToolStripMenuItem)
             Assert.Equal({"浙A1", "", "K1", "张三"}, Robot.Report(ui.Open(Of PrintMeiRong)().CrystalReportViewer1).Rows(0).ItemArray.Take(4).Select(Function(v) v & ""))
         End Using
@@ -314,6 +316,47 @@ Public Class DailyWorkTests
             ui.Click(Access.OrderMessage.删除DToolStripMenuItem)
             Assert.Empty(Access.OrderMessage.ListView1.Items)
             Assert.Equal({New String() {"M1", "10", "0", "10"}, New String() {"M2", "0", "0", "0"}}, Stock(ui))
+        End Using
+    End Sub
+    Private Shared Sub Book(ByVal ui As Robot, ByVal item As ToolStripMenuItem, ByVal use As String, ByVal kind As String, ByVal money As String)
+        ui.Click(item)
+        Dim edit As CheckEdit = ui.Open(Of CheckEdit)()
+        edit.CmbUseFor.Text = use
+        edit.CmbPayOrGet.Text = kind
+        edit.Money.Text = money
+        ui.Click(edit.Button2)
+    End Sub
+
+    <Fact>
+    Public Sub OtherIncomeAndSpendingJob()
+        Using ui As New Robot
+            ui.Click(ui.Main.收支MToolStripMenuItem)
+            Dim list As Check = ui.Main.MdiChildren.OfType(Of Check)().Single()
+            Book(ui, list.添加AToolStripMenuItem, "洗车收入", "收入", "100")
+            Book(ui, list.添加AToolStripMenuItem, "房租", "支出", "30")
+            Book(ui, list.添加AToolStripMenuItem, "应酬", "", "5")
+            Assert.Equal({"添加收支信息成功！", "添加收支信息成功！", "请选择[类型]！"}, ui.Messages)
+            ui.Open(Of CheckEdit)().Close()
+            Assert.Equal({New String() {"1", "洗车收入", "收入", "100"}, New String() {"2", "房租", "支出", "30"}}, Robot.Rows(list.ListView1).Select(Function(r) r.Take(4).ToArray()))
+
+            ui.ClickRow(list.ListView1, "2")
+            Assert.Equal({"房租", "支出", "30"}, {list.CmbUseFor.Text, list.CmbPayOrGet.Text, list.Money.Text})
+            ui.Click(list.修改EToolStripMenuItem)
+            Dim edit As CheckEdit = ui.Open(Of CheckEdit)()
+            Assert.Equal("2", edit.KeyString)
+            edit.Money.Text = "35"
+            ui.Click(edit.Button2)
+            Assert.Equal("修改收支信息成功！", ui.Messages.Last())
+            Assert.Equal("35", Robot.Rows(list.ListView1).Single(Function(r) r(0) = "2")(3))
+
+            ui.ClickRow(list.ListView1, "1")
+            ui.Answers.Enqueue(DialogResult.No)
+            ui.Click(list.删除DToolStripMenuItem)
+            Assert.Equal(2, list.ListView1.Items.Count)
+            ui.Click(list.删除DToolStripMenuItem)
+            Assert.Equal({"2"}, Robot.Rows(list.ListView1).Select(Function(r) r(0)))
+            ui.Click(list.打印PToolStripMenuItem)
+            Assert.Equal({"2", "房租", "支出", "35"}, Robot.Report(ui.Open(Of PrintOtherCheck)().CrystalReportViewer1).Rows(0).ItemArray.Take(4).Select(Function(v) v & ""))
         End Using
     End Sub
 End Class
