@@ -52,9 +52,9 @@ Public Class BuyEdit
                 OrderID.Focus()
                 Exit Sub
             End If
+            Call SaveMaterial()
             ' Success means at least one row changed; a KeyString matching no row shows nothing
             ' and leaves the dialog open.
-            Call SaveMaterial()
             If OperatData.UpdateRecords("Update  采购记录 Set 单号='" & SqlText(Trim(OrderID.Text)) & "',供应商编号='" & SqlText(Trim(CmbProviderID.Text)) & _
             "',供应商名称='" & SqlText(Trim(ProviderName.Text)) & "',导购员='" & SqlText(Trim(CmbDutyMan.Text)) & "',总额=" & Val(AllCount.Text) & _
             ",已付=" & Val(AlreadyGet.Text) & _

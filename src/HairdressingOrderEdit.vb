@@ -216,10 +216,10 @@ Public Class HairdressingOrderEdit
                 OrderID.Focus()
                 Exit Sub
             Else
-                ' A result of 0 means no row had KeyString as its key, and the form then stays
-                ' open without a message.
                 SaveMaterial()
                 SaveObj()
+                ' A result of 0 means no row had KeyString as its key, and the form then stays
+                ' open without a message.
                 If OperatData.UpdateRecords("Update 美容记录 Set 单号='" & EscapeSql(Trim(Me.OrderID.Text)) & "',会员卡号='" & EscapeSql(Trim(Me.MemberCard.Text)) & "',卡余额=" & Val(SurplusValue.Text) & ",卡类型='" & EscapeSql(Trim(CardType.Text)) & "',车牌号='" & EscapeSql(Trim(Me.CarID.Text)) & "',车型='" & EscapeSql(Trim(Me.CarType.Text)) & "',客户编号='" & EscapeSql(Trim(CmbGuestID.Text)) & "',客户名称='" & EscapeSql(Trim(GuestName.Text)) & "',电话='" & EscapeSql(Trim(Phone.Text)) & "',车架='" & EscapeSql(Trim(CarPosition.Text)) & "',引擎='" & EscapeSql(Trim(Me.CarEngine.Text)) & "',接单员='" & EscapeSql(Trim(AcceptOrderMan.Text)) & "',进厂时间='" & EscapeSql(Trim(DTInFactory.Text)) & "',出厂时间='" & EscapeSql(Trim(DTOutFactory.Text)) & "',主修='" & EscapeSql(Trim(MainFix.Text)) & "',其它费用=" & Val(OtherExpenses.Text) & ",结算员='" & EscapeSql(Trim(CmbComputMan.Text)) & "',总计=" & Val(AllCount.Text) & ",已收=" & Val(AlreadyGetMoney.Text) & ",说明='" & EscapeSql(Trim(Explain.Text)) & "' Where 单号='" & EscapeSql(KeyString) & "'") > 0 Then
                     Mainfrm.ToolMenuReFresh.PerformClick()
                     MsgBox("修改美容记录成功！", MsgBoxStyle.Information, "提示")

@@ -45,9 +45,9 @@ Public Class SaleEdit
                 Exit Sub
             End If
 
+            Call SaveMaterial()
             ' The Where clause uses KeyString, the number the record was loaded with, so the order
             ' number itself can be changed. Success needs at least one updated row.
-            Call SaveMaterial()
             If OperatData.UpdateRecords("Update  销售记录 Set 单号='" & Replace(Trim(OrderID.Text), "'", "''") _
                                     & "',客户编号='" & Replace(Trim(CmbGuestID.Text), "'", "''") & "'" _
                                     & ",客户名称='" & Replace(Trim(GuestName.Text), "'", "''") & "'" _
