@@ -3,14 +3,9 @@
 ''' Mainfrm through the program's own windows and pickers.
 ''' </summary>
 Public Class DailyWorkTests
-    ''' <summary>Base records the daily jobs pick from, written as the program writes them.</summary>
-    Private Shared Sub Given(ByVal sql As String, ByVal ParamArray values() As Object)
-        Assert.True(New Wuming.Operation(Access.Connection.Connect).InsertRecords(sql, values))
-    End Sub
-
     Private Shared Sub GivenMaterials()
-        Given("insert into 美容材料 (材料编号,材料名称,车型,单位,进货价,销售价,仓位,备注) values ('M1','车蜡','','瓶',10,20,'','')")
-        Given("insert into 美容材料 (材料编号,材料名称,车型,单位,进货价,销售价,仓位,备注) values ('M2','玻璃水','','瓶',4,8,'','')")
+        Robot.Given("insert into 美容材料 (材料编号,材料名称,车型,单位,进货价,销售价,仓位,备注) values ('M1','车蜡','','瓶',10,20,'','')")
+        Robot.Given("insert into 美容材料 (材料编号,材料名称,车型,单位,进货价,销售价,仓位,备注) values ('M2','玻璃水','','瓶',4,8,'','')")
     End Sub
 
     ''' <summary>Picks the row key in the picker that opens next, with quantity in its 数量 box when given.</summary>
@@ -45,7 +40,7 @@ Public Class DailyWorkTests
     Public Sub PurchaseAndStockJob()
         Using ui As New Robot
             GivenMaterials()
-            Given("insert into 供应商信息 (供应商编号,供应商名称) values ('P1','蜡厂')")
+            Robot.Given("insert into 供应商信息 (供应商编号,供应商名称) values ('P1','蜡厂')")
             ui.Click(ui.Main.采购BToolStripMenuItem)
             ui.Click(Access.BuyMessage.添加AToolStripMenuItem)
             Dim edit As BuyEdit = Access.BuyTargetForm
@@ -114,9 +109,9 @@ Public Class DailyWorkTests
     Public Sub SaleJob()
         Using ui As New Robot
             GivenMaterials()
-            Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C1','M1','车蜡',10,10,100)")
-            Given("insert into 客户信息 (客户编号,客户名称) values ('K1','张三')")
-            Given("insert into 会员信息 (卡号,客户编号,客户名称,折扣,卡余额) values ('V1','K1','张三',8,0)")
+            Robot.Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C1','M1','车蜡',10,10,100)")
+            Robot.Given("insert into 客户信息 (客户编号,客户名称) values ('K1','张三')")
+            Robot.Given("insert into 会员信息 (卡号,客户编号,客户名称,折扣,卡余额) values ('V1','K1','张三',8,0)")
             ui.Click(ui.Main.销售新单SToolStripMenuItem)
             ui.Click(Access.SaleMessage.添加AToolStripMenuItem)
             Dim edit As SaleEdit = Access.SaleTargetForm
@@ -194,16 +189,16 @@ Public Class DailyWorkTests
 
     Private Shared Sub GivenStock()
         GivenMaterials()
-        Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C1','M1','车蜡',10,10,100)")
+        Robot.Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C1','M1','车蜡',10,10,100)")
     End Sub
 
     <Fact>
     Public Sub BeautyOrderJob()
         Using ui As New Robot
             GivenStock()
-            Given("insert into 美容项目 (项目编号,项目名称,工时,标准价,最低价,计费方式,保养周期,备注) values ('X1','洗车','半小时',100,80,'','','')")
-            Given("insert into 美容项目 (项目编号,项目名称,工时,标准价,最低价,计费方式,保养周期,备注) values ('X2','打蜡','一小时',50,40,'','','')")
-            Given("insert into 会员信息 (卡号,卡类型,客户编号,客户名称,折扣,卡余额) values ('V1','金卡','K1','张三',9,500)")
+            Robot.Given("insert into 美容项目 (项目编号,项目名称,工时,标准价,最低价,计费方式,保养周期,备注) values ('X1','洗车','半小时',100,80,'','','')")
+            Robot.Given("insert into 美容项目 (项目编号,项目名称,工时,标准价,最低价,计费方式,保养周期,备注) values ('X2','打蜡','一小时',50,40,'','','')")
+            Robot.Given("insert into 会员信息 (卡号,卡类型,客户编号,客户名称,折扣,卡余额) values ('V1','金卡','K1','张三',9,500)")
             ui.Click(ui.Main.美容新单NToolStripMenuItem)
             Dim list As HairdressingOrders = Access.OrderMessage
             ui.Click(list.添加AToolStripMenuItem)

@@ -35,6 +35,11 @@ Public Class Robot
         Steps.Add(Tuple.Create(GetType(T), Application.OpenForms.Cast(Of Form)().ToArray(), New Action(Of Form)(Sub(f) action(DirectCast(f, T)))))
     End Sub
 
+    ''' <summary>A base record the job picks from, written as the program writes it.</summary>
+    Public Shared Sub Given(ByVal sql As String, ByVal ParamArray values() As Object)
+        Assert.True(New Wuming.Operation(Access.Connection.Connect).InsertRecords(sql, values))
+    End Sub
+
     ''' <summary>Lets the program's timers and messages run for a while.</summary>
     Public Sub Pump(ByVal milliseconds As Integer)
         Dim stopAt As Date = Date.Now.AddMilliseconds(milliseconds)

@@ -3,23 +3,19 @@
 ''' login at start, the About box and 退出.
 ''' </summary>
 Public Class SystemTests
-    Private Shared Sub Given(ByVal sql As String)
-        Assert.True(New Wuming.Operation(Access.Connection.Connect).InsertRecords(sql))
-    End Sub
-
     Private Shared Sub GivenTrade()
-        Given("insert into 采购记录 (单号,总额,已付) values ('C1',300,200)")
-        Given("insert into 采购记录 (单号,总额,已付) values ('C2',50,50)")
-        Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C1','M1','车蜡',10,10,100)")
-        Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C1','M2','玻璃水',50,4,200)")
-        Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C2','M1','车蜡',5,10,50)")
-        Given("insert into 销售记录 (单号,总额,已收) values ('S1',80,60)")
-        Given("insert into 销售记录材料 (单号,材料编号,材料名称,数量,单价,金额) values ('S1','M1','车蜡',2,20,40)")
-        Given("insert into 销售记录材料 (单号,材料编号,材料名称,数量,单价,金额) values ('S1','M2','玻璃水',5,8,40)")
-        Given("insert into 美容记录 (单号,总计,已收) values ('B1',136,100)")
-        Given("insert into 其它收支 (用途,类型,金额) values ('洗车','收入',100)")
-        Given("insert into 其它收支 (用途,类型,金额) values ('卖废品','收入',20)")
-        Given("insert into 其它收支 (用途,类型,金额) values ('房租','支出',30)")
+        Robot.Given("insert into 采购记录 (单号,总额,已付) values ('C1',300,200)")
+        Robot.Given("insert into 采购记录 (单号,总额,已付) values ('C2',50,50)")
+        Robot.Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C1','M1','车蜡',10,10,100)")
+        Robot.Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C1','M2','玻璃水',50,4,200)")
+        Robot.Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C2','M1','车蜡',5,10,50)")
+        Robot.Given("insert into 销售记录 (单号,总额,已收) values ('S1',80,60)")
+        Robot.Given("insert into 销售记录材料 (单号,材料编号,材料名称,数量,单价,金额) values ('S1','M1','车蜡',2,20,40)")
+        Robot.Given("insert into 销售记录材料 (单号,材料编号,材料名称,数量,单价,金额) values ('S1','M2','玻璃水',5,8,40)")
+        Robot.Given("insert into 美容记录 (单号,总计,已收) values ('B1',136,100)")
+        Robot.Given("insert into 其它收支 (用途,类型,金额) values ('洗车','收入',100)")
+        Robot.Given("insert into 其它收支 (用途,类型,金额) values ('卖废品','收入',20)")
+        Robot.Given("insert into 其它收支 (用途,类型,金额) values ('房租','支出',30)")
     End Sub
 
     <Fact>
@@ -32,7 +28,7 @@ Public Class SystemTests
                             New String() {"美容材料：", "136", "100(已收)"}, New String() {"其它支出：", "30", "30(支出)"},
                             New String() {"其它收入：", "120", "120(收入)"}}
             Assert.Equal(expected, Robot.Rows(count.ListView1))
-            Given("delete from 财务统计")
+            Robot.Given("delete from 财务统计")
             ui.Click(count.打印PToolStripMenuItem)
             Dim report As DataTable = Robot.Report(ui.Open(Of PrintMoneyCountRpt)().CrystalReportViewer1)
             Assert.Equal(expected, report.Rows.Cast(Of DataRow)().Select(Function(r) r.ItemArray.Select(Function(v) CStr(v)).ToArray()))
@@ -58,12 +54,12 @@ Public Class SystemTests
     Public Sub ReportWindows()
         Using ui As New Robot
             GivenTrade()
-            Given("insert into 美容记录材料 (单号,材料编号,材料名称,数量,折扣,单价,金额) values ('B1','M1','车蜡',2,0,20,40)")
-            Given("insert into 美容记录项目 (单号,项目编号,项目名称,工时,工时价,折扣,计费方式) values ('B1','X1','洗车','半小时',100,0,'客付')")
-            Given("insert into 车辆信息 (车牌号,客户名称) values ('浙A1','张三')")
-            Given("insert into 客户信息 (客户编号,客户名称) values ('K1','张三')")
-            Given("insert into 会员信息 (卡号,客户名称) values ('V1','张三')")
-            Given("insert into 供应商信息 (供应商编号,供应商名称) values ('P1','蜡厂')")
+            Robot.Given("insert into 美容记录材料 (单号,材料编号,材料名称,数量,折扣,单价,金额) values ('B1','M1','车蜡',2,0,20,40)")
+            Robot.Given("insert into 美容记录项目 (单号,项目编号,项目名称,工时,工时价,折扣,计费方式) values ('B1','X1','洗车','半小时',100,0,'客付')")
+            Robot.Given("insert into 车辆信息 (车牌号,客户名称) values ('浙A1','张三')")
+            Robot.Given("insert into 客户信息 (客户编号,客户名称) values ('K1','张三')")
+            Robot.Given("insert into 会员信息 (卡号,客户名称) values ('V1','张三')")
+            Robot.Given("insert into 供应商信息 (供应商编号,供应商名称) values ('P1','蜡厂')")
             Dim reports As New List(Of String)
             For Each item As ToolStripMenuItem In {ui.Main.美容历史HToolStripMenuItem, ui.Main.美容材料MToolStripMenuItem, ui.Main.美容项目OToolStripMenuItem1,
                                                   ui.Main.销售统计ToolStripMenuItem, ui.Main.ToolStripMenuItem9, ui.Main.ToolStripMenuItem19,
@@ -89,7 +85,7 @@ Public Class SystemTests
     <Fact>
     Public Sub BackupAndRestore()
         Using ui As New Robot
-            Given("insert into 车型 (名称,说明) values ('轿车','五座')")
+            Robot.Given("insert into 车型 (名称,说明) values ('轿车','五座')")
             Dim copy As String = IO.Path.Combine(IO.Path.GetTempPath(), "zdbackup-" & Guid.NewGuid().ToString("N") & ".db")
             Assert.False(ui.Main.数据备份CToolStripMenuItem.Visible)
             For Each path As String In {"", copy}
@@ -103,7 +99,7 @@ Public Class SystemTests
             Next
             Assert.Equal({"请选择备份文件的路径！", "数据备份成功！"}, ui.Messages)
 
-            Given("insert into 车型 (名称,说明) values ('货车','两座')")
+            Robot.Given("insert into 车型 (名称,说明) values ('货车','两座')")
             ui.Answers.Enqueue(DialogResult.No)
             For Each path As String In {"", copy, copy}
                 ui.WhenOpen(Of reBack)(Sub(f)
@@ -129,7 +125,7 @@ Public Class SystemTests
     <Fact>
     Public Sub LoginByStaffName()
         Using ui As New Robot
-            Given("insert into 员工档案 (姓名) values ('小王')")
+            Robot.Given("insert into 员工档案 (姓名) values ('小王')")
             Dim login As Login = ui.Open(Of Login)()
             ui.Click(login.ButOK)
             login.CmbUserName.Text = "路人"
