@@ -173,7 +173,6 @@ Partial Class EditCar
         Me.DTNextInsurance.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.DTNextInsurance.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.DTNextInsurance.Location = New System.Drawing.Point(461, 194)
-        Me.DTNextInsurance.MaxDate = New Date(2020, 12, 31, 0, 0, 0, 0)
         Me.DTNextInsurance.MinDate = New Date(1900, 1, 1, 0, 0, 0, 0)
         Me.DTNextInsurance.Name = "DTNextInsurance"
         Me.DTNextInsurance.Size = New System.Drawing.Size(88, 21)
@@ -193,7 +192,6 @@ Partial Class EditCar
         Me.DTNextSeason.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.DTNextSeason.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.DTNextSeason.Location = New System.Drawing.Point(282, 195)
-        Me.DTNextSeason.MaxDate = New Date(2020, 12, 31, 0, 0, 0, 0)
         Me.DTNextSeason.MinDate = New Date(1900, 1, 1, 0, 0, 0, 0)
         Me.DTNextSeason.Name = "DTNextSeason"
         Me.DTNextSeason.Size = New System.Drawing.Size(93, 21)
@@ -213,7 +211,6 @@ Partial Class EditCar
         Me.DTNextYear.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.DTNextYear.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.DTNextYear.Location = New System.Drawing.Point(461, 165)
-        Me.DTNextYear.MaxDate = New Date(2020, 12, 31, 0, 0, 0, 0)
         Me.DTNextYear.MinDate = New Date(1900, 1, 1, 0, 0, 0, 0)
         Me.DTNextYear.Name = "DTNextYear"
         Me.DTNextYear.Size = New System.Drawing.Size(88, 21)
@@ -233,7 +230,6 @@ Partial Class EditCar
         Me.DTNextProtect.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.DTNextProtect.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.DTNextProtect.Location = New System.Drawing.Point(282, 168)
-        Me.DTNextProtect.MaxDate = New Date(2020, 12, 31, 0, 0, 0, 0)
         Me.DTNextProtect.MinDate = New Date(1900, 1, 1, 0, 0, 0, 0)
         Me.DTNextProtect.Name = "DTNextProtect"
         Me.DTNextProtect.Size = New System.Drawing.Size(93, 21)

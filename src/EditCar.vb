@@ -15,8 +15,8 @@ Public Class EditCar
 
         CmbYear.Items.Clear()           '   获取年份
         ' Str puts a space before positive numbers; it is trimmed, so the items read "1990年"
-        ' through "2020年", as the saved value (trimmed) is set back by Car.
-        For sTime = 1990 To 2020
+        ' through the current year's, as the saved value (trimmed) is set back by Car.
+        For sTime = 1990 To Year(Now)
             CmbYear.Items.Add(Trim(Str(sTime)) + "年")
         Next
         ' Text has to match an item string exactly, so it is built the same way as the items.

@@ -175,8 +175,10 @@ Public Class MemberCard
                 SurplusValue.Text = sole("卡余额") & ""
                 Explain.Text = sole("备注") & ""
                 CarID.Text = sole("车牌号") & ""
+                CmbCarType.Items.Add(sole("车型") & "")
                 CmbCarType.Text = sole("车型") & ""
                 DriverName.Text = sole("司机") & ""
+                CmbCardType.Items.Add(sole("卡类型") & "")
                 CmbCardType.Text = sole("卡类型") & ""
             End If
         End If

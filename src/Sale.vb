@@ -142,6 +142,7 @@ Public Class Sale
             CmbGuestID.Items.Add(dtrs("客户编号") & "")
             CmbGuestID.Text = dtrs("客户编号") & ""
             GuestName.Text = dtrs("客户名称") & ""
+            CmbDutyMan.Items.Add(dtrs("业务员") & "")
             CmbDutyMan.Text = dtrs("业务员") & ""
             AllCount.Text = dtrs("总额") & ""
             AlreadyGet.Text = dtrs("已收") & ""

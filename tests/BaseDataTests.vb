@@ -4,7 +4,9 @@
 ''' </summary>
 Public Class BaseDataTests
     Private Shared Sub ListJob(ByVal ui As Robot, ByVal list As Form, ByVal editType As Type, ByVal keyBox As String, ByVal nameBox As String,
-                               ByVal findType As Type, ByVal findBox As String, Optional ByVal printType As Type = Nothing)
+                               ByVal findType As Type, ByVal findBox As String, Optional ByVal printType As Type = Nothing,
+                               Optional ByVal typeBoxes As String() = Nothing)
+        typeBoxes = If(typeBoxes, New String() {})
         Dim rows As ListView = Member(list, "ListView1")
         For Each record As String() In {New String() {"A1", "甲一"}, New String() {"A2", "乙二"}}
             ui.Click(Member(list, "添加AToolStripMenuItem"))
@@ -12,12 +14,16 @@ Public Class BaseDataTests
             Assert.IsType(editType, edit)
             Member(edit, keyBox).Text = record(0)
             Member(edit, nameBox).Text = record(1)
+            For Each box As String In typeBoxes
+                Member(edit, box).Text = "甲类"
+            Next
             ui.Click(Member(edit, "Button2"))
         Next
         Assert.Equal({"A1", "A2"}, Robot.Rows(rows).Select(Function(r) r(0)).OrderBy(Function(k) k))
 
         ui.ClickRow(rows, "A2")
         Assert.Equal("乙二", Member(list, nameBox).Text)
+        Assert.Equal(typeBoxes.Select(Function(b) "甲类"), typeBoxes.Select(Function(b) CStr(Member(list, b).Text)))
         ui.Click(Member(list, "修改EToolStripMenuItem"))
         Dim change As Form = ui.Open(Of Form)()
         Assert.Equal("乙二", Member(change, nameBox).Text)
@@ -50,8 +56,9 @@ Public Class BaseDataTests
     <Fact>
     Public Sub SupplierJob()
         Using ui As New Robot
+            Robot.Given("insert into 供应商类型 (名称) values ('甲类')")
             ui.Click(ui.Main.客户信息GToolStripMenuItem)
-            ListJob(ui, Access.ProviderMessage, GetType(ProviderEdit), "ProviderID", "ProviderName", GetType(ProviderFind), "ProviderName", GetType(PrintProvider))
+            ListJob(ui, Access.ProviderMessage, GetType(ProviderEdit), "ProviderID", "ProviderName", GetType(ProviderFind), "ProviderName", GetType(PrintProvider), {"CmbProviderType"})
             Assert.Equal({"添加供应商信息成功！", "添加供应商信息成功！", "修改供应商信息成功！", "确认要删除这条记录吗？"}, ui.Messages)
         End Using
     End Sub
@@ -59,8 +66,12 @@ Public Class BaseDataTests
     <Fact>
     Public Sub MemberCardJob()
         Using ui As New Robot
+            Robot.Given("insert into 车型 (名称) values ('甲类')")
+            Robot.Given("insert into 会员类型 (名称) values ('甲类')")
             ui.Click(ui.Main.ToolStripMenuItem3)
-            ListJob(ui, Access.MemberMessage, GetType(MemberEdit), "MemberCard", "GuestName", GetType(MemberFind), "GuestName", GetType(PrintMember))
+            ListJob(ui, Access.MemberMessage, GetType(MemberEdit), "MemberCard", "GuestName", GetType(MemberFind), "GuestName", GetType(PrintMember), {"CmbCarType", "CmbCardType"})
+            ' A card is issued today unless another date is chosen.
+            Assert.Equal(Today, CDate(Robot.Rows(Access.MemberMessage.ListView1).Single()(2)).Date)
             Assert.Equal("添加会员信息成功！", ui.Messages(0))
         End Using
     End Sub

@@ -2,7 +2,10 @@ Public Class CarTests
     Private Shared Sub AddCar(ByVal ui As Robot, ByVal plate As String, ByVal guestId As String, ByVal guestName As String)
         ui.Click(Access.CarMessage.添加AToolStripMenuItem)
         Dim edit As EditCar = ui.Open(Of EditCar)()
+        Assert.Equal(Year(Now) & "年", edit.CmbYear.Text)
         edit.CarID.Text = plate
+        edit.CmbCarType.Text = "轿车"
+        edit.GuestType.Text = "个人"
         edit.GuestID.Text = guestId
         edit.GuestName.Text = guestName
         edit.CmbYear.Text = "2008年"
@@ -13,6 +16,8 @@ Public Class CarTests
     <Fact>
     Public Sub CarJob()
         Using ui As New Robot
+            Robot.Given("insert into 车型 (名称) values ('轿车')")
+            Robot.Given("insert into 客户类型 (名称) values ('个人')")
             ui.Click(ui.Main.美容项目OToolStripMenuItem)
             ui.Click(Access.GuestMessage.添加AToolStripMenuItem)
             Dim guest As GuestEdit = ui.Open(Of GuestEdit)()
@@ -30,6 +35,7 @@ Public Class CarTests
             ui.ClickRow(list.ListView1, "浙B88888")
             Assert.Equal("路人", list.GuestName.Text)
             Assert.Equal("K404", list.GuestID.Text)
+            Assert.Equal({"轿车", "2008年", "个人"}, {list.CmbCarType.Text, list.CmbYear.Text, list.GuestType.Text})
 
             ' Editing keeps the 年份 that was saved.
             ui.Click(list.修改EToolStripMenuItem)

@@ -112,10 +112,12 @@ Public Class DailyWorkTests
             Robot.Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C1','M1','车蜡',10,10,100)")
             Robot.Given("insert into 客户信息 (客户编号,客户名称) values ('K1','张三')")
             Robot.Given("insert into 会员信息 (卡号,客户编号,客户名称,折扣,卡余额) values ('V1','K1','张三',8,0)")
+            Robot.Given("insert into 员工档案 (姓名) values ('李四')")
             ui.Click(ui.Main.销售新单SToolStripMenuItem)
             ui.Click(Access.SaleMessage.添加AToolStripMenuItem)
             Dim edit As SaleEdit = Access.SaleTargetForm
             edit.OrderID.Text = "S001"
+            edit.CmbDutyMan.Text = "李四"
             Pick(ui, "K1")
             edit.CmbGuestID.Text = "[浏览....]"
             ui.Finish()
@@ -129,13 +131,14 @@ Public Class DailyWorkTests
             Assert.Equal("48", edit.AllCount.Text)
             ui.Click(edit.Button2)
             Assert.Equal({"添加销售记录成功！", "M1"}, ui.Messages)
-            Assert.Equal({"S001", "K1", "张三", "", "48", "0"}, Robot.Rows(Access.SaleMessage.ListView1).Single().Take(6))
+            Assert.Equal({"S001", "K1", "张三", "李四", "48", "0"}, Robot.Rows(Access.SaleMessage.ListView1).Single().Take(6))
 
             ' Clicking a sale fills Sale's own detail panel.
             ui.ClickRow(Access.SaleMessage.ListView1, "S001")
             Assert.Equal("S001", Access.SaleMessage.OrderID.Text)
             Assert.Equal("张三", Access.SaleMessage.GuestName.Text)
             Assert.Equal("48", Access.SaleMessage.AllCount.Text)
+            Assert.Equal("李四", Access.SaleMessage.CmbDutyMan.Text)
 
             ' M2 was never bought: the picker refuses it. A 单号 that exists keeps its own lines.
             ui.Click(Access.SaleMessage.添加AToolStripMenuItem)
