@@ -59,9 +59,9 @@ Public Class BuyFind
                 Dim items As String = Trim(ds.Tables(0).Rows(hang).Item(0))
                 Dim Lvitem As New ListViewItem(items, hang)
                 For lie As Integer = 1 To ds.Tables(0).Columns.Count - 1 ' 列
-                    ' Numeric-looking cells go through Double before display, so 12.50 is shown as
-                    ' 12.5.
-                    If IsNumeric(Trim(ds.Tables(0).Rows(hang).Item(lie) & "")) Then
+                    ' Numeric-looking cells outside text columns go through Double before display, so
+                    ' 12.50 is shown as 12.5.
+                    If ds.Tables(0).Columns(lie).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(ds.Tables(0).Rows(hang).Item(lie) & "")) Then
                         Lvitem.SubItems.Add(CDbl(ds.Tables(0).Rows(hang).Item(lie) & ""))
                     Else
                         Lvitem.SubItems.Add(Trim(ds.Tables(0).Rows(hang).Item(lie) & ""))
@@ -91,6 +91,7 @@ Public Class BuyFind
             While CarOwnerDa.Read
                 CmbBuyMan.Items.Add(CarOwnerDa.Item("姓名"))
             End While
+            CarOwnerDa.Close()
         Catch ex As Exception
 
         End Try

@@ -59,7 +59,8 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ''' <summary>Reads every row at once and closes the connection, so an unclosed reader blocks
-        ''' nothing. Columns declared DATETIME come back as Date, as Jet gives them.</summary>
+        ''' nothing. Columns declared TEXT are typed String and DATETIME values come back as Date, as
+        ''' Jet gives them.</summary>
         Friend Function Load() As DataTable
             Dim table As New DataTable
             Using cnn As SqliteConnection = Connection.OpenSqlite()
@@ -68,7 +69,8 @@ Namespace Global.System.Data.OleDb
                         For i As Integer = 0 To reader.FieldCount - 1
                             Dim name As String = reader.GetName(i)
                             If table.Columns.Contains(name) Then name = name & i
-                            table.Columns.Add(name, GetType(Object))
+                            Dim isText As Boolean = String.Equals(reader.GetDataTypeName(i), "TEXT", StringComparison.OrdinalIgnoreCase)
+                            table.Columns.Add(name, If(isText, GetType(String), GetType(Object)))
                         Next
                         While reader.Read()
                             Dim values(reader.FieldCount - 1) As Object
@@ -115,7 +117,7 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public Class OleDbDataReader
-        Private ReadOnly Table As DataTable
+        Private Table As DataTable
         Private Position As Integer = -1
 
         Friend Sub New(ByVal table As DataTable)
@@ -138,6 +140,11 @@ Namespace Global.System.Data.OleDb
                 Return Table.Rows(Position)(ordinal)
             End Get
         End Property
+
+        ''' <summary>Lets go of the rows; the reader can't be read after this.</summary>
+        Public Sub Close()
+            Table = Nothing
+        End Sub
     End Class
 
     Public Class OleDbDataAdapter
