@@ -24,9 +24,8 @@ Public Class BuyMaterialProviderForSelect
             Me.ListView1.Items.Clear()
             For i = 0 To DataSet.Tables(0).Rows.Count - 1
 
-                ' A null supplier number makes CStr throw, which ends the whole load in the catch
-                ' below.
-                Dim str As String = Trim(CStr(DataSet.Tables(0).Rows(i).Item(0)))
+                ' A null supplier number is shown as an empty string.
+                Dim str As String = Trim(DataSet.Tables(0).Rows(i).Item(0) & "")
                 curRowData = New ListViewItem(str, i)
                 For j = 1 To DataSet.Tables(0).Columns.Count - 1
                     ' Values that parse as numbers are rewritten through CDbl, so "007" shows as
@@ -49,12 +48,12 @@ Public Class BuyMaterialProviderForSelect
     End Sub
 
     ''' <summary>
-    ''' Timer1 starts enabled, so the first tick loads the list once after the form is shown and
-    ''' then turns itself off.
+    ''' Timer1 starts enabled, so the first tick turns itself off and loads the list once after
+    ''' the form is shown.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Call FillData()
         Me.Timer1.Enabled = False
+        Call FillData()
     End Sub
 
     Private Sub ListView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp
@@ -73,20 +72,21 @@ Public Class BuyMaterialProviderForSelect
         ElseIf ListView1.SelectedItems.Count <= 0 And Me.ButSelect.Enabled = True Then
 
         Else
-            Me.ButSelect.Enabled = True
+            Me.ButSelect.Enabled = False
         End If
     End Sub
 
     Private Sub ButSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSelect.Click
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
         ' The two fixed entries come first and the chosen supplier number third, so Text matches
         ' an item in the list.
         Access.BuyTargetForm.CmbProviderID.Items.Clear()
         Access.BuyTargetForm.CmbProviderID.Items.Add("[浏览....]")
         Access.BuyTargetForm.CmbProviderID.Items.Add("[临时供应商]")
-        Access.BuyTargetForm.CmbProviderID.Items.Add(ListView1.FocusedItem.SubItems.Item(0).Text)
+        Access.BuyTargetForm.CmbProviderID.Items.Add(ListView1.SelectedItems(0).SubItems.Item(0).Text)
 
-        Access.BuyTargetForm.CmbProviderID.Text = ListView1.FocusedItem.SubItems.Item(0).Text
-        Access.BuyTargetForm.ProviderName.Text = ListView1.FocusedItem.SubItems.Item(1).Text
+        Access.BuyTargetForm.CmbProviderID.Text = ListView1.SelectedItems(0).SubItems.Item(0).Text
+        Access.BuyTargetForm.ProviderName.Text = ListView1.SelectedItems(0).SubItems.Item(1).Text
 
         Me.Close()
     End Sub
