@@ -76,21 +76,22 @@ Public Class BuyMoneyCount
         FillData()
 
         Dim countLi As ListViewItem
-        Dim SumMoney As Long = 0
-        Dim InMoney As Long = 0
+        Dim SumMoney As Double = 0
+        Dim InMoney As Double = 0
         ' These totals come from 采购记录, not 采购配件材料, so they need not equal the per-material sums
         ' above.
         Dim Dread As OleDbDataReader = OperatData.GetRecords("select 总额 from 采购记录 ")
         While Dread.Read()
-            ' CLng rounds after each row, to even on halves, so 10.5 and 10.5 give 10 and then 20,
-            ' not 21.
-            SumMoney = CLng(SumMoney + Val(Dread("总额")))
+            ' The fractional part of each row is kept, so 10.5 and 10.5 give 21.
+            SumMoney = SumMoney + Val(Dread("总额"))
         End While
+        Dread.Close()
 
         Dim yDread As OleDbDataReader = OperatData.GetRecords("select 已付 from 采购记录 ")
         While yDread.Read()
-            InMoney = CLng(InMoney + Val(yDread("已付")))
+            InMoney = InMoney + Val(yDread("已付"))
         End While
+        yDread.Close()
 
         Dim Stringmoney As String = "总计："
         countLi = New ListViewItem(Stringmoney)
