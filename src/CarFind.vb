@@ -74,9 +74,10 @@ Public Class CarFind
 
     Private Sub CarFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' If loading fails, the list stays empty and typing a model still works.
+        Dim reader As System.Data.OleDb.OleDbDataReader = Nothing
         Try
             '车型
-            Dim reader As System.Data.OleDb.OleDbDataReader = OperatData.GetRecords("select 名称 from 车型 ")
+            reader = OperatData.GetRecords("select 名称 from 车型 ")
             CmbCarType.Items.Clear()
             While reader.Read
 
@@ -85,6 +86,8 @@ Public Class CarFind
             End While
         Catch ex As Exception
 
+        Finally
+            If reader IsNot Nothing Then reader.Close()
         End Try
 
     End Sub
