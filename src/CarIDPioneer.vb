@@ -39,13 +39,13 @@ Public Class CarIDPioneer
     End Sub
 
     ''' <summary>
-    ''' Timer1 starts enabled, so this first tick loads the list once after the form opens and then
-    ''' switches itself off. Refresh and a successful delete re-enable it, making the timer a
+    ''' Timer1 starts enabled, so this first tick switches itself off and then loads the list once
+    ''' after the form opens. Refresh and a successful delete re-enable it, making the timer a
     ''' one-shot deferred reload.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         Timer1.Enabled = False
+        FillData()
     End Sub
 
     Private Sub CarIDPioneer_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
@@ -205,6 +205,7 @@ Public Class CarIDPioneer
 
     Private Sub ToolEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolEdit.Click
         Dim TempString As String
+        If ListView1.FocusedItem Is Nothing Then Exit Sub
         Dim CarIDPioneerEdit As New CarIDPioneerEdit
         TempString = "select 车牌前导,备注  from 车牌前导 Where 车牌前导='" & Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''") & "'"
         Dim RecSet As OleDbDataReader = OperatData.GetRecords(TempString)
@@ -222,6 +223,7 @@ Public Class CarIDPioneer
 
     Private Sub ToolDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolDel.Click
         Dim DelCmd As String
+        If ListView1.FocusedItem Is Nothing Then Exit Sub
         If MsgBox("确认要删除这条记录吗？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "删除") _
                             = MsgBoxResult.Yes Then
             DelCmd = Trim(ListView1.FocusedItem.Text & "")
