@@ -13,6 +13,8 @@ Public Class CarType
             ' The list is cleared only after Fill succeeds, so a failed query keeps the old rows.
             ' A failure inside the loop leaves a partial list.
             ListView1.Items.Clear()
+            Me.ToolDel.Enabled = False
+            Me.ToolEdit.Enabled = False
             Dim MyItem As ListViewItem
             Dim sCode As String
             ' Column 0 becomes the item text and the remaining columns become subitems, in query
@@ -43,10 +45,10 @@ Public Class CarType
     ''' ToolMenuTimer) queues exactly one more reload.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
-        ' Turning the timer off after the fill is what makes each reload run once instead of on
+        ' Turning the timer off before the fill is what makes each reload run once instead of on
         ' every tick.
         Timer1.Enabled = False
+        FillData()
     End Sub
 
     ''' <summary>
@@ -167,6 +169,7 @@ Public Class CarType
             W.IsAddRecord = False
             W.KeyString = q("名称") & ""
         End If
+        q.Close()
 
         W.ShowDialog()
     End Sub
@@ -206,6 +209,7 @@ Public Class CarType
             W.IsAddRecord = False
             W.KeyString = q("名称") & ""
         End If
+        q.Close()
 
         W.ShowDialog(Me)
     End Sub
