@@ -157,6 +157,7 @@ Public Class Check
             F.IsAddRecord = False
             F.KeyString = CStr(DataReader.Item("序号") & "")
         End If
+        DataReader.Close()
     End Sub
 
     Private Sub 刷新RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 刷新RToolStripMenuItem.Click
@@ -199,6 +200,7 @@ Public Class Check
                 Explain.Text = CStr(DataReader.Item("说明") & "")
 
             End If
+            DataReader.Close()
         End If
     End Sub
 
