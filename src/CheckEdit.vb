@@ -11,6 +11,7 @@ Public Class CheckEdit
         While (dr.Read())
             CmbDoMan.Items.Add(dr("姓名"))
         End While
+        dr.Close()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
