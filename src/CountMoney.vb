@@ -12,6 +12,7 @@ Public Class CountMoney
         Do While reustlta.Read
             count = count + Val(reustlta("金额"))
         Loop
+        reustlta.Close()
         litemta = New ListViewItem("其它收入：")
         litemta.SubItems.Add(count & "")
         ' Other income has no separate received column, so the third cell repeats the total,
@@ -27,6 +28,7 @@ Public Class CountMoney
         Do While reustlta.Read
             count = count + Val(reustlta("金额"))
         Loop
+        reustlta.Close()
         litemta = New ListViewItem("其它支出：")
         litemta.SubItems.Add(count & "")
         ' Likewise the third cell repeats the total, tagged 支出.
@@ -47,11 +49,13 @@ Public Class CountMoney
         Do While reustltas.Read
             count = count + Val(reustltas("总额"))
         Loop
+        reustltas.Close()
         '获取已收数据
         reustlta = OperatData.GetRecords("select 已收 from 销售记录 ")
         Do While reustlta.Read
             counts = counts + Val(reustlta("已收"))
         Loop
+        reustlta.Close()
         litemta = New ListViewItem("销售材料：")
         litemta.SubItems.Add(count & "")
         litemta.SubItems.Add(counts & "(已收)")
@@ -67,11 +71,13 @@ Public Class CountMoney
         Do While reustltas.Read
             count = count + Val(reustltas("总计"))
         Loop
+        reustltas.Close()
         '获取已收数据
         reustlta = OperatData.GetRecords("select 已收 from 美容记录 ")
         Do While reustlta.Read
             counts = counts + Val(reustlta("已收"))
         Loop
+        reustlta.Close()
         litemta = New ListViewItem("美容材料：")
         litemta.SubItems.Add(count & "")
         litemta.SubItems.Add(counts & "(已收)")
@@ -129,11 +135,13 @@ Public Class CountMoney
         Do While reustltas.Read
             count = count + Val(reustltas("总额"))
         Loop
+        reustltas.Close()
         '获取已付数据
         reustlta = OperatData.GetRecords("select 已付 from 采购记录 ")
         Do While reustlta.Read
             counts = counts + Val(reustlta("已付"))
         Loop
+        reustlta.Close()
         ' Rows are added in a fixed order: purchasing, sales, service, other expense, then other
         ' income; the report follows that order.
         litemta = New ListViewItem("采购材料：")
