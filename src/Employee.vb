@@ -132,6 +132,7 @@ Public Class Employee
                 Me.Address.Text = dr("地址") & ""
                 Me.Explain.Text = dr("说明") & ""
             End If
+            dr.Close()
         End If
     End Sub
 
@@ -212,6 +213,7 @@ Public Class Employee
             frm.IsAddRecord = False
             frm.KeyString = dr("姓名") & ""
         End If
+        dr.Close()
     End Sub
 
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
@@ -225,6 +227,7 @@ Public Class Employee
         If Me.ListView1.SelectedItems.Count > 0 Then
             ' Items(1) is the edit entry (修改) by its place in the menu's AddRange order, so a
             ' double-click opens the edit form. Reordering the menu items changes what this does.
+            Me.ContextMenuStrip1.Items(1).Enabled = True
             Me.ContextMenuStrip1.Items(1).PerformClick()
         End If
     End Sub
