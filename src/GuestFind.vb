@@ -66,13 +66,17 @@ Public Class GuestFind
         End Try
     End Sub
     Private Sub CarFind_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim dbr As OleDbDataReader = Nothing
         Try
-            Dim dbr As OleDbDataReader = OperatData.GetRecords("select 名称 from 客户类型 ")
+            dbr = OperatData.GetRecords("select 名称 from 客户类型 ")
             Me.CmbCarType.Items.Clear()
             While dbr.Read
                 Me.CmbCarType.Items.Add(dbr("名称"))
             End While
         Catch ex As Exception
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
+        Finally
+            If dbr IsNot Nothing Then dbr.Close()
         End Try
     End Sub
 End Class
