@@ -77,7 +77,7 @@ Public Class GuestListForSelect
         ElseIf ListView1.SelectedItems.Count <= 0 And ButSelect.Enabled Then
 
         Else
-            ButSelect.Enabled = True
+            ButSelect.Enabled = False
 
         End If
 
