@@ -38,8 +38,8 @@ Public Class GuestTypeList
     ''' the form is shown, not inside Load.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         Timer1.Enabled = False
+        FillData()
     End Sub
 
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
@@ -182,6 +182,7 @@ Public Class GuestTypeList
             GuestTypeEdit.IsAddRecord = False
             GuestTypeEdit.KeyString = (reader.Item("名称") & "")
         End If
+        reader.Close()
         GuestTypeEdit.ShowDialog(Me)
     End Sub
 
@@ -210,6 +211,7 @@ Public Class GuestTypeList
             GuestTypeEdit.IsAddRecord = False
             GuestTypeEdit.KeyString = (reader.Item("名称") & "")
         End If
+        reader.Close()
         GuestTypeEdit.ShowDialog(Me)
     End Sub
 
