@@ -142,6 +142,7 @@ Public Class HairdressingMaterial
                 InAddress.Text = dr.Item("仓位") & ""
                 Explain.Text = dr.Item("备注") & ""
             End If
+            dr.Close()
         End If
     End Sub
 
@@ -211,6 +212,7 @@ Public Class HairdressingMaterial
             ' box.
             frmeditData.KeyString = dr.Item("材料编号") & ""
         End If
+        dr.Close()
     End Sub
 
     Private Sub 添加AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 添加AToolStripMenuItem.Click
