@@ -70,6 +70,7 @@ Public Class HairdressingMaterialEdit
             Me.CmbCarType.Items.Add(SearchData.Item("名称"))
 
         End While
+        SearchData.Close()
     End Sub
 
 End Class
