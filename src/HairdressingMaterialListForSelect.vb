@@ -47,8 +47,9 @@ Public Class HairdressingMaterialListForSelect
         If Me.ListView1.SelectedItems.Count > 0 And Me.ButSelect.Enabled = True Then
         ElseIf Me.ListView1.SelectedItems.Count > 0 And Me.ButSelect.Enabled = False Then
         ElseIf Me.ListView1.SelectedItems.Count <= 0 And Me.ButSelect.Enabled = True Then
+            Me.ButSelect.Enabled = False
         Else
-            Me.ButSelect.Enabled = True
+            Me.ButSelect.Enabled = False
         End If
     End Sub
 
@@ -78,9 +79,9 @@ Public Class HairdressingMaterialListForSelect
             Access.SaleTargetForm.ListView1.Items.AddRange(New ListViewItem() {ListItems})
         Next
         '填充总计金额
-        Dim Count As Long = 0
+        Dim Count As Double = 0
         ' Sums every row already on the sales form, not just the ones added here. The running
-        ' total is a Long, so each addition rounds away fractions.
+        ' total is a Double, so fractions are kept.
         For i = 0 To Access.SaleTargetForm.ListView1.Items.Count - 1
             Count += Val(Access.SaleTargetForm.ListView1.Items(i).SubItems(4).Text)
         Next
