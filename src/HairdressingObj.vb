@@ -134,6 +134,7 @@ Public Class HairdressingObj
                 CmbMaintainPeriod.Text = Reader("保养周期") & ""
                 Explain.Text = Reader("备注") & ""
             End If
+            Reader.Close()
         End If
     End Sub
 
@@ -204,6 +205,7 @@ Public Class HairdressingObj
             SubFrm.IsAddRecord = False '将添加状态设置为否
             SubFrm.KeyString = Reader("项目编号") & ""
         End If
+        Reader.Close()
     End Sub
 
     Private Sub 添加AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 添加AToolStripMenuItem.Click
@@ -252,6 +254,7 @@ Public Class HairdressingObj
         '鼠标双击事件
         If ListView1.SelectedItems.Count > 0 Then
             ' Item 1 is the edit entry, so a double click opens the editor for the focused row.
+            ContextMenuStrip1.Items(1).Enabled = True
             ContextMenuStrip1.Items(1).PerformClick()
         End If
     End Sub
