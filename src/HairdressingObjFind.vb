@@ -8,8 +8,8 @@ Public Class HairdressingObjFind
         SQLStr = "1=1"
         ' Doubling quotes keeps typed apostrophes inside the literal; % on both sides matches the
         ' text anywhere in the field.
-        If Trim(ObjID.Text) <> "" Then SQLStr = SQLStr + "And 项目编号 like '%" & Replace(Trim(ObjID.Text), "'", "''") & "%'"
-        If Trim(ObjName.Text) <> "" Then SQLStr = SQLStr + "And 项目名称 like '%" & Replace(Trim(ObjName.Text), "'", "''") & "%'"
+        If Trim(ObjID.Text) <> "" Then SQLStr = SQLStr + " And 项目编号 like '%" & Replace(Trim(ObjID.Text), "'", "''") & "%'"
+        If Trim(ObjName.Text) <> "" Then SQLStr = SQLStr + " And 项目名称 like '%" & Replace(Trim(ObjName.Text), "'", "''") & "%'"
         Call FillCarFind()
     End Sub
     Sub FillCarFind()
