@@ -53,7 +53,7 @@ Public Class HairdressingOrderGuestForSelect
         ElseIf ListView1.SelectedItems.Count > 0 And ButSelect.Enabled = False Then
         ElseIf ListView1.SelectedItems.Count <= 0 And ButSelect.Enabled = True Then
         Else
-            ButSelect.Enabled = True
+            ButSelect.Enabled = False
         End If
     End Sub
 
