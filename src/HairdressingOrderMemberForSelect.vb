@@ -33,10 +33,10 @@ Public Class HairdressingOrderMemberForSelect
     End Sub
     '窗体加载时延时0.1s
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
-        ' Turning the timer off after the first tick keeps FillData to a single run instead of
-        ' reloading at every interval.
         Timer1.Enabled = False
+        FillData()
+        ' Turning the timer off at the first tick keeps FillData to a single run instead of
+        ' reloading at every interval.
     End Sub
 
     Private Sub ListView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp
@@ -46,9 +46,10 @@ Public Class HairdressingOrderMemberForSelect
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         If ListView1.SelectedItems.Count > 0 And ButSelect.Enabled = True Then
         ElseIf ListView1.SelectedItems.Count > 0 And ButSelect.Enabled = False Then
-        ElseIf ListView1.SelectedItems.Count <= 0 And ButSelect.Enabled = True Then
-        Else
             ButSelect.Enabled = True
+        ElseIf ListView1.SelectedItems.Count <= 0 And ButSelect.Enabled = True Then
+            ButSelect.Enabled = False
+        Else
         End If
     End Sub
 
