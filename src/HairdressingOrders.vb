@@ -24,9 +24,9 @@ Public Class HairdressingOrders
                 Dim tmp As String = Trim(dataset.Tables(0).Rows(i)(0))
                 Dim item As New ListViewItem(tmp, i)
                 For j As Integer = 1 To dataset.Tables(0).Columns.Count - 1
-                    ' Text that parses as a number is shown through Double, so 80.50 appears as
-                    ' 80.5.
-                    If IsNumeric(Trim(dataset.Tables(0).Rows(i)(j) & "")) Then
+                    ' Numbers outside text columns are shown through Double, so 80.50 appears as
+                    ' 80.5; a card number or plate keeps its zeros.
+                    If dataset.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(dataset.Tables(0).Rows(i)(j) & "")) Then
                         item.SubItems.Add(CDbl(dataset.Tables(0).Rows(i)(j) & ""))
                     Else
                         item.SubItems.Add(Trim(dataset.Tables(0).Rows(i)(j) & ""))
@@ -110,28 +110,29 @@ Public Class HairdressingOrders
             If RecordSet.Read Then
                 Me.OrderID.Text = RecordSet.Item("单号")
                 ' MemberCard is a DropDownList, whose Text only takes a value already in Items, so
-                ' the stored card number is added first.
-                Me.MemberCard.Items.Add(RecordSet.Item("会员卡号") & "")
-                Me.MemberCard.Text = RecordSet.Item("会员卡号")
-                Me.SurplusValue.Text = RecordSet.Item("卡余额")
-                Me.CardType.Text = RecordSet.Item("卡类型")
-                Me.CarID.Text = RecordSet.Item("车牌号")
-                Me.CarType.Text = RecordSet.Item("车型")
-                Me.CmbGuestID.Text = RecordSet.Item("客户编号")
-                Me.GuestName.Text = RecordSet.Item("客户名称")
-                Me.Phone.Text = RecordSet.Item("电话")
-                Me.CarPosition.Text = RecordSet.Item("车架")
-                Me.CarEngine.Text = RecordSet.Item("引擎")
-                Me.DTInFactory.Text = RecordSet.Item("进厂时间")
-                Me.DTOutFactory.Text = RecordSet.Item("出厂时间")
-                Me.OtherExpenses.Text = RecordSet.Item("其它费用")
-                Me.CmbComputMan.Text = RecordSet.Item("结算员")
-                Me.AcceptOrderMan.Text = RecordSet.Item("接单员")
-                Me.MainFix.Text = RecordSet.Item("主修")
-                Me.AllCount.Text = RecordSet.Item("总计")
-                Me.AlreadyGetMoney.Text = RecordSet.Item("已收")
-                Me.Explain.Text = RecordSet.Item("说明")
+                ' the stored card number is added first if it is not listed yet.
+                If Not Me.MemberCard.Items.Contains(RecordSet.Item("会员卡号") & "") Then Me.MemberCard.Items.Add(RecordSet.Item("会员卡号") & "")
+                Me.MemberCard.Text = RecordSet.Item("会员卡号") & ""
+                Me.SurplusValue.Text = RecordSet.Item("卡余额") & ""
+                Me.CardType.Text = RecordSet.Item("卡类型") & ""
+                Me.CarID.Text = RecordSet.Item("车牌号") & ""
+                Me.CarType.Text = RecordSet.Item("车型") & ""
+                Me.CmbGuestID.Text = RecordSet.Item("客户编号") & ""
+                Me.GuestName.Text = RecordSet.Item("客户名称") & ""
+                Me.Phone.Text = RecordSet.Item("电话") & ""
+                Me.CarPosition.Text = RecordSet.Item("车架") & ""
+                Me.CarEngine.Text = RecordSet.Item("引擎") & ""
+                Me.DTInFactory.Text = RecordSet.Item("进厂时间") & ""
+                Me.DTOutFactory.Text = RecordSet.Item("出厂时间") & ""
+                Me.OtherExpenses.Text = RecordSet.Item("其它费用") & ""
+                Me.CmbComputMan.Text = RecordSet.Item("结算员") & ""
+                Me.AcceptOrderMan.Text = RecordSet.Item("接单员") & ""
+                Me.MainFix.Text = RecordSet.Item("主修") & ""
+                Me.AllCount.Text = RecordSet.Item("总计") & ""
+                Me.AlreadyGetMoney.Text = RecordSet.Item("已收") & ""
+                Me.Explain.Text = RecordSet.Item("说明") & ""
             End If
+            RecordSet.Close()
 
             ' '''''''''''''''''''''''''''''''''''''''
         End If
@@ -298,6 +299,7 @@ Public Class HairdressingOrders
         '''''''''''''''''''''''''''''''''''''''''''
         Access.EditHairdressingOrderMessage.FrashMaterialValue()    '更新以选择材料的金额
         Access.EditHairdressingOrderMessage.FrashObjValue() '更新项目的价格
+        RecordSet.Close()
     End Sub
 
     Private Sub HairdressingOrders_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
