@@ -71,7 +71,7 @@ Public Class HairdressingOrdersObjForSelect
             itm.SubItems.Add(Trim(Me.CmbComputStyle.Text))
             EditHairdressingOrderMessage.ListView1.Items.AddRange(New ListViewItem() {itm})
         Next
-        Dim c As Long = 0
+        Dim c As Double = 0
         ' Sums the standard price over every row in the order, not only the rows just added,
         ' skipping 赠送 rows.
         For i1 As Integer = 0 To EditHairdressingOrderMessage.ListView1.Items.Count - 1
