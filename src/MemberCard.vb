@@ -153,6 +153,7 @@ Public Class MemberCard
             ' KeyString holds the card number as it was read, apart from the editable text box.
             icform.KeyString = sole("卡号")
         End If
+        sole.Close()
     End Sub
     ''' <summary>
     ''' KeyUp also calls this, so moving the selection with the keyboard refreshes the detail panel
@@ -181,6 +182,7 @@ Public Class MemberCard
                 CmbCardType.Items.Add(sole("卡类型") & "")
                 CmbCardType.Text = sole("卡类型") & ""
             End If
+            sole.Close()
         End If
     End Sub
 
