@@ -68,11 +68,13 @@ Public Class MemberEdit
         While temp.Read
             CmbCarType.Items.Add(temp.Item("名称"))
         End While
+        temp.Close()
 
         temp = OperatData.GetRecords("select 名称 from 会员类型 ")
         CmbCardType.Items.Clear()
         While temp.Read
             CmbCardType.Items.Add(temp.Item("名称"))
         End While
+        temp.Close()
     End Sub
 End Class
