@@ -74,8 +74,9 @@ Public Class MemberFind
             While MyOleDr.Read
                 CmbMemberType.Items.Add(MyOleDr.Item("名称"))
             End While
+            MyOleDr.Close()
         Catch ex As Exception
-
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try
     End Sub
 End Class
