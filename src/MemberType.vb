@@ -142,6 +142,7 @@ Public Class MemberType
             MemberTypeEditfrm.IsAddRecord = False
             MemberTypeEditfrm.KeyString = Rs("名称") & ""
         End If
+        Rs.Close()
         MemberTypeEditfrm.ShowDialog(Me)
     End Sub
 
@@ -159,6 +160,8 @@ Public Class MemberType
             If OperatData.DeleteRecords("delete * from 会员类型 where 名称='" & Replace(KeyString, "'", "''") & "'") > 0 Then
                 Mainfrm.ToolDel.Enabled = False
                 Mainfrm.ToolEdit.Enabled = False
+                ToolDel.Enabled = False
+                ToolEdit.Enabled = False
                 Timer1.Enabled = True
             Else
                 MsgBox("无法删除记录！", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "删除")
@@ -205,6 +208,7 @@ Public Class MemberType
             MemberTypeEditfrm.IsAddRecord = False
             MemberTypeEditfrm.KeyString = Rs("名称") & ""
         End If
+        Rs.Close()
         MemberTypeEditfrm.ShowDialog(Me)
     End Sub
 
@@ -218,6 +222,8 @@ Public Class MemberType
             If OperatData.DeleteRecords("delete * from 会员类型 where 名称='" & Replace(KeyString, "'", "''") & "'") > 0 Then
                 Mainfrm.ToolDel.Enabled = False
                 Mainfrm.ToolEdit.Enabled = False
+                ToolDel.Enabled = False
+                ToolEdit.Enabled = False
                 Timer1.Enabled = True
             Else
                 MsgBox("无法删除记录！", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "删除")
