@@ -95,6 +95,7 @@ Public Class ProviderEdit
         While MyReader.Read
             CmbProviderType.Items.Add(MyReader.Item("名称"))
         End While
+        MyReader.Close()
     End Sub
 
 End Class
