@@ -61,7 +61,7 @@ Public Class ProviderListForSelect
         If ListView1.SelectedItems.Count > 0 And ButSelect.Enabled = True Then
         ElseIf ListView1.SelectedItems.Count > 0 And ButSelect.Enabled = False Then
         ElseIf ListView1.SelectedItems.Count <= 0 And ButSelect.Enabled = True Then
-        Else : ButSelect.Enabled = True
+        Else : ButSelect.Enabled = False
         End If
     End Sub
 End Class
