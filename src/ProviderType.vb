@@ -171,6 +171,7 @@ Public Class ProviderType
     End Sub
 
     Private Sub 修改EToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 修改EToolStripMenuItem.Click
+        If ListView1.FocusedItem Is Nothing Then Exit Sub
         Dim ProviderTypeFrom As New ProviderTypeEdit
         Dim sqlstr As String = "select 名称,说明 from 供应商类型 Where 名称='" & Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''") & "'"
         Dim reader As OleDbDataReader = OperatData.GetRecords(sqlstr)
@@ -182,6 +183,7 @@ Public Class ProviderType
             ProviderTypeFrom.IsAddRecord = False
             ProviderTypeFrom.KeyString = reader("名称") & ""
         End If
+        reader.Close()
         ProviderTypeFrom.ShowDialog(Me)
     End Sub
 
@@ -196,6 +198,7 @@ Public Class ProviderType
     End Sub
 
     Private Sub ToolEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolEdit.Click
+        If ListView1.FocusedItem Is Nothing Then Exit Sub
         Dim ProviderTypeFrom As New ProviderTypeEdit
         Dim sqlstr As String = "select 名称,说明 from 供应商类型 Where 名称='" & Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''") & "'"
         Dim reader As OleDbDataReader = OperatData.GetRecords(sqlstr)
@@ -205,10 +208,12 @@ Public Class ProviderType
             ProviderTypeFrom.IsAddRecord = False
             ProviderTypeFrom.KeyString = reader("名称") & ""
         End If
+        reader.Close()
         ProviderTypeFrom.ShowDialog(Me)
     End Sub
 
     Private Sub ToolDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolDel.Click
+        If ListView1.FocusedItem Is Nothing Then Exit Sub
         If MsgBox("确认要删除这条记录吗？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "删除") = MsgBoxResult.Yes Then
             Dim KeyValue As String = Trim(ListView1.FocusedItem.Text & "")
             If OperatData.DeleteRecords("delete * from 供应商类型 where 名称='" & Replace(KeyValue, "'", "''") & "'") > 0 Then
