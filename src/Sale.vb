@@ -222,6 +222,8 @@ Public Class Sale
             ' defaults.
             Access.SaleTargetForm.IsAddRecord = False
             Access.SaleTargetForm.KeyString = DtrsTarget("单号") & ""
+        Else
+            Exit Sub
         End If
         Dim fi As Integer
         Dim fj As Integer
