@@ -81,18 +81,20 @@ Public Class SaleMoneyCount
         Mainfrm.ToolPrint.Enabled = False '黑
         FillData()
         Dim ListStr As ListViewItem
-        Dim PostCount As Long = 0
+        Dim PostCount As Double = 0
         Dim PostCount2 As Long = 0
         Dim ThanCount As OleDb.OleDbDataReader = OperatData.GetRecords("select 总额 from 销售记录 ")
         While ThanCount.Read
-            ' Each addition is stored back into a Long, so fractions are rounded at every step: 0
-            ' + 12.5 gives 12.
+            ' Each addition is stored back into a Double, so fractional amounts are kept: 0
+            ' + 12.5 gives 12.5.
             PostCount = PostCount + Val(ThanCount("总额"))
         End While
+        ThanCount.Close()
         Dim TotleCoun As OleDb.OleDbDataReader = OperatData.GetRecords("select 已收 from 销售记录 ")
         While TotleCoun.Read
             PostCount2 = PostCount2 + Val(TotleCoun("已收"))
         End While
+        TotleCoun.Close()
         Dim Bt As String = "总计："
         ListStr = New ListViewItem(Bt)
 
