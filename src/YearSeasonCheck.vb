@@ -191,7 +191,9 @@ Public Class YearSeasonCheck
 
         ' The edit form's fields are filled only when a row is found. IsAddRecord False and
         ' KeyString tell it which record is being changed.
+        Dim orderNo As String = ""
         If Readerx.Read Then
+            orderNo = Readerx("单号") & ""
             SaleTargetForm.OrderID.Text = Readerx("单号") & ""
             SaleTargetForm.CmbGuestID.Items.Add(Readerx("客户编号") & "")
             SaleTargetForm.CmbGuestID.Text = Readerx("客户编号") & ""
@@ -204,7 +206,8 @@ Public Class YearSeasonCheck
             SaleTargetForm.IsAddRecord = False
             SaleTargetForm.KeyString = Readerx("单号") & ""
         End If
-        Dim sqlstr1 As String = "select 材料编号,材料名称,数量,单价,金额 from 销售记录材料 Where 单号='" & Replace(Readerx("单号") & "", "'", "''") & "'"
+        Readerx.Close()
+        Dim sqlstr1 As String = "select 材料编号,材料名称,数量,单价,金额 from 销售记录材料 Where 单号='" & Replace(orderNo, "'", "''") & "'"
         Try
             Dim da As New OleDb.OleDbDataAdapter(sqlstr1, Connection.Connect)
             Dim ds As New DataSet
