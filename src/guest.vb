@@ -163,6 +163,7 @@ Public Class guest
                 DTBrithday.Text = Tmp.Item("生日") & ""
 
             End If
+            Tmp.Close()
         End If
     End Sub
 
@@ -254,6 +255,7 @@ Public Class guest
             TmpForm.KeyString = Tmp("客户编号") & ""
 
         End If
+        Tmp.Close()
     End Sub
 
     Private Sub 添加AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 添加AToolStripMenuItem.Click
