@@ -17,7 +17,7 @@ Public Class Buy
             For fi = 0 To dtset.Tables(0).Rows.Count - 1
                 CrTemp = New ListViewItem(Trim(dtset.Tables(0).Rows(fi).Item(0)), fi)
                 For fj = 1 To dtset.Tables(0).Columns.Count - 1
-                    If IsNumeric(Trim(dtset.Tables(0).Rows(fi).Item(fj) & "")) Then
+                    If dtset.Tables(0).Columns(fj).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(dtset.Tables(0).Rows(fi).Item(fj) & "")) Then
                         CrTemp.SubItems.Add(CDbl(dtset.Tables(0).Rows(fi).Item(fj) & ""))
                     Else
                         CrTemp.SubItems.Add(Trim(dtset.Tables(0).Rows(fi).Item(fj) & ""))

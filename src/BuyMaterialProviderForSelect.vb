@@ -28,9 +28,9 @@ Public Class BuyMaterialProviderForSelect
                 Dim str As String = Trim(DataSet.Tables(0).Rows(i).Item(0) & "")
                 curRowData = New ListViewItem(str, i)
                 For j = 1 To DataSet.Tables(0).Columns.Count - 1
-                    ' Values that parse as numbers are rewritten through CDbl, so "007" shows as
-                    ' "7"; the supplier number in column 0 is only trimmed.
-                    If IsNumeric(Trim(DataSet.Tables(0).Rows(i).Item(j) & "")) Then
+                    ' Numbers outside text columns are rewritten through CDbl; text such as "007"
+                    ' keeps its zeros, and the supplier number in column 0 is only trimmed.
+                    If DataSet.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(DataSet.Tables(0).Rows(i).Item(j) & "")) Then
                         curRowData.SubItems.Add(CStr(CDbl(DataSet.Tables(0).Rows(i).Item(j) & "")))
                     Else
                         curRowData.SubItems.Add(Trim(DataSet.Tables(0).Rows(i).Item(j) & ""))

@@ -21,7 +21,7 @@ Public Class BuyMoneyCount
                 Dim ii As Integer
                 For ii = 1 To IfoDataSet.Tables(0).Columns.Count - 1
                     ' Appending "" turns a null sum into an empty cell.
-                    If IsNumeric(Trim(IfoDataSet.Tables(0).Rows(i).Item(ii) & "")) Then
+                    If IfoDataSet.Tables(0).Columns(ii).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(IfoDataSet.Tables(0).Rows(i).Item(ii) & "")) Then
                         ly.SubItems.Add(CStr(CDbl(IfoDataSet.Tables(0).Rows(i).Item(ii) & "")))
                     Else
                         ly.SubItems.Add(Trim(IfoDataSet.Tables(0).Rows(i).Item(ii) & ""))

@@ -102,9 +102,9 @@ Public Class Car
                 Field = Trim(ItemData.Tables(0).Rows(ItemNum)(0))
                 LvHeader = New System.Windows.Forms.ListViewItem(Field, ItemNum)
                 For SubItemNum = 1 To ItemData.Tables(0).Columns.Count - 1
-                    ' Values that look numeric go through CDbl, so the list shows "007" as "7" and
-                    ' "1.50" as "1.5". Non-numeric values are only trimmed.
-                    If IsNumeric(Trim(ItemData.Tables(0).Rows(ItemNum)(SubItemNum) & "")) Then
+                    ' Numbers outside text columns go through CDbl, so 1.50 shows as 1.5. Text,
+                    ' such as "007", is only trimmed.
+                    If ItemData.Tables(0).Columns(SubItemNum).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(ItemData.Tables(0).Rows(ItemNum)(SubItemNum) & "")) Then
                         LvHeader.SubItems.Add(CDbl(ItemData.Tables(0).Rows(ItemNum)(SubItemNum) & ""))
                     Else
                         LvHeader.SubItems.Add(Trim(ItemData.Tables(0).Rows(ItemNum)(SubItemNum) & ""))

@@ -23,9 +23,9 @@ Public Class CarIDPioneer
                 TempString = Trim(ds.Tables(0).Rows(i).Item(0))
                 LVItm = New ListViewItem(TempString, i)
                 For J = 1 To ds.Tables(0).Columns.Count - 1
-                    ' Any note that parses as a number is stored as a Double, so "007" shows as
-                    ' "7" and "1.50" shows as "1.5".
-                    If IsNumeric(Trim(ds.Tables(0).Rows(i).Item(J) & "")) Then
+                    ' A number outside the text columns is shown as a Double, so 1.50 shows as
+                    ' 1.5; a note "007" keeps its zeros.
+                    If ds.Tables(0).Columns(J).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(ds.Tables(0).Rows(i).Item(J) & "")) Then
                         LVItm.SubItems.Add(CDbl(ds.Tables(0).Rows(i).Item(J) & ""))
                     Else
                         LVItm.SubItems.Add(Trim(ds.Tables(0).Rows(i).Item(J) & ""))

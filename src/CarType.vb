@@ -23,9 +23,9 @@ Public Class CarType
                 sCode = Trim(MyDs.Tables(0).Rows(x).Item(0))
                 MyItem = New ListViewItem(sCode, x)
                 For y = 1 To MyDs.Tables(0).Columns.Count - 1
-                    ' Appending "" turns DBNull into an empty string. Numeric-looking values are
-                    ' reformatted through CDbl, so "12.50" shows as "12.5".
-                    If IsNumeric(Trim(MyDs.Tables(0).Rows(x).Item(y) & "")) Then
+                    ' Appending "" turns DBNull into an empty string. Numbers outside text
+                    ' columns are reformatted through CDbl, so 12.50 shows as 12.5.
+                    If MyDs.Tables(0).Columns(y).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(MyDs.Tables(0).Rows(x).Item(y) & "")) Then
                         MyItem.SubItems.Add(CStr(CDbl(MyDs.Tables(0).Rows(x).Item(y) & "")))
                     Else
                         MyItem.SubItems.Add(Trim(MyDs.Tables(0).Rows(x).Item(y) & ""))

@@ -25,7 +25,7 @@ Public Class Check
                     For J = 1 To DataSet.Tables(0).Columns.Count - 1
                         ' Numeric cells go through CDbl, so a stored "12.50" is listed as "12.5".
                         ' Null cells become empty strings through the & "" concatenation.
-                        If IsNumeric(Trim$(DataSet.Tables(0).Rows(I).Item(J) & "")) = True Then
+                        If DataSet.Tables(0).Columns(J).DataType IsNot GetType(String) AndAlso IsNumeric(Trim$(DataSet.Tables(0).Rows(I).Item(J) & "")) = True Then
                             Item.SubItems.Add(CStr(CDbl(DataSet.Tables(0).Rows(I).Item(J) & "")))
                         Else
                             Item.SubItems.Add(Trim$(DataSet.Tables(0).Rows(I).Item(J) & ""))

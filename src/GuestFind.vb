@@ -49,9 +49,9 @@ Public Class GuestFind
             For i = 0 To myDataSet.Tables(0).Rows.Count - 1
                 Dim listitem As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(Trim(myDataSet.Tables(0).Rows(i).Item(0)), i)
                 For j = 1 To myDataSet.Tables(0).Columns.Count - 1
-                    ' Appending "" turns a DBNull into an empty string. Numeric-looking text goes
-                    ' through CDbl, so a stored "007" is listed as "7".
-                    If IsNumeric(Trim(myDataSet.Tables(0).Rows(i).Item(j) & "")) Then
+                    ' Appending "" turns a DBNull into an empty string. Numbers outside text
+                    ' columns go through CDbl; a stored "007" is listed as "007".
+                    If myDataSet.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(myDataSet.Tables(0).Rows(i).Item(j) & "")) Then
                         listitem.SubItems.Add(CDbl(myDataSet.Tables(0).Rows(i).Item(j) & ""))
                     Else
                         listitem.SubItems.Add(Trim(myDataSet.Tables(0).Rows(i).Item(j) & ""))

@@ -18,9 +18,9 @@ Public Class GuestListForSelect
                 tempstr = Trim(ds.Tables(0).Rows(i).Item(0))
                 Item = New ListViewItem(tempstr, i)
                 For k = 1 To ds.Tables(0).Columns.Count - 1
-                    ' Appending "" turns a null field into "". Numeric text goes through CDbl, so
-                    ' "007" shows as 7.
-                    If IsNumeric(Trim(ds.Tables(0).Rows(i).Item(k) & "")) Then
+                    ' Appending "" turns a null field into "". Numbers outside text columns go
+                    ' through CDbl; text such as "007" shows as it is stored.
+                    If ds.Tables(0).Columns(k).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(ds.Tables(0).Rows(i).Item(k) & "")) Then
                         Item.SubItems.Add(CDbl(ds.Tables(0).Rows(i).Item(k) & ""))
                     Else
                         Item.SubItems.Add(Trim(ds.Tables(0).Rows(i).Item(k) & ""))

@@ -22,7 +22,7 @@ Public Class HairdressingMaterial
                 For tmpField As Integer = 1 To dsUser.Tables(0).Columns.Count - 1
                     ' & "" turns a DBNull into an empty string. Numeric values pass through CDbl,
                     ' so a stored "12.50" shows as 12.5.
-                    If IsNumeric(Trim(dsUser.Tables(0).Rows(i)(tmpField) & "")) Then
+                    If dsUser.Tables(0).Columns(tmpField).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(dsUser.Tables(0).Rows(i)(tmpField) & "")) Then
                         tmpArr.SubItems.Add(CDbl(dsUser.Tables(0).Rows(i)(tmpField) & ""))
                     Else
                         tmpArr.SubItems.Add(Trim(dsUser.Tables(0).Rows(i)(tmpField) & ""))

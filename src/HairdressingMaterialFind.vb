@@ -39,7 +39,7 @@ Public Class HairdressingMaterialFind
                 FillDataListViewItem = New ListViewItem(strText, i)
                 For j = 1 To FillDataDataSet.Tables(0).Columns.Count - 1
                     ' Numeric text is shown via Double, so "12.50" appears as 12.5.
-                    If IsNumeric(Trim(FillDataDataSet.Tables(0).Rows(i).Item(j) & "")) Then
+                    If FillDataDataSet.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(FillDataDataSet.Tables(0).Rows(i).Item(j) & "")) Then
                         FillDataListViewItem.SubItems.Add(CDbl(FillDataDataSet.Tables(0).Rows(i).Item(j) & ""))
                     Else
                         FillDataListViewItem.SubItems.Add(Trim(FillDataDataSet.Tables(0).Rows(i).Item(j) & ""))

@@ -15,7 +15,7 @@ Public Class HairdressingMaterialListForSelect
                 Dim j As Integer
                 For j = 1 To ds.Tables(0).Columns.Count - 1
                     ' Numeric cells pass through CDbl, so "35.50" displays as 35.5.
-                    If IsNumeric(Trim(ds.Tables(0).Rows(i).Item(j) & "")) = True Then
+                    If ds.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(ds.Tables(0).Rows(i).Item(j) & "")) = True Then
                         ListItems.SubItems.Add(CDbl(ds.Tables(0).Rows(i).Item(j) & ""))
                     Else
                         ListItems.SubItems.Add(Trim(ds.Tables(0).Rows(i).Item(j) & ""))

@@ -14,9 +14,9 @@ Public Class HairdressingObj
                 Dim ObjStr As String = Trim(DtSet.Tables(0).Rows(i)(0))
                 Dim objitem As New ListViewItem(ObjStr, i)
                 For j = 1 To DtSet.Tables(0).Columns.Count - 1 ' 循环列     
-                    ' Numeric text goes through Double before display, so formatting is lost:
-                    ' "120.50" shows as "120.5" and "080" as "80".
-                    If IsNumeric(Trim(DtSet.Tables(0).Rows(i)(j) & "")) Then
+                    ' Numbers outside text columns go through Double before display, so 120.50
+                    ' shows as 120.5; text such as "080" is kept.
+                    If DtSet.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(DtSet.Tables(0).Rows(i)(j) & "")) Then
                         objitem.SubItems.Add(CType(DtSet.Tables(0).Rows(i)(j) & "", Double))
                     Else
                         objitem.SubItems.Add(Trim(DtSet.Tables(0).Rows(i)(j) & ""))
@@ -228,7 +228,7 @@ Public Class HairdressingObj
                 Dim ObjStr As String = Trim(DtSet.Tables(0).Rows(i)(0))
                 Dim objitem As New ListViewItem(ObjStr, i)
                 For j = 1 To DtSet.Tables(0).Columns.Count - 1 ' 循环列     
-                    If IsNumeric(Trim(DtSet.Tables(0).Rows(i)(j) & "")) Then
+                    If DtSet.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(DtSet.Tables(0).Rows(i)(j) & "")) Then
                         objitem.SubItems.Add(CType(DtSet.Tables(0).Rows(i)(j) & "", Double))
                     Else
                         objitem.SubItems.Add(Trim(DtSet.Tables(0).Rows(i)(j) & ""))

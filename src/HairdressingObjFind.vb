@@ -26,7 +26,7 @@ Public Class HairdressingObjFind
                 For I As Integer = 1 To ad.Tables(0).Columns.Count - 1
                     ' Appending "" turns DBNull into empty text; numeric text goes through CDbl,
                     ' so "12.50" shows as 12.5.
-                    If IsNumeric(Trim(ad.Tables(0).Rows(j).Item(I) & "")) Then
+                    If ad.Tables(0).Columns(I).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(ad.Tables(0).Rows(j).Item(I) & "")) Then
                         ls.SubItems.Add(CDbl(ad.Tables(0).Rows(j).Item(I) & ""))
                     Else
                         ls.SubItems.Add(Trim(ad.Tables(0).Rows(j).Item(I) & ""))

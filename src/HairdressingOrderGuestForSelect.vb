@@ -16,9 +16,9 @@ Public Class HairdressingOrderGuestForSelect
                 tValue = Trim(dsOrder.Tables(0).Rows(i).Item(0))
                 Dim LvItem As New ListViewItem(tValue, i)
                 For j = 1 To dsOrder.Tables(0).Columns.Count - 1
-                    ' Numeric-looking values pass through CDbl, so a remark "1.50" shows as "1.5"
-                    ' and "007" as "7".
-                    If IsNumeric(Trim(dsOrder.Tables(0).Rows(i).Item(j) & "")) Then
+                    ' Numbers outside text columns pass through CDbl; a remark "1.50" or "007"
+                    ' shows as it is stored.
+                    If dsOrder.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(dsOrder.Tables(0).Rows(i).Item(j) & "")) Then
                         LvItem.SubItems.Add(CDbl(dsOrder.Tables(0).Rows(i).Item(j) & ""))
                     Else
                         LvItem.SubItems.Add(Trim(dsOrder.Tables(0).Rows(i).Item(j) & ""))

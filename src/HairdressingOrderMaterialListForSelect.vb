@@ -31,7 +31,7 @@ Public Class HairdressingOrderMaterialListForSelect
                 mStr = Trim(mDataSet.Tables(0).Rows(I)(0))
                 newItem = New ListViewItem(mStr, I)
                 For J = 1 To mDataSet.Tables(0).Columns.Count - 1
-                    If IsNumeric(Trim((mDataSet.Tables(0).Rows(I)(J) & ""))) Then
+                    If mDataSet.Tables(0).Columns(J).DataType IsNot GetType(String) AndAlso IsNumeric(Trim((mDataSet.Tables(0).Rows(I)(J) & ""))) Then
                         ' Numeric values go through CDbl so they show without padding, for example
                         ' "12.50" becomes "12.5".
                         newItem.SubItems.Add(CStr(CDbl(mDataSet.Tables(0).Rows(I)(J) & "")))

@@ -260,7 +260,7 @@ Public Class HairdressingOrders
                 Dim tmp As String = Trim(dataset.Tables(0).Rows(i)(0))
                 Dim item As New ListViewItem(tmp, i)
                 For j As Integer = 1 To dataset.Tables(0).Columns.Count - 1
-                    If IsNumeric(Trim(dataset.Tables(0).Rows(i)(j) & "")) Then
+                    If dataset.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(dataset.Tables(0).Rows(i)(j) & "")) Then
                         item.SubItems.Add(CDbl(dataset.Tables(0).Rows(i)(j) & ""))
                     Else
                         item.SubItems.Add(Trim(dataset.Tables(0).Rows(i)(j) & ""))
@@ -285,7 +285,7 @@ Public Class HairdressingOrders
                 Dim tmp As String = Trim(dataset.Tables(0).Rows(i)(0))
                 Dim item As New ListViewItem(tmp, i)
                 For j As Integer = 1 To dataset.Tables(0).Columns.Count - 1
-                    If IsNumeric(Trim(dataset.Tables(0).Rows(i)(j) & "")) Then
+                    If dataset.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(dataset.Tables(0).Rows(i)(j) & "")) Then
                         item.SubItems.Add(CDbl(dataset.Tables(0).Rows(i)(j) & ""))
                     Else
                         item.SubItems.Add(Trim(dataset.Tables(0).Rows(i)(j) & ""))

@@ -19,7 +19,7 @@ Public Class HairdressingOrdersObjForSelect
                 Dim sCompcode As String = Trim(dtMaterial.Tables(0).Rows(i).Item(0))
                 Dim itm As New ListViewItem(sCompcode, i)
                 For j As Integer = 1 To dtMaterial.Tables(0).Columns.Count - 1
-                    If IsNumeric(Trim(dtMaterial.Tables(0).Rows(i).Item(j) & "")) Then
+                    If dtMaterial.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(dtMaterial.Tables(0).Rows(i).Item(j) & "")) Then
                         itm.SubItems.Add(CDbl(dtMaterial.Tables(0).Rows(i).Item(j) & ""))
                     Else
                         itm.SubItems.Add(Trim(dtMaterial.Tables(0).Rows(i).Item(j) & ""))

@@ -19,9 +19,9 @@ Public Class InWaSurplus
                 t = Trim(ds.Tables(0).Rows(i)(0))
                 item = New ListViewItem(t, i)
                 For j = 1 To ds.Tables(0).Columns.Count - 1
-                    ' Appending "" turns DBNull into an empty string; numeric text is normalised
-                    ' through CDbl, so "05.0" shows as "5".
-                    If IsNumeric(Trim(ds.Tables(0).Rows(i)(j) & "")) Then
+                    ' Appending "" turns DBNull into an empty string; numbers outside text columns
+                    ' are normalised through CDbl, so 5.0 shows as 5.
+                    If ds.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(ds.Tables(0).Rows(i)(j) & "")) Then
                         item.SubItems.Add(CStr(CDbl(ds.Tables(0).Rows(i)(j) & "")))
                     Else
                         item.SubItems.Add(Trim(ds.Tables(0).Rows(i)(j) & ""))

@@ -23,7 +23,7 @@ Public Class MemberCard
                 For j = 1 To ds.Tables(0).Columns.Count - 1
                     ' Appending "" turns DBNull into an empty string. Numeric text is shown
                     ' through CDbl, so a discount stored as "0.80" shows as "0.8".
-                    If IsNumeric(Trim(ds.Tables(0).Rows(i).Item(j) & "")) Then
+                    If ds.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(ds.Tables(0).Rows(i).Item(j) & "")) Then
                         lvFirstItem.SubItems.Add(CStr(CDbl(ds.Tables(0).Rows(i).Item(j) & "")))
                     Else
                         lvFirstItem.SubItems.Add(Trim(ds.Tables(0).Rows(i).Item(j) & ""))

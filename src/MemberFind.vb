@@ -45,9 +45,9 @@ Public Class MemberFind
                 Dim ListItem As New ListViewItem(Str, i)
                 For j As Integer = 1 To MyDs.Tables(0).Columns.Count - 1
                     '判断是否为数字
-                    If IsNumeric(Trim(MyDs.Tables(0).Rows(i).Item(j) & "")) Then
-                        ' Adding "" turns a null cell into empty text. Numeric text goes through
-                        ' Double, so "007" shows as 7.
+                    If MyDs.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(MyDs.Tables(0).Rows(i).Item(j) & "")) Then
+                        ' Adding "" turns a null cell into empty text. Numbers outside text
+                        ' columns go through Double; text such as "007" shows as it is stored.
                         ListItem.SubItems.Add(CDbl(MyDs.Tables(0).Rows(i).Item(j) & ""))
                     Else
                         ListItem.SubItems.Add(Trim(MyDs.Tables(0).Rows(i).Item(j) & ""))

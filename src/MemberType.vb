@@ -13,9 +13,9 @@ Public Class MemberType
                 Dim str As String = Trim(ds.Tables(0).Rows(n)(0))
                 Dim item As New ListViewItem(str, n)
                 For m As Integer = 1 To ds.Tables(0).Columns.Count - 1
-                    ' Appending "" turns DBNull into an empty string. A note that looks numeric is
-                    ' added as a Double, so "007" shows as "7".
-                    If IsNumeric(Trim(ds.Tables(0).Rows(n)(m) & "")) Then
+                    ' Appending "" turns DBNull into an empty string. Numbers outside text
+                    ' columns are added as a Double; a note "007" shows as "007".
+                    If ds.Tables(0).Columns(m).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(ds.Tables(0).Rows(n)(m) & "")) Then
                         item.SubItems.Add(CDbl(ds.Tables(0).Rows(n)(m) & ""))
                     Else
                         item.SubItems.Add(Trim(ds.Tables(0).Rows(n)(m) & ""))

@@ -32,9 +32,9 @@ Public Class Provider
                 Dim itemx As ListViewItem = New ListViewItem(ColItem, row)
                 For i = 1 To ds.Tables(0).Columns.Count - 1
                     ' Appending "" turns a DBNull into an empty string before the test.
-                    ' Number-like text is passed through CDbl, so "007" shows as "7" and "12.50"
-                    ' as "12.5".
-                    If IsNumeric(Trim(ds.Tables(0).Rows(row)(i) & "")) Then
+                    ' Numbers outside text columns pass through CDbl, so 12.50 shows as 12.5;
+                    ' text such as "007" keeps its zeros.
+                    If ds.Tables(0).Columns(i).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(ds.Tables(0).Rows(row)(i) & "")) Then
                         itemx.SubItems.Add(CStr(CDbl(ds.Tables(0).Rows(row)(i) & "")))
                     Else
                         itemx.SubItems.Add(Trim(ds.Tables(0).Rows(row)(i) & ""))

@@ -19,9 +19,9 @@ Public Class ProviderListForSelect
                 Dim sCarID As String = Trim(set1.Tables(0).Rows(i).Item(0))     '获取供应商编号
                 Dim lvItem As New ListViewItem(sCarID, i)
                 For j = 1 To set1.Tables(0).Columns.Count - 1
-                    ' Numeric text is stored via CDbl, so "007" shows as 7; & "" turns a null into
-                    ' empty text.
-                    If IsNumeric(Trim(set1.Tables(0).Rows(i).Item(j) & "")) = True Then
+                    ' Numbers outside text columns go through CDbl; text such as "007" shows as 007;
+                    ' & "" turns a null into empty text.
+                    If set1.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(set1.Tables(0).Rows(i).Item(j) & "")) = True Then
                         lvItem.SubItems.Add(CDbl(set1.Tables(0).Rows(i).Item(j) & ""))
                     Else
                         lvItem.SubItems.Add(Trim(set1.Tables(0).Rows(i).Item(j) & ""))

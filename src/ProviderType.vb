@@ -18,9 +18,9 @@ Public Class ProviderType
                 Dim s As String = Trim(ds.Tables(0).Rows(i)(0))
                 lvi = New ListViewItem(s, i)
                 For j = 1 To ds.Tables(0).Columns.Count - 1
-                    If IsNumeric(Trim(ds.Tables(0).Rows(i)(j) & "")) Then
-                        ' The Double round trip rewrites numeric notes when shown, for example
-                        ' "007" becomes "7" and "1.50" becomes "1.5".
+                    If ds.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(ds.Tables(0).Rows(i)(j) & "")) Then
+                        ' The Double round trip rewrites numbers outside text columns, for example
+                        ' 1.50 becomes 1.5; a note "007" keeps its zeros.
                         lvi.SubItems.Add(CType(ds.Tables(0).Rows(i)(j) & "", Double))
                     Else
                         lvi.SubItems.Add(Trim(ds.Tables(0).Rows(i)(j) & ""))

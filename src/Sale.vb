@@ -22,7 +22,7 @@ Public Class Sale
                 For fj = 1 To dtset.Tables(0).Columns.Count - 1
                     ' Appending "" turns DBNull into an empty string. Numeric text is shown
                     ' through CDbl, so "120.50" appears as 120.5.
-                    If IsNumeric(Trim(dtset.Tables(0).Rows(fi).Item(fj) & "")) Then
+                    If dtset.Tables(0).Columns(fj).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(dtset.Tables(0).Rows(fi).Item(fj) & "")) Then
                         CrTemp.SubItems.Add(CDbl(dtset.Tables(0).Rows(fi).Item(fj) & ""))
                     Else
                         CrTemp.SubItems.Add(Trim(dtset.Tables(0).Rows(fi).Item(fj) & ""))
@@ -242,7 +242,7 @@ Public Class Sale
                 CrKey = Trim(dtset.Tables(0).Rows(fi).Item(0))
                 CrTemp = New ListViewItem(CrKey, fi)
                 For fj = 1 To dtset.Tables(0).Columns.Count - 1
-                    If IsNumeric(Trim(dtset.Tables(0).Rows(fi).Item(fj) & "")) Then
+                    If dtset.Tables(0).Columns(fj).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(dtset.Tables(0).Rows(fi).Item(fj) & "")) Then
                         CrTemp.SubItems.Add(CDbl(dtset.Tables(0).Rows(fi).Item(fj) & ""))
                     Else
                         CrTemp.SubItems.Add(Trim(dtset.Tables(0).Rows(fi).Item(fj) & ""))

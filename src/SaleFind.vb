@@ -50,7 +50,7 @@ Public Class SaleFind
                 For N As Integer = 1 To ds.Tables(0).Columns.Count - 1
                     ' A null cell becomes "" through & "", which is not numeric and takes the text
                     ' branch.
-                    If IsNumeric(Trim(ds.Tables(0).Rows(M).Item(N) & "")) Then
+                    If ds.Tables(0).Columns(N).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(ds.Tables(0).Rows(M).Item(N) & "")) Then
                         ListItem.SubItems.Add(CDbl(ds.Tables(0).Rows(M).Item(N) & ""))
                     Else
                         ListItem.SubItems.Add(Trim(ds.Tables(0).Rows(M).Item(N) & ""))

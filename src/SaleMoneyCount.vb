@@ -26,7 +26,7 @@ Public Class SaleMoneyCount
                 For j = 1 To Ds.Tables(0).Columns.Count - 1
                     ' Appending "" turns a null sum into empty text; numeric sums are shown as
                     ' Double, so 12.50 displays as 12.5.
-                    If IsNumeric(Trim(Ds.Tables(0).Rows(i).Item(j) & "")) Then
+                    If Ds.Tables(0).Columns(j).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(Ds.Tables(0).Rows(i).Item(j) & "")) Then
                         lsv.SubItems.Add(CDbl(Ds.Tables(0).Rows(i).Item(j) & ""))
                     Else
                         lsv.SubItems.Add(Trim(Ds.Tables(0).Rows(i).Item(j) & ""))
