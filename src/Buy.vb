@@ -121,6 +121,7 @@ Public Class Buy
             Access.BuyTargetForm.IsAddRecord = False
             Access.BuyTargetForm.KeyString = Target("单号") & ""
         End If
+        Target.Close()
         Dim Lines As DataTable = OperatData.GetDataTable("select 材料编号,材料名称,数量,单价,金额 from 采购配件材料 Where 单号=?", Key)
         Access.BuyTargetForm.ListView1.Items.Clear()
         For Each Line As DataRow In Lines.Rows

@@ -80,6 +80,7 @@ Public Class BuyEdit
         Do While MyDataReader.Read = True
             CmbDutyMan.Items.Add(MyDataReader("姓名"))
         Loop
+        MyDataReader.Close()
     End Sub
     Private Sub Browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Browse.Click
         Dim frm As New BuyMaterialListForSelect()

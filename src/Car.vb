@@ -184,6 +184,7 @@ Public Class Car
                 DTNextInsurance.Text = DataReader("下次保险日")
                 Explain.Text = DataReader("备注")
             End If
+            DataReader.Close()
         End If
 
     End Sub
@@ -304,6 +305,7 @@ Public Class Car
             ' KeyString keeps the plate as it was read, separate from the editable CarID box.
             editform.KeyString = DataReader("车牌号")
         End If
+        DataReader.Close()
     End Sub
     '=======================================================================================================
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged

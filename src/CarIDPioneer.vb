@@ -170,6 +170,7 @@ Public Class CarIDPioneer
             ' Pioneer field.
             CarIDPioneerEdit.KeyString = RecSet.Item("车牌前导") & ""
         End If
+        RecSet.Close()
         CarIDPioneerEdit.ShowDialog(Me)
     End Sub
 
@@ -217,6 +218,7 @@ Public Class CarIDPioneer
             CarIDPioneerEdit.IsAddRecord = False
             CarIDPioneerEdit.KeyString = RecSet.Item("车牌前导") & ""
         End If
+        RecSet.Close()
         CarIDPioneerEdit.ShowDialog(Me)
     End Sub
 

@@ -27,12 +27,14 @@ Public Class EditCar
         Do While TmpRow.Read()
             CmbCarType.Items.Add(TmpRow.Item("名称"))
         Loop
+        TmpRow.Close()
 
         TmpRow = OperatData.GetRecords("select 名称 from 客户类型 ")                     '   获取客户类型信息   
         GuestType.Items.Clear()
         Do While TmpRow.Read()
             GuestType.Items.Add(TmpRow.Item("名称"))
         Loop
+        TmpRow.Close()
         ' 1900-01-01 is the MinDate given to this picker in the designer.
         DTDriverBrith.Value = New Date(1900, 1, 1)                         '   复位时间为1900年
     End Sub

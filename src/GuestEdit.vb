@@ -50,5 +50,6 @@ Public Class GuestEdit
         While MyReader.Read
             CmbGuestType.Items.Add(MyReader.Item("名称"))
         End While
+        MyReader.Close()
     End Sub
 End Class

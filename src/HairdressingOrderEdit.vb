@@ -163,6 +163,7 @@ Public Class HairdressingOrderEdit
             Me.MainFix.Items.Add(tempRecord("姓名"))
             Me.CmbComputMan.Items.Add(tempRecord("姓名"))
         Loop
+        tempRecord.Close()
         Me.Timer1.Enabled = False
 
     End Sub

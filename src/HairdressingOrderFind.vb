@@ -22,6 +22,7 @@ Public Class HairdressingOrderFind
             MainFix.Items.Add(TempData("姓名"))
             CmbComputMan.Items.Add(TempData("姓名"))
         Loop
+        TempData.Close()
         Timer1.Enabled = False
     End Sub
 #Region "查找美容记录"

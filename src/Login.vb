@@ -11,6 +11,7 @@ Public Class Login
         While Reader.Read
             CmbUserName.Items.Add(Reader("姓名"))
         End While
+        Reader.Close()
     End Sub
 
     Private Sub ButOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButOK.Click

@@ -175,6 +175,7 @@ Public Class Provider
             NewFee.KeyString = myRecord("供应商编号")
 
         End If
+        myRecord.Close()
     End Sub
 
     Private Sub Provider_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -222,6 +223,7 @@ Public Class Provider
                 Explain.Text = myRecord("备注")
 
             End If
+            myRecord.Close()
         End If
     End Sub
 

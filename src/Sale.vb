@@ -149,6 +149,7 @@ Public Class Sale
             DTHappen.Text = dtrs("日期") & ""
             Explain.Text = dtrs("说明") & ""
         End If
+        dtrs.Close()
     End Sub
 
     Private Sub ListView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp
@@ -233,6 +234,7 @@ Public Class Sale
         Dim CrTemp As System.Windows.Forms.ListViewItem
         Dim CrKey As String
         sql = "select 材料编号,材料名称,数量,单价,金额 from 销售记录材料 Where 单号='" & Replace(DtrsTarget("单号") & "", "'", "''") & "'"
+        DtrsTarget.Close()
         Try
             oleadp = New OleDb.OleDbDataAdapter(sql, Access.Connection.Connect)
             dtset = New DataSet

@@ -76,6 +76,7 @@ Public Class SaleEdit
             CmbDutyMan.Items.Add(RecordD("姓名"))
 
         End While
+        RecordD.Close()
 
     End Sub
 

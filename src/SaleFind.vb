@@ -75,6 +75,7 @@ Public Class SaleFind
             Do While ColorDR.Read
                 CmbDutyMan.Items.Add(ColorDR("姓名"))
             Loop
+            ColorDR.Close()
         Catch Except As Exception
 
         End Try
