@@ -31,8 +31,8 @@ Public Class Buy
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         Timer1.Enabled = False
+        FillData()
     End Sub
 
     ''' <summary>Load and every activation hand this window's menu items to the main toolbar.</summary>

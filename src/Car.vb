@@ -124,12 +124,12 @@ Public Class Car
     End Sub
     '刚进入窗口添加
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        '将数据库中的记录加入到列表中
-        FillData()
         ' Timer1 is enabled in the designer, so the first tick loads the list after the form
         ' appears. Refresh and delete re-enable it, and switching it off here makes each enabling
         ' reload the list once.
         Timer1.Enabled = False      '禁止定时器的动作
+        '将数据库中的记录加入到列表中
+        FillData()
     End Sub
 
     '==========================================ListView操作=============================================

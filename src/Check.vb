@@ -43,10 +43,10 @@ Public Class Check
     End Sub
     '定时器
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
-        ' Timer1 starts enabled, so the first tick loads the list once and then stops. Refresh and
+        ' Timer1 starts enabled, so the first tick stops it and loads the list once. Refresh and
         ' delete re-enable it to reload on the next tick.
         Timer1.Enabled = False
+        FillData()
     End Sub
 
     Private Sub Check_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated

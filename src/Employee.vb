@@ -38,11 +38,11 @@ Public Class Employee
     '定时器
     '-------------------------------------------------------------------------------------
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ' Timer1 starts enabled, so the first tick after the form opens loads the list. It then
-        ' turns itself off. Setting Timer1.Enabled = True elsewhere asks for one more reload on
+        ' Timer1 starts enabled, so the first tick after the form opens turns it off and loads
+        ' the list. Setting Timer1.Enabled = True elsewhere asks for one more reload on
         ' the next tick.
-        Call FillData()
         Timer1.Enabled = False
+        Call FillData()
     End Sub
 
     '-------------------------------------------------------------------------------------

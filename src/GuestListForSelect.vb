@@ -43,8 +43,8 @@ Public Class GuestListForSelect
     ''' The timer starts enabled, so the list loads once on the first tick, then the timer stops.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Call FillData()
         Timer1.Enabled = False
+        Call FillData()
     End Sub
 
     Private Sub ButSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSelect.Click

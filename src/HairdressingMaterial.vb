@@ -41,8 +41,8 @@ Public Class HairdressingMaterial
     ''' switches itself off. Delete and refresh re-enable it to reload exactly once.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Call FillData()
         Me.Timer1.Enabled = False
+        Call FillData()
     End Sub
 
     ''' <summary>

@@ -30,13 +30,13 @@ Public Class HairdressingObj
     End Sub
 
     ''' <summary>
-    ''' Timer1 starts enabled, so the list is filled once on the first tick after the form appears,
-    ''' and the timer then switches itself off. Refresh and delete reload the list by enabling it
+    ''' Timer1 starts enabled, so the first tick after the form appears switches the timer off and
+    ''' fills the list once. Refresh and delete reload the list by enabling it
     ''' again rather than calling FillData directly.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
-        FillData()
         Timer1.Enabled = False
+        FillData()
     End Sub
 
     Private Sub HairdressingObj_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated

@@ -33,11 +33,11 @@ Public Class HairdressingOrderGuestForSelect
 
 
     ''' <summary>
-    ''' Runs once after the form opens: the first tick loads the list and then stops the timer.
+    ''' Runs once after the form opens: the first tick stops the timer and loads the list.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()   '填充ListView
         Timer1.Enabled = False
+        FillData()   '填充ListView
     End Sub
 
     Private Sub ListView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp

@@ -50,9 +50,9 @@ Public Class HairdressingOrderMaterialListForSelect
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         '延时使窗体启于最佳位置
-        FillData()
-        ' The list is filled once after the form is shown, then the timer stops.
+        ' The timer stops, then the list is filled once after the form is shown.
         Timer1.Enabled = False
+        FillData()
     End Sub
 
     Private Sub ListView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp

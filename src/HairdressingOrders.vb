@@ -40,11 +40,11 @@ Public Class HairdressingOrders
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        '填充数据
-        FillData()
         ' The timer acts as a one-shot reload. It is enabled in the designer for the first load,
         ' and refresh and delete re-enable it to load the list again.
         Timer1.Enabled = False  'Timer1 设置为慢循环，禁止它
+        '填充数据
+        FillData()
     End Sub
     Private Sub HairdressingOrders_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Activation repeats the wiring from Load, so the main form's menu and toolbar act on

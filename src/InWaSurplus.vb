@@ -39,10 +39,10 @@ Public Class InWaSurplus
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
-        Me.FillData()
         ' Timer1 starts enabled and switches itself off, so this load runs once, after the form is
         ' created.
         Me.Timer1.Enabled = False
+        Me.FillData()
 
         Dim i As Integer
         For i = 0 To Me.ListView1.Items.Count - 1

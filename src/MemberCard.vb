@@ -43,8 +43,8 @@ Public Class MemberCard
     ''' form opens, anything wanting a reload sets Enabled to True, and each tick turns it back off.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Call FillData()
         Timer1.Enabled = False
+        Call FillData()
     End Sub
 
     ''' <summary>

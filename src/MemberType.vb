@@ -30,12 +30,12 @@ Public Class MemberType
 
     ''' <summary>
     ''' Timer1 is a one-shot reload. Setting Enabled to True requests a refresh, and the tick
-    ''' reloads and then switches itself off. The designer enables it, so the list first loads just
+    ''' switches itself off and reloads. The designer enables it, so the list first loads just
     ''' after the form opens.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         Timer1.Enabled = False
+        FillData()
     End Sub
 
     ''' <summary>

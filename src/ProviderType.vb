@@ -40,8 +40,8 @@ Public Class ProviderType
     ''' here makes each Enabled = True below a one-shot reload.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         Timer1.Enabled = False
+        FillData()
     End Sub
 #End Region
 

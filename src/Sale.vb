@@ -37,13 +37,13 @@ Public Class Sale
     End Sub
 
     ''' <summary>
-    ''' Enabling Timer1 is how this form asks for a refresh. The next tick reloads the list once and
-    ''' then turns the timer off. The designer starts it enabled, so the first load happens just
+    ''' Enabling Timer1 is how this form asks for a refresh. The next tick turns the timer off and
+    ''' reloads the list once. The designer starts it enabled, so the first load happens just
     ''' after the form opens.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         Timer1.Enabled = False
+        FillData()
     End Sub
 
     ''' <summary>

@@ -46,8 +46,8 @@ Public Class YearSeasonCheck
     ''' one.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         Me.Timer1.Enabled = False
+        FillData()
     End Sub
 
     ''' <summary>

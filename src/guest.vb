@@ -108,12 +108,12 @@ Public Class guest
     End Sub
 
     ''' <summary>
-    ''' Timer1 starts enabled, so the first tick after the form opens loads the list once and then
-    ''' stops. Refresh and delete re-enable it to reload.
+    ''' Timer1 starts enabled, so the first tick after the form opens stops it and loads the list
+    ''' once. Refresh and delete re-enable it to reload.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         Timer1.Enabled = False
+        FillData()
     End Sub
 
     ''' <summary>
