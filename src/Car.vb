@@ -201,6 +201,7 @@ Public Class Car
             ' Items(1) is 修改. All ContextMenuStrip1 indexes here and in MouseUp follow the
             ' AddRange order, separators included: 4 is the first separator and 9 is 添加美容.
             ' Reordering the menu breaks them.
+            ContextMenuStrip1.Items(1).Enabled = True
             ContextMenuStrip1.Items(1).PerformClick()
         End If
     End Sub

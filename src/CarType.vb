@@ -190,7 +190,7 @@ Public Class CarType
    
     Private Sub ListView1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDoubleClick
         ' Item 1 is the edit entry, so a double-click opens the selected row for editing.
-        If Me.ListView1.SelectedItems.Count > 0 Then Me.ContextMenuStrip1.Items.Item(1).PerformClick()
+        If Me.ListView1.SelectedItems.Count > 0 Then Me.ContextMenuStrip1.Items.Item(1).Enabled = True : Me.ContextMenuStrip1.Items.Item(1).PerformClick()
     End Sub
 
     Private Sub ToolAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolAdd.Click

@@ -49,6 +49,7 @@ Public Class GuestTypeList
         If Me.ListView1.SelectedItems.Count > 0 Then
             ' Items(1) is the edit item only because of the item order set in the designer;
             ' reordering the context menu changes what a double-click does.
+            Me.ContextMenuStrip1.Items(1).Enabled = True
             Me.ContextMenuStrip1.Items(1).PerformClick()
         End If
     End Sub

@@ -233,6 +233,7 @@ Public Class HairdressingMaterial
         If Me.ListView1.SelectedItems.Count > 0 Then
             ' Index 1 is the edit item, so a double-click opens the editor. This depends on the
             ' menu order.
+            ContextMenuStrip1.Items(1).Enabled = True
             ContextMenuStrip1.Items(1).PerformClick()
         End If
     End Sub

@@ -279,6 +279,7 @@ Public Class Sale
         '双击事件
         If ListView1.SelectedItems.Count > 0 Then
             '如果选定了列表中的一项，则双击相当于【编辑】
+            ContextMenuStrip1.Items(1).Enabled = True
             ContextMenuStrip1.Items(1).PerformClick()
         End If
     End Sub
