@@ -70,7 +70,7 @@ Public Class HairdressingOrderMaterialListForSelect
         ElseIf ListView1.SelectedItems.Count > 0 And Not ButSelect.Enabled Then
         ElseIf ListView1.SelectedItems.Count <= 0 And ButSelect.Enabled Then
         Else
-            ButSelect.Enabled = True
+            ButSelect.Enabled = False
         End If
     End Sub
 

@@ -55,7 +55,7 @@ Public Class HairdressingOrdersObjForSelect
         ElseIf ListView1.SelectedItems.Count > 0 And ButSelect.Enabled = False Then
         ElseIf ListView1.SelectedItems.Count <= 0 And ButSelect.Enabled = True Then
         Else
-            ButSelect.Enabled = True
+            ButSelect.Enabled = False
         End If
     End Sub
 
