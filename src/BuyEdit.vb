@@ -89,7 +89,7 @@ Public Class BuyEdit
     End Sub
 
     Private Sub 删除DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除DToolStripMenuItem.Click
-        Dim Sum As Long
+        Dim Sum As Double
         Dim i As Integer
         ListView1.FocusedItem.Remove()
         Sum = 0
@@ -119,7 +119,7 @@ Public Class BuyEdit
     End Sub
 
     Private Sub CmbGuestID_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbProviderID.SelectedIndexChanged
-        Dim Sum As Long
+        Dim Sum As Double
         Dim i As Integer
         If CmbProviderID.Text = "[浏览....]" Then
             Dim ProviderList As New BuyMaterialProviderForSelect()

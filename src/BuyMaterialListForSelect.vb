@@ -32,7 +32,7 @@ Public Class BuyMaterialListForSelect
             ListItems.SubItems.Add(Trim(Str(Val(MaterialNum.Text & "") * Val(Selected.SubItems(3).Text))))
             Access.BuyTargetForm.ListView1.Items.Add(ListItems)
         Next
-        Dim Sum As Long = 0
+        Dim Sum As Double = 0
         For i As Integer = 0 To Access.BuyTargetForm.ListView1.Items.Count - 1
             Sum = Sum + Val(Access.BuyTargetForm.ListView1.Items(i).SubItems(4).Text)
         Next

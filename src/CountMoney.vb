@@ -4,10 +4,10 @@ Public Class CountMoney
     '加载其它收入记录
     Public Sub GetOtherCheckMoneyIn()
 
-        Dim count As Long '保存其他收入总金额
+        Dim count As Double '保存其他收入总金额
         Dim litemta As ListViewItem
-        ' Each amount is read with Val and added into a Long, so the running sum is rounded to a
-        ' whole number at every step; an empty table leaves it 0 and the row shows "0".
+        ' Each amount is read with Val and added into a Double, so the running sum keeps its
+        ' fractions; an empty table leaves it 0 and the row shows "0".
         Dim reustlta As OleDb.OleDbDataReader = OperatData.GetRecords("select 金额 from 其它收支 where 类型='收入'")
         Do While reustlta.Read
             count = count + Val(reustlta("金额"))
@@ -22,7 +22,7 @@ Public Class CountMoney
     End Sub
     Public Sub GetOtherCheckMoneyOut()
 
-        Dim count As Long '保存其他支出总金额
+        Dim count As Double '保存其他支出总金额
         Dim litemta As ListViewItem
         Dim reustlta As OleDb.OleDbDataReader = OperatData.GetRecords("select 金额 from 其它收支 where 类型='支出'")
         Do While reustlta.Read
@@ -40,10 +40,10 @@ Public Class CountMoney
     Public Sub GetSaleMoney()
 
         Dim reustlta As OleDb.OleDbDataReader '获取已收数据
-        Dim count As Long '保存销售总金额
+        Dim count As Double '保存销售总金额
         Dim litemta As ListViewItem
 
-        Dim counts As Long '保存已收总金额
+        Dim counts As Double '保存已收总金额
         '获取总额数据
         Dim reustltas As OleDb.OleDbDataReader = OperatData.GetRecords("select 总额 from 销售记录 ")
         Do While reustltas.Read
@@ -63,9 +63,9 @@ Public Class CountMoney
     End Sub
     Public Sub GetHairdressingMoney()
         Dim reustlta As OleDb.OleDbDataReader '获取已收数据
-        Dim count As Long '保存美容总金额
+        Dim count As Double '保存美容总金额
         Dim litemta As ListViewItem
-        Dim counts As Long '保存已收总金额
+        Dim counts As Double '保存已收总金额
         '获取总计数据
         Dim reustltas As OleDb.OleDbDataReader = OperatData.GetRecords("select 总计 from 美容记录 ")
         Do While reustltas.Read
@@ -127,9 +127,9 @@ Public Class CountMoney
         Mainfrm.ToolFind.Enabled = False
         Mainfrm.ToolPrint.Enabled = True
         Dim reustlta As OleDb.OleDbDataReader '获取已付数据
-        Dim count As Long '保存采购总金额
+        Dim count As Double '保存采购总金额
         Dim litemta As ListViewItem
-        Dim counts As Long '保存已付总金额
+        Dim counts As Double '保存已付总金额
         '获取总额数据
         Dim reustltas As OleDb.OleDbDataReader = OperatData.GetRecords("select 总额 from 采购记录 ")
         Do While reustltas.Read

@@ -101,8 +101,8 @@ Public Class HairdressingOrderMaterialListForSelect
             Next
 
             ' This sums the amount column of every line on the order, not just the lines added
-            ' here. Tatol is a Long, so each running sum is rounded to a whole number.
-            Dim Tatol As Long = 0
+            ' here. Tatol is a Double, so each running sum keeps its fractions.
+            Dim Tatol As Double = 0
             For J = 0 To Access.EditHairdressingOrderMessage.ListView2.Items.Count - 1
                 Tatol = Tatol + Val(Access.EditHairdressingOrderMessage.ListView2.Items(J).SubItems(4).Text)
             Next

@@ -87,7 +87,7 @@ Public Class SaleEdit
 
     Private Sub 删除DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除DToolStripMenuItem.Click
         ListView1.FocusedItem.Remove()
-        Dim AllMaterialCount As Long = 0
+        Dim AllMaterialCount As Double = 0
         Dim i As Integer = 0
         For i = 0 To ListView1.Items.Count - 1
             AllMaterialCount += Val(ListView1.Items(i).SubItems(4).Text)
@@ -140,7 +140,7 @@ Public Class SaleEdit
         If CmbGuestID.Text = "[浏览....]" Then
             CmbGuestID.Text = "[临时客户]"
         End If
-        Dim AllMaterialCount As Long = 0
+        Dim AllMaterialCount As Double = 0
         Dim i As Integer = 0
         For i = 0 To ListView1.Items.Count - 1
             AllMaterialCount += Val(ListView1.Items(i).SubItems(4).Text)

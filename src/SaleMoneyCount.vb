@@ -82,7 +82,7 @@ Public Class SaleMoneyCount
         FillData()
         Dim ListStr As ListViewItem
         Dim PostCount As Double = 0
-        Dim PostCount2 As Long = 0
+        Dim PostCount2 As Double = 0
         Dim ThanCount As OleDb.OleDbDataReader = OperatData.GetRecords("select 总额 from 销售记录 ")
         While ThanCount.Read
             ' Each addition is stored back into a Double, so fractional amounts are kept: 0
