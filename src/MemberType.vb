@@ -200,6 +200,7 @@ Public Class MemberType
     ''' This does the same as the edit menu item.
     ''' </summary>
     Private Sub ToolEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolEdit.Click
+        If ListView1.FocusedItem Is Nothing Then Exit Sub
         Dim MemberTypeEditfrm As New MemberTypeEdit
         Dim SQLStr As String = "select 名称,说明  from 会员类型 Where 名称='" & Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''") & "'"
         Dim Rs As OleDb.OleDbDataReader = OperatData.GetRecords(SQLStr)
@@ -217,6 +218,7 @@ Public Class MemberType
     ''' This does the same as the delete menu item.
     ''' </summary>
     Private Sub ToolDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolDel.Click
+        If ListView1.FocusedItem Is Nothing Then Exit Sub
         Dim KeyString As String
         If MsgBox("确认要删除这条记录吗？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "删除") = MsgBoxResult.Yes Then
             KeyString = Trim(ListView1.FocusedItem.Text & "")
