@@ -10,11 +10,11 @@ Public Class HairdressingMaterialFind
         If Trim(ObjID.Text) <> "" Then
             ' Quotes are doubled to keep the text inside the LIKE literal; % on both sides matches
             ' anywhere, so "12" finds "A120".
-            SQLStr = SQLStr + "And 材料编号 like '%" & Replace(Trim(ObjID.Text), "'", "''") & "%'"
+            SQLStr = SQLStr + " And 材料编号 like '%" & Replace(Trim(ObjID.Text), "'", "''") & "%'"
         End If
 
         If Trim(ObjName.Text) <> "" Then
-            SQLStr = SQLStr + "And 材料名称 like '%" & Replace(Trim(ObjName.Text), "'", "''") & "%'"
+            SQLStr = SQLStr + " And 材料名称 like '%" & Replace(Trim(ObjName.Text), "'", "''") & "%'"
         End If
 
         FillCarFind()

@@ -32,37 +32,37 @@ Public Class HairdressingOrderFind
         SQLStr = "1=1"
         SQLParams.Clear()
         If Trim(OrderID.Text) <> "" Then
-            SQLStr = SQLStr & "And 单号 like ?"
+            SQLStr = SQLStr & " And 单号 like ?"
             ' Wrapping in % makes this a substring match, so "12" also matches "A123".
             SQLParams.Add("%" & Trim(OrderID.Text) & "%")
         End If
         If Trim(CmbComputMan.Text) <> "" Then
-            SQLStr = SQLStr & "And 结算员 like ?"
+            SQLStr = SQLStr & " And 结算员 like ?"
             SQLParams.Add("%" & Trim(CmbComputMan.Text) & "%")
         End If
         If Trim(CarID.Text) <> "" Then
-            SQLStr = SQLStr & "And 车牌号 like ?"
+            SQLStr = SQLStr & " And 车牌号 like ?"
             SQLParams.Add("%" & Trim(CarID.Text) & "%")
         End If
         If Trim(MemberCard.Text) <> "" Then
-            SQLStr = SQLStr & "And 会员卡号 like ?"
+            SQLStr = SQLStr & " And 会员卡号 like ?"
             SQLParams.Add("%" & Trim(MemberCard.Text) & "%")
         End If
 
         If Trim(CmbGuestID.Text) <> "" Then
-            SQLStr = SQLStr & "And 客户编号 like ?"
+            SQLStr = SQLStr & " And 客户编号 like ?"
             SQLParams.Add("%" & Trim(CmbGuestID.Text) & "%")
         End If
         If Trim(GuestName.Text) <> "" Then
-            SQLStr = SQLStr & "And 客户名称 like ?"
+            SQLStr = SQLStr & " And 客户名称 like ?"
             SQLParams.Add("%" & Trim(GuestName.Text) & "%")
         End If
         If Trim(AcceptOrderMan.Text) <> "" Then
-            SQLStr = SQLStr & "And 接单员 like ?"
+            SQLStr = SQLStr & " And 接单员 like ?"
             SQLParams.Add("%" & Trim(AcceptOrderMan.Text) & "%")
         End If
         If Trim(MainFix.Text) <> "" Then
-            SQLStr = SQLStr & "And 主修 like ?"
+            SQLStr = SQLStr & " And 主修 like ?"
             SQLParams.Add("%" & Trim(MainFix.Text) & "%")
         End If
         FillCarFind()

@@ -10,20 +10,20 @@ Public Class SaleFind
         SQLStr = "1=1"
         SQLParams.Clear()
         If Trim(CmbDutyMan.Text) <> "" Then
-            SQLStr = SQLStr & "And 业务员 like ?"
+            SQLStr = SQLStr & " And 业务员 like ?"
             ' Wrapping in % gives a partial match, so order number "12" also finds "A123".
             SQLParams.Add("%" & Trim(CmbDutyMan.Text) & "%")
         End If
         If Trim(OrderID.Text) <> "" Then
-            SQLStr = SQLStr & "And 单号 like ?"
+            SQLStr = SQLStr & " And 单号 like ?"
             SQLParams.Add("%" & Trim(OrderID.Text) & "%")
         End If
         If Trim(GuestID.Text) <> "" Then
-            SQLStr = SQLStr & "And 客户编号 like ?"
+            SQLStr = SQLStr & " And 客户编号 like ?"
             SQLParams.Add("%" & Trim(GuestID.Text) & "%")
         End If
         If Trim(GuestName.Text) <> "" Then
-            SQLStr = SQLStr & "And 客户名称 like ?"
+            SQLStr = SQLStr & " And 客户名称 like ?"
             SQLParams.Add("%" & Trim(GuestName.Text) & "%")
         End If
         Call FillCarFind()

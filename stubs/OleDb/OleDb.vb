@@ -104,13 +104,11 @@ Namespace Global.System.Data.OleDb
             Return cmd
         End Function
 
-        ''' <summary>Maps Jet's "delete * from" and a number run into And/Or ("1=1And"), outside string
-        ''' literals.</summary>
+        ''' <summary>Maps Jet's "delete * from", outside string literals.</summary>
         Private Shared Function ToSqlite(ByVal sql As String) As String
             Dim parts() As String = sql.Split("'"c)
             For i As Integer = 0 To parts.Length - 1 Step 2
                 parts(i) = Regex.Replace(parts(i), "\bdelete\s+\*\s+from\b", "delete from", RegexOptions.IgnoreCase)
-                parts(i) = Regex.Replace(parts(i), "(\d)(and|or)\b", "$1 $2", RegexOptions.IgnoreCase)
             Next
             Return String.Join("'", parts)
         End Function
