@@ -163,9 +163,9 @@ Public Class Car
                 Phone.Text = DataReader("电话")
                 MovePhone.Text = DataReader("手机")
                 Address.Text = DataReader("地址")
-                CmbCarType.Items.Add(DataReader("车型"))
+                If Not CmbCarType.Items.Contains(DataReader("车型")) Then CmbCarType.Items.Add(DataReader("车型"))
                 CmbCarType.Text = DataReader("车型")
-                CmbYear.Items.Add(DataReader("年份"))
+                If Not CmbYear.Items.Contains(DataReader("年份")) Then CmbYear.Items.Add(DataReader("年份"))
                 CmbYear.Text = DataReader("年份")
                 OilNum.Text = DataReader("油量")
                 MotiveID.Text = DataReader("发动机号")
@@ -173,7 +173,7 @@ Public Class Car
                 RoadNum.Text = DataReader("里程")
                 RoadUnit.Text = DataReader("里程单位")
                 MemberCard.Text = DataReader("卡号")
-                GuestType.Items.Add(DataReader("客户类型"))
+                If Not GuestType.Items.Contains(DataReader("客户类型")) Then GuestType.Items.Add(DataReader("客户类型"))
                 GuestType.Text = DataReader("客户类型")
                 ' Each date must parse and fall inside the picker's MinDate/MaxDate range from the
                 ' designer. Every field must hold a value for these assignments to succeed.

@@ -176,10 +176,10 @@ Public Class MemberCard
                 SurplusValue.Text = sole("卡余额") & ""
                 Explain.Text = sole("备注") & ""
                 CarID.Text = sole("车牌号") & ""
-                CmbCarType.Items.Add(sole("车型") & "")
+                If Not CmbCarType.Items.Contains(sole("车型") & "") Then CmbCarType.Items.Add(sole("车型") & "")
                 CmbCarType.Text = sole("车型") & ""
                 DriverName.Text = sole("司机") & ""
-                CmbCardType.Items.Add(sole("卡类型") & "")
+                If Not CmbCardType.Items.Contains(sole("卡类型") & "") Then CmbCardType.Items.Add(sole("卡类型") & "")
                 CmbCardType.Text = sole("卡类型") & ""
             End If
             sole.Close()

@@ -208,7 +208,7 @@ Public Class Provider
             If myRecord.Read Then
                 ProviderID.Text = myRecord("供应商编号")
                 ProviderName.Text = myRecord("供应商名称")
-                CmbProviderType.Items.Add(myRecord("供应商类型"))
+                If Not CmbProviderType.Items.Contains(myRecord("供应商类型")) Then CmbProviderType.Items.Add(myRecord("供应商类型"))
                 CmbProviderType.Text = myRecord("供应商类型")
                 ConnectMan.Text = myRecord("联系人")
                 Phone.Text = myRecord("电话")

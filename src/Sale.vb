@@ -137,12 +137,11 @@ Public Class Sale
         If dtrs.Read Then
             OrderID.Text = dtrs("单号") & ""
             ' CmbGuestID is a DropDownList, so setting its Text only takes effect when a matching
-            ' item exists. The ID is added first for that reason. Each click adds it again, even
-            ' if it is already listed.
-            CmbGuestID.Items.Add(dtrs("客户编号") & "")
+            ' item exists. The ID is added first for that reason, once.
+            If Not CmbGuestID.Items.Contains(dtrs("客户编号") & "") Then CmbGuestID.Items.Add(dtrs("客户编号") & "")
             CmbGuestID.Text = dtrs("客户编号") & ""
             GuestName.Text = dtrs("客户名称") & ""
-            CmbDutyMan.Items.Add(dtrs("业务员") & "")
+            If Not CmbDutyMan.Items.Contains(dtrs("业务员") & "") Then CmbDutyMan.Items.Add(dtrs("业务员") & "")
             CmbDutyMan.Text = dtrs("业务员") & ""
             AllCount.Text = dtrs("总额") & ""
             AlreadyGet.Text = dtrs("已收") & ""
