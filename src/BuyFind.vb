@@ -84,7 +84,7 @@ Public Class BuyFind
     Private Sub CarFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim CarOwnerDa As OleDbDataReader
-            ' Any failure here is swallowed, leaving the dropdown empty while the dialog still
+            ' Any failure here shows a notice and leaves the dropdown empty while the dialog still
             ' opens.
             CarOwnerDa = OperatData.GetRecords("select 姓名 from 员工档案 ")
             CmbBuyMan.Items.Clear()
@@ -93,7 +93,7 @@ Public Class BuyFind
             End While
             CarOwnerDa.Close()
         Catch ex As Exception
-
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try
     End Sub
 

@@ -73,7 +73,7 @@ Public Class CarFind
     End Sub
 
     Private Sub CarFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' If loading fails, the list stays empty and typing a model still works.
+        ' If loading fails, a notice shows, the list stays empty and typing a model still works.
         Dim reader As System.Data.OleDb.OleDbDataReader = Nothing
         Try
             '车型
@@ -85,7 +85,7 @@ Public Class CarFind
 
             End While
         Catch ex As Exception
-
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         Finally
             If reader IsNot Nothing Then reader.Close()
         End Try

@@ -79,7 +79,7 @@ Public Class ProviderFind
             End While
             bzz.Close()
         Catch ex As Exception
-
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try
     End Sub
 End Class

@@ -77,7 +77,7 @@ Public Class SaleFind
             Loop
             ColorDR.Close()
         Catch Except As Exception
-
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try
     End Sub
 End Class
