@@ -212,31 +212,31 @@ Public Class HairdressingOrders
 
         '修改基本信息
         If RecordSet.Read Then
-            Access.EditHairdressingOrderMessage.OrderID.Text = RecordSet.Item("单号")
+            Access.EditHairdressingOrderMessage.OrderID.Text = RecordSet.Item("单号") & ""
             ' The card number is added to the edit form's MemberCard before its Text is set, for
             ' the same DropDownList reason.
             Access.EditHairdressingOrderMessage.MemberCard.Items.Add(RecordSet.Item("会员卡号") & "")
-            Access.EditHairdressingOrderMessage.MemberCard.Text = RecordSet.Item("会员卡号")
-            Access.EditHairdressingOrderMessage.SurplusValue.Text = RecordSet.Item("卡余额")
-            Access.EditHairdressingOrderMessage.CardType.Text = RecordSet.Item("卡类型")
-            Access.EditHairdressingOrderMessage.CarID.Text = RecordSet.Item("车牌号")
-            Access.EditHairdressingOrderMessage.CarType.Text = RecordSet.Item("车型")
-            Access.EditHairdressingOrderMessage.CmbGuestID.Text = RecordSet.Item("客户编号")
-            Access.EditHairdressingOrderMessage.GuestName.Text = RecordSet.Item("客户名称")
-            Access.EditHairdressingOrderMessage.Phone.Text = RecordSet.Item("电话")
-            Access.EditHairdressingOrderMessage.CarPosition.Text = RecordSet.Item("车架")
-            Access.EditHairdressingOrderMessage.CarEngine.Text = RecordSet.Item("引擎")
-            Access.EditHairdressingOrderMessage.DTInFactory.Text = RecordSet.Item("进厂时间")
-            Access.EditHairdressingOrderMessage.DTOutFactory.Text = RecordSet.Item("出厂时间")
-            Access.EditHairdressingOrderMessage.OtherExpenses.Text = RecordSet.Item("其它费用")
-            Access.EditHairdressingOrderMessage.CmbComputMan.Text = RecordSet.Item("结算员")
-            Access.EditHairdressingOrderMessage.AcceptOrderMan.Text = RecordSet.Item("接单员")
-            Access.EditHairdressingOrderMessage.MainFix.Text = RecordSet.Item("主修")
-            Access.EditHairdressingOrderMessage.AllCount.Text = RecordSet.Item("总计")
-            Access.EditHairdressingOrderMessage.AlreadyGetMoney.Text = RecordSet.Item("已收")
-            Access.EditHairdressingOrderMessage.Explain.Text = RecordSet.Item("说明")
+            Access.EditHairdressingOrderMessage.MemberCard.Text = RecordSet.Item("会员卡号") & ""
+            Access.EditHairdressingOrderMessage.SurplusValue.Text = RecordSet.Item("卡余额") & ""
+            Access.EditHairdressingOrderMessage.CardType.Text = RecordSet.Item("卡类型") & ""
+            Access.EditHairdressingOrderMessage.CarID.Text = RecordSet.Item("车牌号") & ""
+            Access.EditHairdressingOrderMessage.CarType.Text = RecordSet.Item("车型") & ""
+            Access.EditHairdressingOrderMessage.CmbGuestID.Text = RecordSet.Item("客户编号") & ""
+            Access.EditHairdressingOrderMessage.GuestName.Text = RecordSet.Item("客户名称") & ""
+            Access.EditHairdressingOrderMessage.Phone.Text = RecordSet.Item("电话") & ""
+            Access.EditHairdressingOrderMessage.CarPosition.Text = RecordSet.Item("车架") & ""
+            Access.EditHairdressingOrderMessage.CarEngine.Text = RecordSet.Item("引擎") & ""
+            Access.EditHairdressingOrderMessage.DTInFactory.Text = RecordSet.Item("进厂时间") & ""
+            Access.EditHairdressingOrderMessage.DTOutFactory.Text = RecordSet.Item("出厂时间") & ""
+            Access.EditHairdressingOrderMessage.OtherExpenses.Text = RecordSet.Item("其它费用") & ""
+            Access.EditHairdressingOrderMessage.CmbComputMan.Text = RecordSet.Item("结算员") & ""
+            Access.EditHairdressingOrderMessage.AcceptOrderMan.Text = RecordSet.Item("接单员") & ""
+            Access.EditHairdressingOrderMessage.MainFix.Text = RecordSet.Item("主修") & ""
+            Access.EditHairdressingOrderMessage.AllCount.Text = RecordSet.Item("总计") & ""
+            Access.EditHairdressingOrderMessage.AlreadyGetMoney.Text = RecordSet.Item("已收") & ""
+            Access.EditHairdressingOrderMessage.Explain.Text = RecordSet.Item("说明") & ""
             Access.EditHairdressingOrderMessage.IsAddRecord = False
-            Access.EditHairdressingOrderMessage.KeyString = RecordSet.Item("单号")
+            Access.EditHairdressingOrderMessage.KeyString = RecordSet.Item("单号") & ""
             Dim TmpStr As String = OperatData.GetUniqueValue("select 折扣 from 会员信息 Where 卡号 ='" & SqlText(RecordSet.Item("会员卡号")) & "'")
             ' A discount shows only for values strictly between 0 and 10: 8.5 shows "8.5折". Values
             ' of 0, 10, empty or non-numeric (Val gives 0) show nothing.
@@ -245,6 +245,9 @@ Public Class HairdressingOrders
             Else
                 Access.EditHairdressingOrderMessage.LabDiscount.Text = ""
             End If
+        Else
+            RecordSet.Close()
+            Exit Sub
         End If
 
         '''''''''''''修改材料信息'''''''''''

@@ -223,6 +223,7 @@ Public Class Sale
             Access.SaleTargetForm.IsAddRecord = False
             Access.SaleTargetForm.KeyString = DtrsTarget("单号") & ""
         Else
+            DtrsTarget.Close()
             Exit Sub
         End If
         Dim fi As Integer
