@@ -27,9 +27,10 @@ Public Class BaseDataTests
         ui.Click(Member(list, "修改EToolStripMenuItem"))
         Dim change As Form = ui.Open(Of Form)()
         Assert.Equal("乙二", Member(change, nameBox).Text)
-        Member(change, nameBox).Text = "丙三"
+        ' A name of digits shows in the list as it is stored, leading zeros and all.
+        Member(change, nameBox).Text = "007"
         ui.Click(Member(change, "Button2"))
-        Assert.Equal("丙三", Robot.Rows(rows).Single(Function(r) r(0) = "A2")(1))
+        Assert.Equal("007", Robot.Rows(rows).Single(Function(r) r(0) = "A2")(1))
 
         ui.WhenOpen(Of Form)(Sub(find)
                                  Assert.IsType(findType, find)

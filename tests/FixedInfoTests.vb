@@ -37,6 +37,11 @@ Public Class FixedInfoTests
                                  ui.ClickRow(Member(list, "ListView1"), "T2")
                                  ui.Click(Member(list, "ToolDel"))
                                  seen.Add(Keys(list))
+                                 ' With no row left, the dialog's own edit and delete, where they can be clicked, do nothing.
+                                 For Each button As ToolStripItem In {Member(list, "ToolEdit"), Member(list, "ToolDel")}
+                                     If button.Enabled Then ui.Click(button)
+                                 Next
+                                 seen.Add(CStr(ui.Messages.Where(Function(m) m = "确认要删除这条记录吗？").Count()))
                                  list.Close()
                              End Sub)
         ui.Click(menu)
@@ -45,7 +50,7 @@ Public Class FixedInfoTests
     End Function
 
     Private Shared Sub Check(ByVal seen As List(Of String), ByVal editName As String)
-        Assert.Equal({editName & ":", editName & ":", "T1/一,T2/二", editName & ":T1", editName & ":T2", "T2/贰,T3/三", "T2/贰", ""}, seen)
+        Assert.Equal({editName & ":", editName & ":", "T1/一,T2/二", editName & ":T1", editName & ":T2", "T2/贰,T3/三", "T2/贰", "", "2"}, seen)
     End Sub
 
     <Fact>

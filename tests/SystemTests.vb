@@ -5,15 +5,15 @@
 Public Class SystemTests
     Private Shared Sub GivenTrade()
         Robot.Given("insert into 采购记录 (单号,总额,已付) values ('C1',300,200)")
-        Robot.Given("insert into 采购记录 (单号,总额,已付) values ('C2',50,50)")
+        Robot.Given("insert into 采购记录 (单号,总额,已付) values ('C2',50.5,50.5)")
         Robot.Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C1','M1','车蜡',10,10,100)")
         Robot.Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C1','M2','玻璃水',50,4,200)")
         Robot.Given("insert into 采购配件材料 (单号,材料编号,材料名称,数量,单价,金额) values ('C2','M1','车蜡',5,10,50)")
-        Robot.Given("insert into 销售记录 (单号,总额,已收) values ('S1',80,60)")
+        Robot.Given("insert into 销售记录 (单号,总额,已收) values ('S1',80.5,60.5)")
         Robot.Given("insert into 销售记录材料 (单号,材料编号,材料名称,数量,单价,金额) values ('S1','M1','车蜡',2,20,40)")
         Robot.Given("insert into 销售记录材料 (单号,材料编号,材料名称,数量,单价,金额) values ('S1','M2','玻璃水',5,8,40)")
-        Robot.Given("insert into 美容记录 (单号,总计,已收) values ('B1',136,100)")
-        Robot.Given("insert into 其它收支 (用途,类型,金额) values ('洗车','收入',100)")
+        Robot.Given("insert into 美容记录 (单号,总计,已收) values ('B1',136.5,100.5)")
+        Robot.Given("insert into 其它收支 (用途,类型,金额) values ('洗车','收入',100.5)")
         Robot.Given("insert into 其它收支 (用途,类型,金额) values ('卖废品','收入',20)")
         Robot.Given("insert into 其它收支 (用途,类型,金额) values ('房租','支出',30)")
     End Sub
@@ -24,9 +24,10 @@ Public Class SystemTests
             GivenTrade()
             ui.Click(ui.Main.统计CToolStripMenuItem)
             Dim count As CountMoney = ui.Main.MdiChildren.OfType(Of CountMoney)().Single()
-            Dim expected = {New String() {"采购材料：", "350", "250(已付)"}, New String() {"销售材料：", "80", "60(已收)"},
-                            New String() {"美容材料：", "136", "100(已收)"}, New String() {"其它支出：", "30", "30(支出)"},
-                            New String() {"其它收入：", "120", "120(收入)"}}
+            ' Amounts keep their fractions in every total.
+            Dim expected = {New String() {"采购材料：", "350.5", "250.5(已付)"}, New String() {"销售材料：", "80.5", "60.5(已收)"},
+                            New String() {"美容材料：", "136.5", "100.5(已收)"}, New String() {"其它支出：", "30", "30(支出)"},
+                            New String() {"其它收入：", "120.5", "120.5(收入)"}}
             Assert.Equal(expected, Robot.Rows(count.ListView1))
             Robot.Given("delete from 财务统计")
             ui.Click(count.打印PToolStripMenuItem)
@@ -41,11 +42,11 @@ Public Class SystemTests
             GivenTrade()
             ui.Click(ui.Main.采购统计ToolStripMenuItem)
             Dim buy As BuyMoneyCount = ui.Main.MdiChildren.OfType(Of BuyMoneyCount)().Single()
-            Assert.Equal({New String() {"玻璃水", "200"}, New String() {"车蜡", "150"}, New String() {"总计：", "350", "250"}}, Robot.Rows(buy.ListView1).OrderBy(Function(r) r(0) = "总计："))
+            Assert.Equal({New String() {"玻璃水", "200"}, New String() {"车蜡", "150"}, New String() {"总计：", "350.5", "250.5"}}, Robot.Rows(buy.ListView1).OrderBy(Function(r) r(0) = "总计："))
             Assert.False(ui.Main.销售统计SToolStripMenuItem.Visible)
             ui.Click(ui.Main.销售统计SToolStripMenuItem)
             Dim sale As SaleMoneyCount = ui.Main.MdiChildren.OfType(Of SaleMoneyCount)().Single()
-            Assert.Equal({New String() {"玻璃水", "40"}, New String() {"车蜡", "40"}, New String() {"总计：", "80", "60"}}, Robot.Rows(sale.ListView1).OrderBy(Function(r) r(0) = "总计："))
+            Assert.Equal({New String() {"玻璃水", "40"}, New String() {"车蜡", "40"}, New String() {"总计：", "80.5", "60.5"}}, Robot.Rows(sale.ListView1).OrderBy(Function(r) r(0) = "总计："))
         End Using
     End Sub
 
