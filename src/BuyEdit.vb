@@ -73,7 +73,7 @@ Public Class BuyEdit
 
     End Sub
 
-    Private Sub SaleEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BuyEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim MyDataReader As OleDbDataReader
         MyDataReader = OperatData.GetRecords("select 姓名 from 员工档案 ")
         CmbDutyMan.Items.Clear()

@@ -81,7 +81,7 @@ Public Class BuyFind
 
     End Sub
 
-    Private Sub CarFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BuyFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim CarOwnerDa As OleDbDataReader
             ' Any failure here shows a notice and leaves the dropdown empty while the dialog still

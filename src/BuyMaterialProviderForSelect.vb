@@ -91,7 +91,7 @@ Public Class BuyMaterialProviderForSelect
         Me.Close()
     End Sub
 
-    Private Sub HairdressingMaterialListForSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BuyMaterialProviderForSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Shifts the screen-centred dialog 150 pixels right and 50 up.
         Me.Left = Me.Left + 150
         Me.Top = Me.Top - 50

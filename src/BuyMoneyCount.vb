@@ -56,7 +56,7 @@ Public Class BuyMoneyCount
         Mainfrm.ToolPrint.Enabled = False
     End Sub
 
-    Private Sub InWaSurplus_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BuyMoneyCount_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Mainfrm.ToolMenuAdd = Nothing
         Mainfrm.ToolMenuEdit = Nothing
         Mainfrm.ToolMenuDel = Nothing

@@ -4,7 +4,7 @@ Public Class CheckEdit
     Public IsAddRecord As Boolean = True
     Public KeyString As String = ""
     Dim OperatData As New Wuming.Operation(Access.Connection.Connect)
-    Private Sub EditCar_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CheckEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim dr As OleDbDataReader
         dr = OperatData.GetRecords("select 姓名 from 员工档案 ")
         CmbDoMan.Items.Clear()

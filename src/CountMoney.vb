@@ -110,7 +110,7 @@ Public Class CountMoney
 
     End Sub
 
-    Private Sub InWaSurplus_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CountMoney_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Mainfrm.ToolMenuAdd = Nothing
         Mainfrm.ToolMenuEdit = Nothing
         Mainfrm.ToolMenuDel = Nothing

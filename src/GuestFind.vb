@@ -65,7 +65,7 @@ Public Class GuestFind
             MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try
     End Sub
-    Private Sub CarFind_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub GuestFind_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim dbr As OleDbDataReader = Nothing
         Try
             dbr = OperatData.GetRecords("select 名称 from 客户类型 ")

@@ -77,7 +77,7 @@ Public Class HairdressingOrderGuestForSelect
         End If
     End Sub
 
-    Private Sub HairdressingMaterialListForSelect_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HairdressingOrderGuestForSelect_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Shifts the centred dialog 150 pixels right and 50 up.
         Me.Left = Me.Left + 150
         Me.Top = Me.Top - 50

@@ -126,7 +126,7 @@ Public Class HairdressingOrderMaterialListForSelect
 
     End Sub
 
-    Private Sub HairdressingMaterialListForSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HairdressingOrderMaterialListForSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Left = Me.Left + 150
         Me.Top = Me.Top - 50

@@ -73,7 +73,7 @@ Public Class HairdressingOrderMemberForSelect
         Me.Close()
     End Sub
 
-    Private Sub HairdressingMaterialListForSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HairdressingOrderMemberForSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Shifts the centred dialog 150 right and 50 up.
         Me.Left = Me.Left + 150
         Me.Top = Me.Top - 50

@@ -90,7 +90,7 @@ Public Class HairdressingOrders
         Mainfrm.ToolPrint.Enabled = False
     End Sub
 
-    Private Sub Car_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub HairdressingOrders_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         '设置客户信息条目栏的宽度
         Dim i As Integer = 0
         Dim ColumnWidth As Integer = 0

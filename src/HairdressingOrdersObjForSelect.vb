@@ -93,7 +93,7 @@ Public Class HairdressingOrdersObjForSelect
         Me.Close()
     End Sub
 
-    Private Sub HairdressingMaterialListForSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HairdressingOrdersObjForSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Left = Me.Left + 150
         Me.Top = Me.Top - 50
         ' Defaults to 客付 so added items count toward the charge.

@@ -62,7 +62,7 @@ Public Class MemberFind
         End Try
     End Sub
 
-    Private Sub CarFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MemberFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '初始化查找界面
         Try
             Dim MyOleDr As OleDbDataReader

@@ -2,7 +2,7 @@ Public Class PrintCar
 
     Private OperatData As New Wuming.Operation(Access.Connection.Connect)
 
-    Private Sub rptPrintSale_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrintCar_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim obj As New rptCar
         ' Where 1=1 filters nothing, so all vehicles load; rptCar fields bind to these column
         ' names.

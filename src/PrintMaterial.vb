@@ -2,7 +2,7 @@ Public Class PrintMaterial
 
     Private OperatData As New Wuming.Operation(Access.Connection.Connect)
 
-    Private Sub rptPrintSale_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrintMaterial_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim obj As New rptMaterial
         ' Every material row of every order loads; rptMaterial fields bind to these column names,
         ' so keep them unchanged.

@@ -2,7 +2,7 @@ Public Class PrintMeiRong
 
     Private OperatData As New Wuming.Operation(Access.Connection.Connect)
 
-    Private Sub rptPrintSale_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrintMeiRong_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim obj As New rptPrintMeiRong
         ' All service records load; rptPrintMeiRong fields bind to these names, including 总计 and
         ' 已收.

@@ -2,7 +2,7 @@ Imports Wuming
 
 Public Class PrintMember
     Private OperatData As New Operation(Access.Connection.Connect)
-    Private Sub rptPrintSale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrintMember_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim reMember As New rptMember
         ' Column names must match the fields in rptMember; the whole 会员信息 table is read on every
         ' open.

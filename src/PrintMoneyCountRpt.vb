@@ -1,7 +1,7 @@
 Imports Wuming
 Public Class PrintMoneyCountRpt
     Private OperatData As New Operation(Access.Connection.Connect)
-    Private Sub rptPrintSale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrintMoneyCountRpt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim rePriceIncome As New PrintMoneyCount
         ' Column names must match the fields in the PrintMoneyCount layout; all 财务统计 rows load.
         Dim SQL As String = "select 项目名称,总计,已交易 from 财务统计"

@@ -1,7 +1,7 @@
 Imports Wuming
 Public Class PrintOtherCheck
     Private OperatData As New Operation(Access.Connection.Connect)
-    Private Sub rptPrintSale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrintOtherCheck_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim reConsume As New rptOtherCheck
         ' Column names must match the fields rptOtherCheck was designed with; there is no filter,
         ' so every row loads on each open.

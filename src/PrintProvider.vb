@@ -1,7 +1,7 @@
 Imports Wuming
 Public Class PrintProvider
     Private OperatData As New Operation(Access.Connection.Connect)
-    Private Sub rptPrintSale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub PrintProvider_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim reProvider As New rptProvider
         ' These columns must match the fields rptProvider binds to; with no WHERE, every supplier
         ' row loads.

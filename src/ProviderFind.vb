@@ -69,7 +69,7 @@ Public Class ProviderFind
         End Try
     End Sub
 
-    Private Sub CarFind_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ProviderFind_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             Dim bzz As OleDbDataReader = OperatData.GetRecords("select 名称 from 供应商类型 ")

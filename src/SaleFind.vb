@@ -66,7 +66,7 @@ Public Class SaleFind
 
     End Sub
 
-    Private Sub CarFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SaleFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ColorDR As OleDb.OleDbDataReader
         Dim QueryStr As String = "select 姓名 from 员工档案 "
         Try

@@ -63,7 +63,7 @@ Public Class SaleMoneyCount
     End Sub
 
     '窗体加载
-    Private Sub InWaSurplus_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub SaleMoneyCount_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Mainfrm.ToolMenuAdd = Nothing
         Mainfrm.ToolMenuEdit = Nothing
         Mainfrm.ToolMenuDel = Nothing

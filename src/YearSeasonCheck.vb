@@ -77,7 +77,7 @@ Public Class YearSeasonCheck
     ''' Clears the main window's references so its toolbar no longer drives this closed form's
     ''' items.
     ''' </summary>
-    Private Sub Sale_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub YearSeasonCheck_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Mainfrm.ToolMenuAdd = Nothing
         Mainfrm.ToolMenuEdit = Nothing
         Mainfrm.ToolMenuDel = Nothing
@@ -99,7 +99,7 @@ Public Class YearSeasonCheck
     ''' Stretches the last column (备注) over the remaining width. With the designer widths,
     ''' 0+100+110+100+100+100+90+80 = 680, so a 794-pixel list gives 794-680-20 = 94.
     ''' </summary>
-    Private Sub Sale_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub YearSeasonCheck_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Dim i1 As Integer = 0
         Dim j1 As Integer = 0
         For i1 = 0 To Me.ListView1.Columns.Count - 2
@@ -108,7 +108,7 @@ Public Class YearSeasonCheck
         Me.ListView1.Columns(Me.ListView1.Columns.Count - 1).Width = Me.ListView1.Width - j1 - 20
     End Sub
 
-    Private Sub Sale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub YearSeasonCheck_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ActiveObj = "SaleMaterial"
         Mainfrm.ToolMenuAdd = 添加AToolStripMenuItem
         Mainfrm.ToolMenuEdit = 修改EToolStripMenuItem

@@ -52,7 +52,7 @@ Public Class guest
     ''' <summary>
     ''' Does the same registration as Activated, so the toolbar is set up as soon as the form loads.
     ''' </summary>
-    Private Sub Car_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub guest_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ActiveObj = "Guest"
         Mainfrm.ToolMenuAdd = 添加AToolStripMenuItem
         Mainfrm.ToolMenuEdit = 修改EToolStripMenuItem
