@@ -75,7 +75,7 @@ Public Class BuyFind
             SQLParams.Clear()
 
         Catch ex As Exception
-            MsgBox("无法打开数据库！", 64, " 连接数据库")
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
 
         End Try
 

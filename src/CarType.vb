@@ -34,7 +34,7 @@ Public Class CarType
                 ListView1.Items.AddRange(New System.Windows.Forms.ListViewItem() {MyItem})
             Next x
         Catch ex As Exception
-            MsgBox("无法打开数据库！", 16, " 连接数据库")
+            MsgBox("无法打开数据库！", MsgBoxStyle.Critical, " 连接数据库")
         End Try
     End Sub
 

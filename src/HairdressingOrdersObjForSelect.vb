@@ -28,7 +28,7 @@ Public Class HairdressingOrdersObjForSelect
                 Me.ListView1.Items.AddRange(New ListViewItem() {itm})
             Next
         Catch ex As Exception
-            MsgBox("无法打开数据库！", 64, " 连接数据库")
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try
     End Sub
 

@@ -34,7 +34,7 @@ Public Class MemberCard
 
         Catch ex As Exception
             ' 64 + 0 is an information icon with only an OK button.
-            MsgBox("无法打开数据库！", 64 + 0, " 连接数据库")
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, " 连接数据库")
         End Try
     End Sub
 
@@ -214,7 +214,7 @@ Public Class MemberCard
 
     Private Sub 删除DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除DToolStripMenuItem.Click
         ' 4 + 32 asks Yes/No with a question icon.
-        If MsgBox("确认要删除这条记录吗？", 4 + 32, "删除") = MsgBoxResult.Yes Then
+        If MsgBox("确认要删除这条记录吗？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "删除") = MsgBoxResult.Yes Then
             Dim temp As String
             temp = Trim(ListView1.FocusedItem.Text & "")
             ' A count above zero means a row was removed. The list then reloads through Timer1,
@@ -224,7 +224,7 @@ Public Class MemberCard
                 Mainfrm.ToolEdit.Enabled = False
                 Timer1.Enabled = True
             Else
-                MsgBox("无法删除记录！", 64 + 0, "删除")
+                MsgBox("无法删除记录！", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "删除")
             End If
         End If
     End Sub

@@ -30,7 +30,7 @@ Public Class ProviderListForSelect
                 ListView1.Items.AddRange(New ListViewItem() {lvItem})
             Next
         Catch ex As Exception
-            MsgBox("无法打开数据库！", 64, " 连接数据库")
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try
     End Sub
     Private Sub ProviderListForSelect_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -10,7 +10,7 @@ Public Class SaleEdit
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
         If Trim(OrderID.Text) = "" Then
-            MsgBox("单号不能为空！", 64, "提示")
+            MsgBox("单号不能为空！", MsgBoxStyle.Information, "提示")
             OrderID.Focus()
             Exit Sub
         End If
@@ -18,7 +18,7 @@ Public Class SaleEdit
             ' Appending "" turns a missing row into an empty string, so only an existing order
             ' number equal to the entered one counts as a duplicate.
             If OperatData.GetUniqueValue("select 单号 from 销售记录 where 单号='" & Replace(Trim(OrderID.Text), "'", "''") & "'") & "" = Trim(OrderID.Text) Then
-                MsgBox("此单号已经存在，请重新输入！", 64, "提示")
+                MsgBox("此单号已经存在，请重新输入！", MsgBoxStyle.Information, "提示")
                 OrderID.Focus()
                 Exit Sub
             End If
@@ -29,7 +29,7 @@ Public Class SaleEdit
                                            & "," & Val(AllCount.Text) & "," & Val(AlreadyGet.Text) & ",'" & Trim(DTHappen.Text) & "'" _
                                            & ",'" & Replace(Trim(Explain.Text), "'", "''") & "')") Then
                 Mainfrm.ToolMenuReFresh.PerformClick()
-                MsgBox("添加销售记录成功！", 64, "提示")
+                MsgBox("添加销售记录成功！", MsgBoxStyle.Information, "提示")
                 Mainfrm.ToolMenuReFresh.PerformClick()
                 Me.Close()
                 Mainfrm.ToolDel.Enabled = False
@@ -40,7 +40,7 @@ Public Class SaleEdit
             ' An unchanged order number is not checked, since the record being edited would always
             ' match itself.
             If Trim(OrderID.Text) <> Trim(KeyString) And OperatData.GetUniqueValue("select 单号 from 销售记录 where 单号='" & Replace(Trim(OrderID.Text), "'", "''") & "'") & "" = Trim(OrderID.Text) Then
-                MsgBox("此单号已经存在，请重新输入！", 64, "提示")
+                MsgBox("此单号已经存在，请重新输入！", MsgBoxStyle.Information, "提示")
                 OrderID.Focus()
                 Exit Sub
             End If
@@ -56,7 +56,7 @@ Public Class SaleEdit
                                     & ",日期='" & Trim(DTHappen.Text) & "',说明='" & Replace(Trim(Explain.Text), "'", "''") _
                                      & "' Where 单号='" & Replace(KeyString, "'", "''") & "'") > 0 Then
                 Mainfrm.ToolMenuReFresh.PerformClick()
-                MsgBox("修改销售信息成功！", 64, "提示")
+                MsgBox("修改销售信息成功！", MsgBoxStyle.Information, "提示")
                 Me.Close()
                 Mainfrm.ToolDel.Enabled = False
                 Mainfrm.ToolEdit.Enabled = False
