@@ -37,11 +37,11 @@ Public Class BuyFind
         End If
 
 
-        FillCarFind()
+        FillFind()
 
     End Sub
 
-    Public Sub FillCarFind()
+    Public Sub FillFind()
         Dim cnn As String = "select 单号,供应商编号,供应商名称,导购员 ,总额,已付,日期,说明 from 采购记录 Where " & SQLStr
         Try
 
@@ -83,15 +83,15 @@ Public Class BuyFind
 
     Private Sub BuyFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Dim CarOwnerDa As OleDbDataReader
+            Dim Staff As OleDbDataReader
             ' Any failure here shows a notice and leaves the dropdown empty while the dialog still
             ' opens.
-            CarOwnerDa = OperatData.GetRecords("select 姓名 from 员工档案 ")
+            Staff = OperatData.GetRecords("select 姓名 from 员工档案 ")
             CmbBuyMan.Items.Clear()
-            While CarOwnerDa.Read
-                CmbBuyMan.Items.Add(CarOwnerDa.Item("姓名"))
+            While Staff.Read
+                CmbBuyMan.Items.Add(Staff.Item("姓名"))
             End While
-            CarOwnerDa.Close()
+            Staff.Close()
         Catch ex As Exception
             MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try

@@ -8,11 +8,11 @@ Public Class CountMoney
         Dim litemta As ListViewItem
         ' Each amount is read with Val and added into a Double, so the running sum keeps its
         ' fractions; an empty table leaves it 0 and the row shows "0".
-        Dim reustlta As OleDb.OleDbDataReader = OperatData.GetRecords("select 金额 from 其它收支 where 类型='收入'")
-        Do While reustlta.Read
-            count = count + Val(reustlta("金额"))
+        Dim Result As OleDb.OleDbDataReader = OperatData.GetRecords("select 金额 from 其它收支 where 类型='收入'")
+        Do While Result.Read
+            count = count + Val(Result("金额"))
         Loop
-        reustlta.Close()
+        Result.Close()
         litemta = New ListViewItem("其它收入：")
         litemta.SubItems.Add(count & "")
         ' Other income has no separate received column, so the third cell repeats the total,
@@ -24,11 +24,11 @@ Public Class CountMoney
 
         Dim count As Double '保存其他支出总金额
         Dim litemta As ListViewItem
-        Dim reustlta As OleDb.OleDbDataReader = OperatData.GetRecords("select 金额 from 其它收支 where 类型='支出'")
-        Do While reustlta.Read
-            count = count + Val(reustlta("金额"))
+        Dim Result As OleDb.OleDbDataReader = OperatData.GetRecords("select 金额 from 其它收支 where 类型='支出'")
+        Do While Result.Read
+            count = count + Val(Result("金额"))
         Loop
-        reustlta.Close()
+        Result.Close()
         litemta = New ListViewItem("其它支出：")
         litemta.SubItems.Add(count & "")
         ' Likewise the third cell repeats the total, tagged 支出.
@@ -39,45 +39,45 @@ Public Class CountMoney
     '加载总额与已收记录
     Public Sub GetSaleMoney()
 
-        Dim reustlta As OleDb.OleDbDataReader '获取已收数据
+        Dim Result As OleDb.OleDbDataReader '获取已收数据
         Dim count As Double '保存销售总金额
         Dim litemta As ListViewItem
 
         Dim counts As Double '保存已收总金额
         '获取总额数据
-        Dim reustltas As OleDb.OleDbDataReader = OperatData.GetRecords("select 总额 from 销售记录 ")
-        Do While reustltas.Read
-            count = count + Val(reustltas("总额"))
+        Dim Results As OleDb.OleDbDataReader = OperatData.GetRecords("select 总额 from 销售记录 ")
+        Do While Results.Read
+            count = count + Val(Results("总额"))
         Loop
-        reustltas.Close()
+        Results.Close()
         '获取已收数据
-        reustlta = OperatData.GetRecords("select 已收 from 销售记录 ")
-        Do While reustlta.Read
-            counts = counts + Val(reustlta("已收"))
+        Result = OperatData.GetRecords("select 已收 from 销售记录 ")
+        Do While Result.Read
+            counts = counts + Val(Result("已收"))
         Loop
-        reustlta.Close()
+        Result.Close()
         litemta = New ListViewItem("销售材料：")
         litemta.SubItems.Add(count & "")
         litemta.SubItems.Add(counts & "(已收)")
         ListView1.Items.AddRange(New ListViewItem() {litemta})
     End Sub
     Public Sub GetHairdressingMoney()
-        Dim reustlta As OleDb.OleDbDataReader '获取已收数据
+        Dim Result As OleDb.OleDbDataReader '获取已收数据
         Dim count As Double '保存美容总金额
         Dim litemta As ListViewItem
         Dim counts As Double '保存已收总金额
         '获取总计数据
-        Dim reustltas As OleDb.OleDbDataReader = OperatData.GetRecords("select 总计 from 美容记录 ")
-        Do While reustltas.Read
-            count = count + Val(reustltas("总计"))
+        Dim Results As OleDb.OleDbDataReader = OperatData.GetRecords("select 总计 from 美容记录 ")
+        Do While Results.Read
+            count = count + Val(Results("总计"))
         Loop
-        reustltas.Close()
+        Results.Close()
         '获取已收数据
-        reustlta = OperatData.GetRecords("select 已收 from 美容记录 ")
-        Do While reustlta.Read
-            counts = counts + Val(reustlta("已收"))
+        Result = OperatData.GetRecords("select 已收 from 美容记录 ")
+        Do While Result.Read
+            counts = counts + Val(Result("已收"))
         Loop
-        reustlta.Close()
+        Result.Close()
         litemta = New ListViewItem("美容材料：")
         litemta.SubItems.Add(count & "")
         litemta.SubItems.Add(counts & "(已收)")
@@ -126,22 +126,22 @@ Public Class CountMoney
         Mainfrm.ToolEdit.Enabled = False
         Mainfrm.ToolFind.Enabled = False
         Mainfrm.ToolPrint.Enabled = True
-        Dim reustlta As OleDb.OleDbDataReader '获取已付数据
+        Dim Result As OleDb.OleDbDataReader '获取已付数据
         Dim count As Double '保存采购总金额
         Dim litemta As ListViewItem
         Dim counts As Double '保存已付总金额
         '获取总额数据
-        Dim reustltas As OleDb.OleDbDataReader = OperatData.GetRecords("select 总额 from 采购记录 ")
-        Do While reustltas.Read
-            count = count + Val(reustltas("总额"))
+        Dim Results As OleDb.OleDbDataReader = OperatData.GetRecords("select 总额 from 采购记录 ")
+        Do While Results.Read
+            count = count + Val(Results("总额"))
         Loop
-        reustltas.Close()
+        Results.Close()
         '获取已付数据
-        reustlta = OperatData.GetRecords("select 已付 from 采购记录 ")
-        Do While reustlta.Read
-            counts = counts + Val(reustlta("已付"))
+        Result = OperatData.GetRecords("select 已付 from 采购记录 ")
+        Do While Result.Read
+            counts = counts + Val(Result("已付"))
         Loop
-        reustlta.Close()
+        Result.Close()
         ' Rows are added in a fixed order: purchasing, sales, service, other expense, then other
         ' income; the report follows that order.
         litemta = New ListViewItem("采购材料：")

@@ -27,10 +27,10 @@ Public Class GuestFind
             SQLStr &= " And 客户名称 like ?"
             SQLValues.Add("%" & Trim(Me.GuestName.Text) & "%")
         End If
-        Call FillCarFind()
+        Call FillFind()
     End Sub
 
-    Public Sub FillCarFind()
+    Public Sub FillFind()
 
         Dim strSource As String = "select 客户编号,客户名称,客户类型,联系人 ,电话,手机,传真,备注 from 客户信息 Where " & SQLStr
         '声明一个适配器

@@ -17,9 +17,9 @@ Public Class HairdressingMaterialFind
             SQLStr = SQLStr + " And 材料名称 like '%" & Replace(Trim(ObjName.Text), "'", "''") & "%'"
         End If
 
-        FillCarFind()
+        FillFind()
     End Sub
-    Public Sub FillCarFind()
+    Public Sub FillFind()
         Dim FillDataSQL As String = "select 材料编号,材料名称,车型,单位 ,进货价,销售价,仓位,备注 from 美容材料 Where " & SQLStr
         Try
             Dim FillDataDataAdapter As New OleDb.OleDbDataAdapter(FillDataSQL, Access.Connection.Connect)

@@ -10,9 +10,9 @@ Public Class HairdressingObjFind
         ' text anywhere in the field.
         If Trim(ObjID.Text) <> "" Then SQLStr = SQLStr + " And 项目编号 like '%" & Replace(Trim(ObjID.Text), "'", "''") & "%'"
         If Trim(ObjName.Text) <> "" Then SQLStr = SQLStr + " And 项目名称 like '%" & Replace(Trim(ObjName.Text), "'", "''") & "%'"
-        Call FillCarFind()
+        Call FillFind()
     End Sub
-    Sub FillCarFind()
+    Sub FillFind()
         Dim SQlstr As String
         SQlstr = "select 项目编号,项目名称,工时,标准价 ,最低价,计费方式,保养周期,备注 from 美容项目 Where " & Me.SQLStr
         Try

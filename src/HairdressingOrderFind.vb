@@ -27,7 +27,7 @@ Public Class HairdressingOrderFind
     End Sub
 #Region "查找美容记录"
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        ' Reset on every search, because FillCarFind clears the condition and its parameters after
+        ' Reset on every search, because FillFind clears the condition and its parameters after
         ' a successful fill.
         SQLStr = "1=1"
         SQLParams.Clear()
@@ -65,9 +65,9 @@ Public Class HairdressingOrderFind
             SQLStr = SQLStr & " And 主修 like ?"
             SQLParams.Add("%" & Trim(MainFix.Text) & "%")
         End If
-        FillCarFind()
+        FillFind()
     End Sub
-    Public Sub FillCarFind()
+    Public Sub FillFind()
         Dim SelectStr As String = "select 单号,会员卡号,车牌号,客户名称,接单员,主修,总计,已收,说明 from 美容记录 Where " & SQLStr '查找美容记录的语句
         Try
             Dim Comm As OleDb.OleDbDataAdapter

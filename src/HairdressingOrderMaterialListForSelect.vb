@@ -101,10 +101,10 @@ Public Class HairdressingOrderMaterialListForSelect
             Next
 
             ' This sums the amount column of every line on the order, not just the lines added
-            ' here. Tatol is a Double, so each running sum keeps its fractions.
-            Dim Tatol As Double = 0
+            ' here. Total is a Double, so each running sum keeps its fractions.
+            Dim Total As Double = 0
             For J = 0 To Access.EditHairdressingOrderMessage.ListView2.Items.Count - 1
-                Tatol = Tatol + Val(Access.EditHairdressingOrderMessage.ListView2.Items(J).SubItems(4).Text)
+                Total = Total + Val(Access.EditHairdressingOrderMessage.ListView2.Items(J).SubItems(4).Text)
             Next
 
 
@@ -112,9 +112,9 @@ Public Class HairdressingOrderMaterialListForSelect
             ' example, a discount of 8 on a total of 200 gives 160. A discount of 0, 10 or more
             ' leaves the total at full price.
             If Val(Access.EditHairdressingOrderMessage.LabDiscount.Text) + 0.0# > 0.0# And Val(Access.EditHairdressingOrderMessage.LabDiscount.Text) + 0.0# < 10.0# Then
-                Access.EditHairdressingOrderMessage.MaterialMoneyCount.Text = Tatol * (Val(Access.EditHairdressingOrderMessage.LabDiscount.Text) + 0.0#) / 10.0#
+                Access.EditHairdressingOrderMessage.MaterialMoneyCount.Text = Total * (Val(Access.EditHairdressingOrderMessage.LabDiscount.Text) + 0.0#) / 10.0#
             Else
-                Access.EditHairdressingOrderMessage.MaterialMoneyCount.Text = Tatol
+                Access.EditHairdressingOrderMessage.MaterialMoneyCount.Text = Total
 
             End If
 

@@ -22,10 +22,10 @@ Public Class MemberFind
         If Trim(GuestName.Text) <> "" Then
             SQLStr = SQLStr & " And 客户名称 like '%" & Replace(Trim(GuestName.Text), "'", "''") & "%'"
         End If
-        FillCarFind()
+        FillFind()
     End Sub
 
-    Public Sub FillCarFind()
+    Public Sub FillFind()
         Dim strSql As String = "select 卡号,客户名称,发卡日期,卡余额 ,折扣,状态,车牌号,备注 from 会员信息 Where " & SQLStr
         Try
             Dim MyDa As New OleDbDataAdapter(strSql, Access.Connection.Connect)

@@ -28,10 +28,10 @@ Public Class ProviderFind
             SQLStr = SQLStr & " And 供应商名称 like ?"     '供应商名称
             SQLParams.Add("%" & Trim(ProviderName.Text) & "%")
         End If
-        FillCarFind()
+        FillFind()
     End Sub
     '填充供应商查询结果
-    Public Sub FillCarFind()
+    Public Sub FillFind()
         Dim AllStr As String
         AllStr = "select 供应商编号,供应商名称,供应商类型,联系人 ,电话,传真,邮编,备注 from 供应商信息 Where " & SQLStr
         ''构建OLEDBDataAdapter对象，通过它可将数据库中的内容抽出来
@@ -48,8 +48,8 @@ Public Class ProviderFind
             Access.ProviderMessage.ListView1.Items.Clear()
             Dim i, j As Integer
             For i = 0 To set1.Tables(0).Rows.Count - 1
-                Dim sCarID As String = Trim(set1.Tables(0).Rows(i).Item(0))     '获取供应商编号
-                Dim lvItem As New ListViewItem(sCarID, i)
+                Dim sProviderID As String = Trim(set1.Tables(0).Rows(i).Item(0))     '获取供应商编号
+                Dim lvItem As New ListViewItem(sProviderID, i)
                 For j = 1 To set1.Tables(0).Columns.Count - 1
                     ' Numbers outside text columns go through CDbl; text such as "007" shows as 007;
                     ' & "" turns a null into empty text.
@@ -72,12 +72,12 @@ Public Class ProviderFind
     Private Sub ProviderFind_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
-            Dim bzz As OleDbDataReader = OperatData.GetRecords("select 名称 from 供应商类型 ")
+            Dim Types As OleDbDataReader = OperatData.GetRecords("select 名称 from 供应商类型 ")
             CmbProviderType.Items.Clear()
-            While bzz.Read()
-                CmbProviderType.Items.Add(bzz.Item("名称"))
+            While Types.Read()
+                CmbProviderType.Items.Add(Types.Item("名称"))
             End While
-            bzz.Close()
+            Types.Close()
         Catch ex As Exception
             MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try

@@ -26,10 +26,10 @@ Public Class SaleFind
             SQLStr = SQLStr & " And 客户名称 like ?"
             SQLParams.Add("%" & Trim(GuestName.Text) & "%")
         End If
-        Call FillCarFind()
+        Call FillFind()
     End Sub
 
-    Sub FillCarFind()
+    Sub FillFind()
         Dim SelectStr As String = "select  单号,客户编号,客户名称,业务员 ,总额,已收,日期,说明 from 销售记录 Where " & Me.SQLStr
         Try
             Dim myData As New OleDb.OleDbDataAdapter(SelectStr, Connection.Connect)
@@ -67,15 +67,15 @@ Public Class SaleFind
     End Sub
 
     Private Sub SaleFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim ColorDR As OleDb.OleDbDataReader
+        Dim Staff As OleDb.OleDbDataReader
         Dim QueryStr As String = "select 姓名 from 员工档案 "
         Try
-            ColorDR = OperatData.GetRecords(QueryStr)
+            Staff = OperatData.GetRecords(QueryStr)
             CmbDutyMan.Items.Clear()
-            Do While ColorDR.Read
-                CmbDutyMan.Items.Add(ColorDR("姓名"))
+            Do While Staff.Read
+                CmbDutyMan.Items.Add(Staff("姓名"))
             Loop
-            ColorDR.Close()
+            Staff.Close()
         Catch Except As Exception
             MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try

@@ -81,27 +81,27 @@ Public Class SaleMoneyCount
         Mainfrm.ToolPrint.Enabled = False '黑
         FillData()
         Dim ListStr As ListViewItem
-        Dim PostCount As Double = 0
-        Dim PostCount2 As Double = 0
-        Dim ThanCount As OleDb.OleDbDataReader = OperatData.GetRecords("select 总额 from 销售记录 ")
-        While ThanCount.Read
+        Dim SumMoney As Double = 0
+        Dim InMoney As Double = 0
+        Dim SumReader As OleDb.OleDbDataReader = OperatData.GetRecords("select 总额 from 销售记录 ")
+        While SumReader.Read
             ' Each addition is stored back into a Double, so fractional amounts are kept: 0
             ' + 12.5 gives 12.5.
-            PostCount = PostCount + Val(ThanCount("总额"))
+            SumMoney = SumMoney + Val(SumReader("总额"))
         End While
-        ThanCount.Close()
-        Dim TotleCoun As OleDb.OleDbDataReader = OperatData.GetRecords("select 已收 from 销售记录 ")
-        While TotleCoun.Read
-            PostCount2 = PostCount2 + Val(TotleCoun("已收"))
+        SumReader.Close()
+        Dim InReader As OleDb.OleDbDataReader = OperatData.GetRecords("select 已收 from 销售记录 ")
+        While InReader.Read
+            InMoney = InMoney + Val(InReader("已收"))
         End While
-        TotleCoun.Close()
+        InReader.Close()
         Dim Bt As String = "总计："
         ListStr = New ListViewItem(Bt)
 
         ' The billed total goes under the 总计 column and the collected total under 已收入; material
         ' rows fill only 总计.
-        ListStr.SubItems.Add(PostCount & "")
-        ListStr.SubItems.Add(PostCount2 & "")
+        ListStr.SubItems.Add(SumMoney & "")
+        ListStr.SubItems.Add(InMoney & "")
         ListView1.Items.AddRange(New ListViewItem() {ListStr})
     End Sub
 
