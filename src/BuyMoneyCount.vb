@@ -93,8 +93,7 @@ Public Class BuyMoneyCount
         End While
         yDread.Close()
 
-        Dim Stringmoney As String = "总计："
-        countLi = New ListViewItem(Stringmoney)
+        countLi = New ListViewItem("总计：")
         countLi.SubItems.Add(SumMoney & "")
         countLi.SubItems.Add(InMoney & "")
 

@@ -145,17 +145,17 @@ Public Class Check
                     + " Where 序号=" & Val(Trim$(Me.ListView1.FocusedItem.Text))
         DataReader = OperatData.GetRecords(Sql)
         If DataReader.Read = True Then
-            F.CheckID.Text = CStr(DataReader.Item("序号") & "")
-            F.CmbUseFor.Text = CStr(DataReader.Item("用途") & "")
-            F.CmbPayOrGet.Text = CStr(DataReader.Item("类型") & "")
-            F.Money.Text = CStr(DataReader.Item("金额") & "")
-            F.CmbDoMan.Text = CStr(DataReader.Item("经手人") & "")
-            F.DTHappen.Text = CStr(DataReader.Item("日期") & "")
-            F.Explain.Text = CStr(DataReader.Item("说明") & "")
+            F.CheckID.Text = DataReader.Item("序号") & ""
+            F.CmbUseFor.Text = DataReader.Item("用途") & ""
+            F.CmbPayOrGet.Text = DataReader.Item("类型") & ""
+            F.Money.Text = DataReader.Item("金额") & ""
+            F.CmbDoMan.Text = DataReader.Item("经手人") & ""
+            F.DTHappen.Text = DataReader.Item("日期") & ""
+            F.Explain.Text = DataReader.Item("说明") & ""
             ' IsAddRecord = False and KeyString = 序号 hand CheckEdit the existing record rather
             ' than a new one.
             F.IsAddRecord = False
-            F.KeyString = CStr(DataReader.Item("序号") & "")
+            F.KeyString = DataReader.Item("序号") & ""
         End If
         DataReader.Close()
     End Sub
@@ -191,13 +191,13 @@ Public Class Check
             Dim DataReader As OleDb.OleDbDataReader
             DataReader = OperatData.GetRecords(Sql)
             If DataReader.Read = True Then
-                CheckID.Text = CStr(DataReader.Item("序号") & "")
-                CmbUseFor.Text = CStr(DataReader.Item("用途") & "")
-                CmbPayOrGet.Text = CStr(DataReader.Item("类型") & "")
-                Money.Text = CStr(DataReader.Item("金额") & "")
-                CmbDoMan.Text = CStr(DataReader.Item("经手人") & "")
-                DTHappen.Text = CStr(DataReader.Item("日期") & "")
-                Explain.Text = CStr(DataReader.Item("说明") & "")
+                CheckID.Text = DataReader.Item("序号") & ""
+                CmbUseFor.Text = DataReader.Item("用途") & ""
+                CmbPayOrGet.Text = DataReader.Item("类型") & ""
+                Money.Text = DataReader.Item("金额") & ""
+                CmbDoMan.Text = DataReader.Item("经手人") & ""
+                DTHappen.Text = DataReader.Item("日期") & ""
+                Explain.Text = DataReader.Item("说明") & ""
 
             End If
             DataReader.Close()

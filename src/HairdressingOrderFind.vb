@@ -86,10 +86,10 @@ Public Class HairdressingOrderFind
                 For ii As Integer = 1 To ds.Tables(0).Columns.Count - 1 '第二层遍历记录的各个字段
                     ' Appending "" turns DBNull into an empty string, which is not numeric and is
                     ' added as blank text.
-                    If ds.Tables(0).Columns(ii).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(CStr(ds.Tables(0).Rows(i)(ii) & ""))) Then
+                    If ds.Tables(0).Columns(ii).DataType IsNot GetType(String) AndAlso IsNumeric(Trim(ds.Tables(0).Rows(i)(ii) & "")) Then
                         item.SubItems.Add(CDbl(ds.Tables(0).Rows(i)(ii) & ""))
                     Else
-                        item.SubItems.Add(Trim(CStr(ds.Tables(0).Rows(i)(ii) & "")))
+                        item.SubItems.Add(Trim(ds.Tables(0).Rows(i)(ii) & ""))
                     End If
                 Next
                 OrderMessage.ListView1.Items.AddRange(New ListViewItem() {item}) '将数据添加到ListView控件中

@@ -95,8 +95,7 @@ Public Class SaleMoneyCount
             InMoney = InMoney + Val(InReader("已收"))
         End While
         InReader.Close()
-        Dim Bt As String = "总计："
-        ListStr = New ListViewItem(Bt)
+        ListStr = New ListViewItem("总计：")
 
         ' The billed total goes under the 总计 column and the collected total under 已收入; material
         ' rows fill only 总计.
