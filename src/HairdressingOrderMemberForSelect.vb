@@ -33,10 +33,10 @@ Public Class HairdressingOrderMemberForSelect
     End Sub
     '窗体加载时延时0.1s
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Timer1.Enabled = False
-        FillData()
         ' Turning the timer off at the first tick keeps FillData to a single run instead of
         ' reloading at every interval.
+        Timer1.Enabled = False
+        FillData()
     End Sub
 
     Private Sub ListView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp
