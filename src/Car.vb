@@ -156,33 +156,33 @@ Public Class Car
             DataReader = OperatData.GetRecords(SqlStr)
             If (DataReader.Read()) Then
                 CarID.Text = DataReader("车牌号")
-                GuestID.Text = DataReader("客户编号")
-                GuestName.Text = DataReader("客户名称")
-                ConnectMan.Text = DataReader("联系人")
-                DriverName.Text = DataReader("司机")
-                Phone.Text = DataReader("电话")
-                MovePhone.Text = DataReader("手机")
-                Address.Text = DataReader("地址")
-                If Not CmbCarType.Items.Contains(DataReader("车型")) Then CmbCarType.Items.Add(DataReader("车型"))
-                CmbCarType.Text = DataReader("车型")
-                If Not CmbYear.Items.Contains(DataReader("年份")) Then CmbYear.Items.Add(DataReader("年份"))
-                CmbYear.Text = DataReader("年份")
-                OilNum.Text = DataReader("油量")
-                MotiveID.Text = DataReader("发动机号")
-                SeatNum.Text = DataReader("座位数")
-                RoadNum.Text = DataReader("里程")
-                RoadUnit.Text = DataReader("里程单位")
-                MemberCard.Text = DataReader("卡号")
-                If Not GuestType.Items.Contains(DataReader("客户类型")) Then GuestType.Items.Add(DataReader("客户类型"))
-                GuestType.Text = DataReader("客户类型")
+                GuestID.Text = DataReader("客户编号") & ""
+                GuestName.Text = DataReader("客户名称") & ""
+                ConnectMan.Text = DataReader("联系人") & ""
+                DriverName.Text = DataReader("司机") & ""
+                Phone.Text = DataReader("电话") & ""
+                MovePhone.Text = DataReader("手机") & ""
+                Address.Text = DataReader("地址") & ""
+                If Not CmbCarType.Items.Contains(DataReader("车型") & "") Then CmbCarType.Items.Add(DataReader("车型") & "")
+                CmbCarType.Text = DataReader("车型") & ""
+                If Not CmbYear.Items.Contains(DataReader("年份") & "") Then CmbYear.Items.Add(DataReader("年份") & "")
+                CmbYear.Text = DataReader("年份") & ""
+                OilNum.Text = DataReader("油量") & ""
+                MotiveID.Text = DataReader("发动机号") & ""
+                SeatNum.Text = DataReader("座位数") & ""
+                RoadNum.Text = DataReader("里程") & ""
+                RoadUnit.Text = DataReader("里程单位") & ""
+                MemberCard.Text = DataReader("卡号") & ""
+                If Not GuestType.Items.Contains(DataReader("客户类型") & "") Then GuestType.Items.Add(DataReader("客户类型") & "")
+                GuestType.Text = DataReader("客户类型") & ""
                 ' Each date must parse and fall inside the picker's MinDate/MaxDate range from the
-                ' designer. Every field must hold a value for these assignments to succeed.
-                DTDriverBrith.Text = DataReader("车主生日")
-                DTNextProtect.Text = DataReader("下次养护日")
-                DTNextYear.Text = DataReader("下次年审日")
-                DTNextSeason.Text = DataReader("下次季审日")
-                DTNextInsurance.Text = DataReader("下次保险日")
-                Explain.Text = DataReader("备注")
+                ' designer. An empty field shows as empty text, and an empty date as today.
+                DTDriverBrith.Text = DataReader("车主生日") & ""
+                DTNextProtect.Text = DataReader("下次养护日") & ""
+                DTNextYear.Text = DataReader("下次年审日") & ""
+                DTNextSeason.Text = DataReader("下次季审日") & ""
+                DTNextInsurance.Text = DataReader("下次保险日") & ""
+                Explain.Text = DataReader("备注") & ""
             End If
             DataReader.Close()
         End If
@@ -279,28 +279,28 @@ Public Class Car
         DataReader = OperatData.GetRecords(SqlStr)
         If (DataReader.Read()) Then
             editform.CarID.Text = DataReader("车牌号")
-            editform.GuestID.Text = DataReader("客户编号")
-            editform.GuestName.Text = DataReader("客户名称")
-            editform.ConnectMan.Text = DataReader("联系人")
-            editform.DriverName.Text = DataReader("司机")
-            editform.Phone.Text = DataReader("电话")
-            editform.MovePhone.Text = DataReader("手机")
-            editform.Address.Text = DataReader("地址")
-            editform.CmbCarType.Text = DataReader("车型")
-            editform.CmbYear.Text = DataReader("年份")
-            editform.OilNum.Text = DataReader("油量")
-            editform.MotiveID.Text = DataReader("发动机号")
-            editform.SeatNum.Text = DataReader("座位数")
-            editform.RoadNum.Text = DataReader("里程")
-            editform.RoadUnit.Text = DataReader("里程单位")
-            editform.MemberCard.Text = DataReader("卡号")
-            editform.GuestType.Text = DataReader("客户类型")
-            editform.DTDriverBrith.Text = DataReader("车主生日")
-            editform.DTNextProtect.Text = DataReader("下次养护日")
-            editform.DTNextYear.Text = DataReader("下次年审日")
-            editform.DTNextSeason.Text = DataReader("下次季审日")
-            editform.DTNextInsurance.Text = DataReader("下次保险日")
-            editform.Explain.Text = DataReader("备注")
+            editform.GuestID.Text = DataReader("客户编号") & ""
+            editform.GuestName.Text = DataReader("客户名称") & ""
+            editform.ConnectMan.Text = DataReader("联系人") & ""
+            editform.DriverName.Text = DataReader("司机") & ""
+            editform.Phone.Text = DataReader("电话") & ""
+            editform.MovePhone.Text = DataReader("手机") & ""
+            editform.Address.Text = DataReader("地址") & ""
+            editform.CmbCarType.Text = DataReader("车型") & ""
+            editform.CmbYear.Text = DataReader("年份") & ""
+            editform.OilNum.Text = DataReader("油量") & ""
+            editform.MotiveID.Text = DataReader("发动机号") & ""
+            editform.SeatNum.Text = DataReader("座位数") & ""
+            editform.RoadNum.Text = DataReader("里程") & ""
+            editform.RoadUnit.Text = DataReader("里程单位") & ""
+            editform.MemberCard.Text = DataReader("卡号") & ""
+            editform.GuestType.Text = DataReader("客户类型") & ""
+            editform.DTDriverBrith.Text = DataReader("车主生日") & ""
+            editform.DTNextProtect.Text = DataReader("下次养护日") & ""
+            editform.DTNextYear.Text = DataReader("下次年审日") & ""
+            editform.DTNextSeason.Text = DataReader("下次季审日") & ""
+            editform.DTNextInsurance.Text = DataReader("下次保险日") & ""
+            editform.Explain.Text = DataReader("备注") & ""
 
             editform.IsAddRecord = False
             ' KeyString keeps the plate as it was read, separate from the editable CarID box.

@@ -135,10 +135,10 @@ Public Class MemberCard
         Dim sole As OleDbDataReader = OperatData.GetRecords(sql_record)
         If sole.Read Then
             icform.MemberCard.Text = sole("卡号")
-            icform.GuestID.Text = sole("客户编号")
-            icform.GuestName.Text = sole("客户名称")
-            icform.DTIssueCard.Text = sole("发卡日期")
-            icform.IDCard.Text = sole("身份证号")
+            icform.GuestID.Text = sole("客户编号") & ""
+            icform.GuestName.Text = sole("客户名称") & ""
+            icform.DTIssueCard.Text = sole("发卡日期") & ""
+            icform.IDCard.Text = sole("身份证号") & ""
             icform.Phone.Text = sole("电话") & ""
             icform.Address.Text = sole("地址") & ""
             icform.Discount.Text = sole("折扣") & ""
@@ -165,10 +165,10 @@ Public Class MemberCard
             Dim sole As OleDbDataReader = OperatData.GetRecords(sql_record)
             If sole.Read Then
                 MemberID.Text = sole("卡号")
-                GuestID.Text = sole("客户编号")
-                GuestName.Text = sole("客户名称")
-                DTIssueCard.Text = sole("发卡日期")
-                IDCard.Text = sole("身份证号")
+                GuestID.Text = sole("客户编号") & ""
+                GuestName.Text = sole("客户名称") & ""
+                DTIssueCard.Text = sole("发卡日期") & ""
+                IDCard.Text = sole("身份证号") & ""
                 Phone.Text = sole("电话") & ""
                 Address.Text = sole("地址") & ""
                 Discount.Text = sole("折扣") & ""

@@ -157,20 +157,20 @@ Public Class Provider
         Dim myRecord As OleDb.OleDbDataReader = OperatData.GetRecords(Sql)
         If myRecord.Read Then
             NewFee.ProviderID.Text = myRecord("供应商编号")
-            NewFee.ProviderName.Text = myRecord("供应商名称")
-            NewFee.CmbProviderType.Text = myRecord("供应商类型")
-            NewFee.ConnectMan.Text = myRecord("联系人")
-            NewFee.Phone.Text = myRecord("电话")
-            NewFee.Fax.Text = myRecord("传真")
-            NewFee.PostCode.Text = myRecord("邮编")
-            NewFee.Email.Text = myRecord("Email")
-            NewFee.NetAddress.Text = myRecord("网址")
-            NewFee.TaxLaw.Text = myRecord("税号")
-            NewFee.BankID.Text = myRecord("银行帐号")
-            NewFee.OpenBank.Text = myRecord("开户行")
-            NewFee.BelongTo.Text = myRecord("所属地区")
-            NewFee.Address.Text = myRecord("地址")
-            NewFee.Explain.Text = myRecord("备注")
+            NewFee.ProviderName.Text = myRecord("供应商名称") & ""
+            NewFee.CmbProviderType.Text = myRecord("供应商类型") & ""
+            NewFee.ConnectMan.Text = myRecord("联系人") & ""
+            NewFee.Phone.Text = myRecord("电话") & ""
+            NewFee.Fax.Text = myRecord("传真") & ""
+            NewFee.PostCode.Text = myRecord("邮编") & ""
+            NewFee.Email.Text = myRecord("Email") & ""
+            NewFee.NetAddress.Text = myRecord("网址") & ""
+            NewFee.TaxLaw.Text = myRecord("税号") & ""
+            NewFee.BankID.Text = myRecord("银行帐号") & ""
+            NewFee.OpenBank.Text = myRecord("开户行") & ""
+            NewFee.BelongTo.Text = myRecord("所属地区") & ""
+            NewFee.Address.Text = myRecord("地址") & ""
+            NewFee.Explain.Text = myRecord("备注") & ""
             NewFee.IsAddRecord = False
             NewFee.KeyString = myRecord("供应商编号")
 
@@ -207,20 +207,20 @@ Public Class Provider
             Dim myRecord As OleDb.OleDbDataReader = OperatData.GetRecords(Sql)
             If myRecord.Read Then
                 ProviderID.Text = myRecord("供应商编号")
-                ProviderName.Text = myRecord("供应商名称")
-                If Not CmbProviderType.Items.Contains(myRecord("供应商类型")) Then CmbProviderType.Items.Add(myRecord("供应商类型"))
-                CmbProviderType.Text = myRecord("供应商类型")
-                ConnectMan.Text = myRecord("联系人")
-                Phone.Text = myRecord("电话")
-                Fax.Text = myRecord("传真")
-                Email.Text = myRecord("Email")
-                NetAddress.Text = myRecord("网址")
-                TaxLaw.Text = myRecord("税号")
-                BankID.Text = myRecord("银行帐号")
-                OpenBank.Text = myRecord("开户行")
-                BelongTo.Text = myRecord("所属地区")
-                Address.Text = myRecord("地址")
-                Explain.Text = myRecord("备注")
+                ProviderName.Text = myRecord("供应商名称") & ""
+                If Not CmbProviderType.Items.Contains(myRecord("供应商类型") & "") Then CmbProviderType.Items.Add(myRecord("供应商类型") & "")
+                CmbProviderType.Text = myRecord("供应商类型") & ""
+                ConnectMan.Text = myRecord("联系人") & ""
+                Phone.Text = myRecord("电话") & ""
+                Fax.Text = myRecord("传真") & ""
+                Email.Text = myRecord("Email") & ""
+                NetAddress.Text = myRecord("网址") & ""
+                TaxLaw.Text = myRecord("税号") & ""
+                BankID.Text = myRecord("银行帐号") & ""
+                OpenBank.Text = myRecord("开户行") & ""
+                BelongTo.Text = myRecord("所属地区") & ""
+                Address.Text = myRecord("地址") & ""
+                Explain.Text = myRecord("备注") & ""
 
             End If
             myRecord.Close()

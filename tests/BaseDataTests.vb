@@ -61,6 +61,14 @@ Public Class BaseDataTests
             ui.Click(ui.Main.客户信息GToolStripMenuItem)
             ListJob(ui, Access.ProviderMessage, GetType(ProviderEdit), "ProviderID", "ProviderName", GetType(ProviderFind), "ProviderName", GetType(PrintProvider), {"CmbProviderType"})
             Assert.Equal({"添加供应商信息成功！", "添加供应商信息成功！", "修改供应商信息成功！", "确认要删除这条记录吗？"}, ui.Messages)
+
+            ' A supplier stored without its optional fields still shows and opens.
+            Robot.Given("insert into 供应商信息 (供应商编号,供应商名称) values ('P1','蜡厂')")
+            ui.Click(Access.ProviderMessage.刷新RToolStripMenuItem)
+            ui.ClickRow(Access.ProviderMessage.ListView1, "P1")
+            Assert.Equal("蜡厂", Access.ProviderMessage.ProviderName.Text)
+            ui.Click(Access.ProviderMessage.修改EToolStripMenuItem)
+            Assert.Equal("蜡厂", ui.Open(Of ProviderEdit)().ProviderName.Text)
         End Using
     End Sub
 
@@ -74,6 +82,14 @@ Public Class BaseDataTests
             ' A card is issued today unless another date is chosen.
             Assert.Equal(Today, CDate(Robot.Rows(Access.MemberMessage.ListView1).Single()(2)).Date)
             Assert.Equal("添加会员信息成功！", ui.Messages(0))
+
+            ' A card stored without its optional fields still shows and opens.
+            Robot.Given("insert into 会员信息 (卡号,客户名称) values ('V1','张三')")
+            ui.Click(Access.MemberMessage.刷新RToolStripMenuItem)
+            ui.ClickRow(Access.MemberMessage.ListView1, "V1")
+            Assert.Equal("张三", Access.MemberMessage.GuestName.Text)
+            ui.Click(Access.MemberMessage.修改EToolStripMenuItem)
+            Assert.Equal("张三", ui.Open(Of MemberEdit)().GuestName.Text)
         End Using
     End Sub
 

@@ -78,6 +78,14 @@ Public Class CarTests
             ui.ClickRow(list.ListView1, "浙B88888")
             ui.Click(list.删除DToolStripMenuItem)
             Assert.Equal({"浙A12345"}, Robot.Rows(list.ListView1).Select(Function(r) r(0)))
+
+            ' A car stored with only its plate and owner still shows and opens.
+            Robot.Given("insert into 车辆信息 (车牌号,客户名称) values ('浙C1','王五')")
+            ui.Click(list.刷新RToolStripMenuItem)
+            ui.ClickRow(list.ListView1, "浙C1")
+            Assert.Equal("王五", list.GuestName.Text)
+            ui.Click(list.修改EToolStripMenuItem)
+            Assert.Equal("王五", ui.Open(Of EditCar)().GuestName.Text)
         End Using
     End Sub
 End Class
