@@ -31,7 +31,7 @@ Public Class HairdressingOrderEdit
             MsgBox("请选择要删除目标选项！", MsgBoxStyle.Information, "提示")
             Exit Sub
         End If
-        Dim temp As Int64 = 0
+        Dim temp As Double = 0
         Dim i As Integer = 0
         For i = 0 To ListView2.Items.Count - 1
             temp = temp + Val(ListView2.Items(i).SubItems(4).Text)
@@ -73,10 +73,8 @@ Public Class HairdressingOrderEdit
             objEdit.ShowDialog()
         End If
         '判断材料折扣
-        Dim temp As Int64 = 0
+        Dim temp As Double = 0
         Dim i As Integer = 0
-        ' The running sum is Int64, so each addition of a Val result is rounded to a whole number:
-        ' 10 + 2.5 is stored as 12.
         For i = 0 To ListView2.Items.Count - 1
             temp = temp + Val(ListView2.Items(i).SubItems(4).Text)
         Next
@@ -89,7 +87,7 @@ Public Class HairdressingOrderEdit
             Me.MaterialMoneyCount.Text = temp
         End If
 
-        Dim objMonet As Int64 = 0
+        Dim objMonet As Double = 0
         For i = 0 To ListView1.Items.Count - 1
             ' Rows billed as 赠送 add nothing. The sum takes the 工时价 column as it is, without
             ' multiplying by 工时.
@@ -132,7 +130,7 @@ Public Class HairdressingOrderEdit
             MsgBox("请选择要删除目标选项！", MsgBoxStyle.Information, "提示")
             Exit Sub
         End If
-        Dim temp As Int64 = 0
+        Dim temp As Double = 0
         Dim i As Integer = 0
         For i = 0 To ListView1.Items.Count - 1
             If Trim(ListView1.Items(i).SubItems(4).Text) = "赠送" Then
@@ -282,7 +280,7 @@ Public Class HairdressingOrderEdit
     ''' handler, then the grand total.
     ''' </summary>
     Public Sub FrashObjValue()
-        Dim objMonet As Int64 = 0
+        Dim objMonet As Double = 0
         Dim i As Integer = 0
         For i = 0 To ListView1.Items.Count - 1
             If Trim(ListView1.Items(i).SubItems(4).Text) = "赠送" Then
@@ -303,7 +301,7 @@ Public Class HairdressingOrderEdit
     ''' total.
     ''' </summary>
     Public Sub FrashMaterialValue()
-        Dim temp As Int64 = 0
+        Dim temp As Double = 0
         Dim i As Integer = 0
         For i = 0 To ListView2.Items.Count - 1
 

@@ -199,7 +199,7 @@ Public Class DailyWorkTests
     Public Sub BeautyOrderJob()
         Using ui As New Robot
             GivenStock()
-            Robot.Given("insert into 美容项目 (项目编号,项目名称,工时,标准价,最低价,计费方式,保养周期,备注) values ('X1','洗车','半小时',100,80,'','','')")
+            Robot.Given("insert into 美容项目 (项目编号,项目名称,工时,标准价,最低价,计费方式,保养周期,备注) values ('X1','洗车','半小时',100.5,80,'','','')")
             Robot.Given("insert into 美容项目 (项目编号,项目名称,工时,标准价,最低价,计费方式,保养周期,备注) values ('X2','打蜡','一小时',50,40,'','','')")
             Robot.Given("insert into 会员信息 (卡号,卡类型,客户编号,客户名称,折扣,卡余额) values ('V1','金卡','K1','张三',9,500)")
             ui.Click(ui.Main.美容新单NToolStripMenuItem)
@@ -212,7 +212,7 @@ Public Class DailyWorkTests
             edit.GuestName.Text = "张三"
             PickService(ui, edit, "X1", "客付")
             PickService(ui, edit, "X2", "赠送")
-            Assert.Equal("100", edit.ObjMoneyCount.Text)
+            Assert.Equal("100.5", edit.ObjMoneyCount.Text)
             Pick(ui, "M1", "2")
             edit.TabControl1.SelectedTab = edit.TabPage3
             ui.Click(edit.BrowseMaterial)
@@ -223,22 +223,22 @@ Public Class DailyWorkTests
             ui.Finish()
             Assert.Equal("V1", edit.MemberCard.Text)
             Assert.Equal("9折", edit.LabDiscount.Text)
-            Assert.Equal({"90", "36"}, {edit.ObjMoneyCount.Text, edit.MaterialMoneyCount.Text})
+            Assert.Equal({"90.45", "36"}, {edit.ObjMoneyCount.Text, edit.MaterialMoneyCount.Text})
             edit.OtherExpenses.Text = "10"
-            Assert.Equal("136", edit.AllCount.Text)
+            Assert.Equal("136.45", edit.AllCount.Text)
             ui.Click(edit.ButSave)
             Assert.Equal("添加美容记录成功！", ui.Messages.Single())
             Assert.Equal("M001", Robot.Rows(list.ListView1).Single()(0))
             ui.ClickRow(list.ListView1, "M001")
             Assert.Equal("浙A1", list.CarID.Text)
-            Assert.Equal("136", list.AllCount.Text)
+            Assert.Equal("136.45", list.AllCount.Text)
 
             ' Edit reloads lines and totals, and may save while the car is still in.
             ui.Click(list.修改EToolStripMenuItem)
             edit = Access.EditHairdressingOrderMessage
             Assert.Equal(2, edit.ListView1.Items.Count)
             Assert.Equal(1, edit.ListView2.Items.Count)
-            Assert.Equal("136", edit.AllCount.Text)
+            Assert.Equal("136.45", edit.AllCount.Text)
             ui.Click(edit.ButSave)
             Assert.Equal("修改美容记录成功！", ui.Messages.Last())
 
@@ -259,7 +259,7 @@ Public Class DailyWorkTests
             ui.ClickRow(list.ListView1, "M001")
             ui.Click(list.付款FToolStripMenuItem)
             Dim pay As PayMoney = ui.Open(Of PayMoney)()
-            Assert.Equal({"136", "0"}, {pay.Label4.Text, pay.Label5.Text})
+            Assert.Equal({"136.45", "0"}, {pay.Label4.Text, pay.Label5.Text})
             pay.TextBox1.Text = "100"
             ui.Click(pay.Button2)
             Assert.Equal("付款成功！", ui.Messages.Last())
@@ -267,7 +267,7 @@ Public Class DailyWorkTests
             ' 出车 warns about the 36 still owed; after it the order is locked.
             ui.ClickRow(list.ListView1, "M001")
             ui.Click(list.出车OToolStripMenuItem)
-            Assert.StartsWith("就前车辆还有：36", ui.Messages.Last())
+            Assert.StartsWith("就前车辆还有：36.45", ui.Messages.Last())
             ui.Click(ui.Open(Of OutCar)().Button2)
             Assert.Equal("车辆出厂信息保存成功！", ui.Messages.Last())
             ui.ClickRow(list.ListView1, "M001")
