@@ -18,7 +18,6 @@ Public Class BuyEdit
     End Function
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim i As Integer
         If Trim(OrderID.Text) = "" Then
             MsgBox("单号不能为空！", MsgBoxStyle.Information, "提示")
             OrderID.Focus()
@@ -66,10 +65,6 @@ Public Class BuyEdit
                 Mainfrm.ToolEdit.Enabled = False
             End If
         End If
-
-        For i = 0 To ListView1.Items.Count - 1
-            MsgBox(ListView1.Items(i).Text)
-        Next
 
     End Sub
 

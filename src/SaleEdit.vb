@@ -62,10 +62,6 @@ Public Class SaleEdit
                 Mainfrm.ToolEdit.Enabled = False
             End If
         End If
-        Dim i As Integer = 0
-        For i = 0 To ListView1.Items.Count - 1
-            MsgBox(ListView1.Items(i).Text)
-        Next
     End Sub
 
     Private Sub SaleEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

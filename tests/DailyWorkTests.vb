@@ -58,7 +58,7 @@ Public Class DailyWorkTests
             Assert.Equal({"M1", "车蜡", "10", "10", "100"}, Robot.Rows(edit.ListView1)(0))
             Assert.Equal("120", edit.AllCount.Text)
             ui.Click(edit.Button2)
-            Assert.Equal({"添加采购记录成功！", "M1", "M2"}, ui.Messages)
+            Assert.Equal({"添加采购记录成功！"}, ui.Messages)
             Assert.Equal({"C001", "P1", "蜡厂", "", "120", "0"}, Robot.Rows(Access.BuyMessage.ListView1).Single().Take(6))
 
             ' A second purchase, an empty 单号 and a 单号 that exists (whose lines must not be kept).
@@ -79,7 +79,7 @@ Public Class DailyWorkTests
             Assert.Equal(2, Access.BuyTargetForm.ListView1.Items.Count)
             Access.BuyTargetForm.Explain.Text = "月初进货"
             ui.Click(Access.BuyTargetForm.Button2)
-            Assert.Equal("修改采购信息成功！", ui.Messages(ui.Messages.Count - 3))
+            Assert.Equal("修改采购信息成功！", ui.Messages.Last())
             Assert.Equal("月初进货", Robot.Rows(Access.BuyMessage.ListView1).Single(Function(r) r(0) = "C001")(7))
 
             ui.WhenOpen(Of BuyFind)(Sub(find)
@@ -130,7 +130,7 @@ Public Class DailyWorkTests
             Assert.Equal({"M1", "车蜡", "3", "20", "60"}, Robot.Rows(edit.ListView1).Single())
             Assert.Equal("48", edit.AllCount.Text)
             ui.Click(edit.Button2)
-            Assert.Equal({"添加销售记录成功！", "M1"}, ui.Messages)
+            Assert.Equal({"添加销售记录成功！"}, ui.Messages)
             Assert.Equal({"S001", "K1", "张三", "李四", "48", "0"}, Robot.Rows(Access.SaleMessage.ListView1).Single().Take(6))
 
             ' Clicking a sale fills Sale's own detail panel.
@@ -160,7 +160,7 @@ Public Class DailyWorkTests
             Assert.Equal({"M1", "车蜡", "3", "20", "60"}, Robot.Rows(Access.SaleTargetForm.ListView1).Single())
             Access.SaleTargetForm.AlreadyGet.Text = "48"
             ui.Click(Access.SaleTargetForm.Button2)
-            Assert.Equal("修改销售信息成功！", ui.Messages(ui.Messages.Count - 2))
+            Assert.Equal("修改销售信息成功！", ui.Messages.Last())
             Assert.Equal("48", Robot.Rows(Access.SaleMessage.ListView1).Single(Function(r) r(0) = "S001")(5))
 
             ui.WhenOpen(Of SaleFind)(Sub(find)
