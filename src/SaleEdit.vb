@@ -120,6 +120,8 @@ Public Class SaleEdit
             Temp = Val(OperatData.GetUniqueValue("select 折扣 from 会员信息 Where 客户编号='" & Replace(Trim(CmbGuestID.Text), "'", "''") & "'") & "")
             If Temp > 0 And Temp < 10 Then
                 LabDiscount.Text = Temp & "折"
+            Else
+                LabDiscount.Text = ""
             End If
         Else
             LabDiscount.Text = ""
