@@ -378,7 +378,7 @@ Public Class Car
 
 
         Catch ex As Exception
-
+            MsgBox("无法添加美容记录！", MsgBoxStyle.Information, "提示")
         End Try
 
     End Sub
