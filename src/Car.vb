@@ -176,7 +176,7 @@ Public Class Car
                 If Not GuestType.Items.Contains(DataReader("客户类型") & "") Then GuestType.Items.Add(DataReader("客户类型") & "")
                 GuestType.Text = DataReader("客户类型") & ""
                 ' Each date must parse and fall inside the picker's MinDate/MaxDate range from the
-                ' designer. An empty field shows as empty text, and an empty date as today.
+                ' designer. An empty field shows as empty text, and an empty date resets its picker.
                 DTDriverBrith.Text = DataReader("车主生日") & ""
                 DTNextProtect.Text = DataReader("下次养护日") & ""
                 DTNextYear.Text = DataReader("下次年审日") & ""

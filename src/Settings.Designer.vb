@@ -42,15 +42,12 @@ Friend NotInheritable Class Settings
     End Property
 
     ''' <summary>The data file; a relative path is taken from the program's folder.</summary>
-    <Global.System.Configuration.UserScopedSettingAttribute(), _
+    <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
      Global.System.Configuration.DefaultSettingValueAttribute("Data.db")> _
-    Public Property DataFile() As String
+    Public ReadOnly Property DataFile() As String
         Get
             Return CType(Me("DataFile"), String)
         End Get
-        Set(ByVal value As String)
-            Me("DataFile") = value
-        End Set
     End Property
 End Class
 

@@ -18,7 +18,7 @@ Public Class Robot
     Private Watcher As Timer
 
     Public Sub New()
-        Global.智达汽车美容管理.Settings.Default.DataFile = IO.Path.Combine(IO.Path.GetTempPath(), "zdtest-" & Guid.NewGuid().ToString("N") & ".db")
+        Global.智达汽车美容管理.Settings.Default("DataFile") = IO.Path.Combine(IO.Path.GetTempPath(), "zdtest-" & Guid.NewGuid().ToString("N") & ".db")
         Arm()
         Global.智达汽车美容管理.My.MyProject.Forms.Mainfrm.Show()
         Pump(400)
