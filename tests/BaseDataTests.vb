@@ -5,7 +5,7 @@
 Public Class BaseDataTests
     Private Shared Sub ListJob(ByVal ui As Robot, ByVal list As Form, ByVal editType As Type, ByVal keyBox As String, ByVal nameBox As String,
                                ByVal findType As Type, ByVal findBox As String, Optional ByVal printType As Type = Nothing,
-                               Optional ByVal typeBoxes As String() = Nothing)
+                               Optional ByVal typeBoxes As String() = Nothing, Optional ByVal bareRecord As String = Nothing)
         typeBoxes = If(typeBoxes, New String() {})
         Dim rows As ListView = Member(list, "ListView1")
         For Each record As String() In {New String() {"A1", "甲一"}, New String() {"A2", "乙二"}}
@@ -52,6 +52,16 @@ Public Class BaseDataTests
             Assert.IsType(printType, report)
             Assert.Equal("A2", Robot.Report(Member(report, "CrystalReportViewer1")).Rows.Cast(Of DataRow)().Single()(0))
         End If
+
+        ' A record stored as B1 丙三 without its optional fields still shows and opens.
+        If bareRecord IsNot Nothing Then
+            Robot.Given(bareRecord)
+            ui.Click(Member(list, "刷新RToolStripMenuItem"))
+            ui.ClickRow(rows, "B1")
+            Assert.Equal("丙三", Member(list, nameBox).Text)
+            ui.Click(Member(list, "修改EToolStripMenuItem"))
+            Assert.Equal("丙三", Member(ui.Open(Of Form)(), nameBox).Text)
+        End If
     End Sub
 
     <Fact>
@@ -59,16 +69,9 @@ Public Class BaseDataTests
         Using ui As New Robot
             Robot.Given("insert into 供应商类型 (名称) values ('甲类')")
             ui.Click(ui.Main.客户信息GToolStripMenuItem)
-            ListJob(ui, Access.ProviderMessage, GetType(ProviderEdit), "ProviderID", "ProviderName", GetType(ProviderFind), "ProviderName", GetType(PrintProvider), {"CmbProviderType"})
+            ListJob(ui, Access.ProviderMessage, GetType(ProviderEdit), "ProviderID", "ProviderName", GetType(ProviderFind), "ProviderName", GetType(PrintProvider), {"CmbProviderType"},
+                    "insert into 供应商信息 (供应商编号,供应商名称) values ('B1','丙三')")
             Assert.Equal({"添加供应商信息成功！", "添加供应商信息成功！", "修改供应商信息成功！", "确认要删除这条记录吗？"}, ui.Messages)
-
-            ' A supplier stored without its optional fields still shows and opens.
-            Robot.Given("insert into 供应商信息 (供应商编号,供应商名称) values ('P1','蜡厂')")
-            ui.Click(Access.ProviderMessage.刷新RToolStripMenuItem)
-            ui.ClickRow(Access.ProviderMessage.ListView1, "P1")
-            Assert.Equal("蜡厂", Access.ProviderMessage.ProviderName.Text)
-            ui.Click(Access.ProviderMessage.修改EToolStripMenuItem)
-            Assert.Equal("蜡厂", ui.Open(Of ProviderEdit)().ProviderName.Text)
         End Using
     End Sub
 
@@ -78,18 +81,11 @@ Public Class BaseDataTests
             Robot.Given("insert into 车型 (名称) values ('甲类')")
             Robot.Given("insert into 会员类型 (名称) values ('甲类')")
             ui.Click(ui.Main.ToolStripMenuItem3)
-            ListJob(ui, Access.MemberMessage, GetType(MemberEdit), "MemberCard", "GuestName", GetType(MemberFind), "GuestName", GetType(PrintMember), {"CmbCarType", "CmbCardType"})
+            ListJob(ui, Access.MemberMessage, GetType(MemberEdit), "MemberCard", "GuestName", GetType(MemberFind), "GuestName", GetType(PrintMember), {"CmbCarType", "CmbCardType"},
+                    "insert into 会员信息 (卡号,客户名称) values ('B1','丙三')")
             ' A card is issued today unless another date is chosen.
-            Assert.Equal(Today, CDate(Robot.Rows(Access.MemberMessage.ListView1).Single()(2)).Date)
+            Assert.Equal(Today, CDate(Robot.Rows(Access.MemberMessage.ListView1).Single(Function(r) r(0) = "A2")(2)).Date)
             Assert.Equal("添加会员信息成功！", ui.Messages(0))
-
-            ' A card stored without its optional fields still shows and opens.
-            Robot.Given("insert into 会员信息 (卡号,客户名称) values ('V1','张三')")
-            ui.Click(Access.MemberMessage.刷新RToolStripMenuItem)
-            ui.ClickRow(Access.MemberMessage.ListView1, "V1")
-            Assert.Equal("张三", Access.MemberMessage.GuestName.Text)
-            ui.Click(Access.MemberMessage.修改EToolStripMenuItem)
-            Assert.Equal("张三", ui.Open(Of MemberEdit)().GuestName.Text)
         End Using
     End Sub
 
